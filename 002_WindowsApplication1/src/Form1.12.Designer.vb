@@ -1,0 +1,57 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ToolStripMenuItem1_チェック黄 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem_チェック外す As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Button_JP_BM1 As System.Windows.Forms.Button
+    Friend WithEvents Button_CL_BM1 As System.Windows.Forms.Button
+    Friend WithEvents Button_BM1 As System.Windows.Forms.Button
+    Friend WithEvents ComboBox_BM1 As System.Windows.Forms.ComboBox
+    Friend WithEvents TextBox_BM1 As System.Windows.Forms.TextBox
+    Friend WithEvents Button_JP_BM2 As System.Windows.Forms.Button
+    Friend WithEvents Button_CL_BM2 As System.Windows.Forms.Button
+    Friend WithEvents Button_BM2 As System.Windows.Forms.Button
+    Friend WithEvents ComboBox_BM2 As System.Windows.Forms.ComboBox
+    Friend WithEvents TextBox_BM2 As System.Windows.Forms.TextBox
+    Friend WithEvents Button_JP_BM3 As System.Windows.Forms.Button
+    Friend WithEvents Button_CL_BM3 As System.Windows.Forms.Button
+    Friend WithEvents Button_BM3 As System.Windows.Forms.Button
+    Friend WithEvents ComboBox_BM3 As System.Windows.Forms.ComboBox
+    Friend WithEvents TextBox_BM3 As System.Windows.Forms.TextBox
+    Friend WithEvents Button_JP_BM4 As System.Windows.Forms.Button
+    Friend WithEvents Button_CL_BM4 As System.Windows.Forms.Button
+    Friend WithEvents Button_BM4 As System.Windows.Forms.Button
+    Friend WithEvents ComboBox_BM4 As System.Windows.Forms.ComboBox
+    Friend WithEvents TextBox_BM4 As System.Windows.Forms.TextBox
+    Friend WithEvents Button_JP_BM5 As System.Windows.Forms.Button
+    Friend WithEvents Button_CL_BM5 As System.Windows.Forms.Button
+    Friend WithEvents Button_BM5 As System.Windows.Forms.Button
+    Friend WithEvents ComboBox_BM5 As System.Windows.Forms.ComboBox
+    Friend WithEvents TextBox_BM5 As System.Windows.Forms.TextBox
+    Friend WithEvents Button_JP_BM6 As System.Windows.Forms.Button
+    Friend WithEvents Button_CL_BM6 As System.Windows.Forms.Button
+    Friend WithEvents Button_BM6 As System.Windows.Forms.Button
+    Friend WithEvents ComboBox_BM6 As System.Windows.Forms.ComboBox
+    Friend WithEvents TextBox_BM6 As System.Windows.Forms.TextBox
+    Friend WithEvents Button_JP_BM7 As System.Windows.Forms.Button
+    Friend WithEvents Button_CL_BM7 As System.Windows.Forms.Button
+    Friend WithEvents Button_BM7 As System.Windows.Forms.Button
+    Friend WithEvents ComboBox_BM7 As System.Windows.Forms.ComboBox
+    Friend WithEvents TextBox_BM7 As System.Windows.Forms.TextBox
+    Friend WithEvents Button_JP_BM8 As System.Windows.Forms.Button
+    Friend WithEvents Button_CL_BM8 As System.Windows.Forms.Button
+    Friend WithEvents Button_BM8 As System.Windows.Forms.Button
+    Friend WithEvents ComboBox_BM8 As System.Windows.Forms.ComboBox
+    Friend WithEvents TextBox_BM8 As System.Windows.Forms.TextBox
+    Friend WithEvents Button_JP_BM9 As System.Windows.Forms.Button
+    Friend WithEvents Button_CL_BM9 As System.Windows.Forms.Button
+    Friend WithEvents Button_BM9 As System.Windows.Forms.Button
+    Friend WithEvents ComboBox_BM9 As System.Windows.Forms.ComboBox
+    Friend WithEvents TextBox_BM9 As System.Windows.Forms.TextBox
+    Friend WithEvents Button_TCL_BM1 As System.Windows.Forms.Button
+    Friend WithEvents Button_TCL_BM2 As System.Windows.Forms.Button
+    Friend WithEvents Button_TCL_BM3 As System.Windows.Forms.Button
+    Friend WithEvents Button_TCL_BM4 As System.Windows.Forms.Button
+    Friend WithEvents Button_TCL_BM5 As System.Windows.Forms.Button
+    Friend WithEvents Button_TCL_BM6 As System.Windows.Forms.Button
+End Class

@@ -1,0 +1,64 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ListView_リスト2_アセンブラ表示 As System.Windows.Forms.ListView
+    Friend WithEvents RadioButton_リスト2_マーキング1 As System.Windows.Forms.RadioButton
+    Friend WithEvents TextBox_リスト2_マーキング1 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_リスト2_アドレスジャンプ As System.Windows.Forms.TextBox
+    Friend WithEvents Button_リスト2_マーキング戻る2 As System.Windows.Forms.Button
+    Friend WithEvents Label_リスト2_アドレスジャンプ As System.Windows.Forms.Label
+    Friend WithEvents Button_リスト2_マーキング戻る1 As System.Windows.Forms.Button
+    Friend WithEvents RadioButton_リスト2_マーキング2 As System.Windows.Forms.RadioButton
+    Friend WithEvents TextBox_リスト2_マーキング2 As System.Windows.Forms.TextBox
+    Friend WithEvents TabPage_リスト3 As System.Windows.Forms.TabPage
+    Friend WithEvents TextBox_リスト3_マーキング2 As System.Windows.Forms.TextBox
+    Friend WithEvents TabPage_リスト4 As System.Windows.Forms.TabPage
+    Friend WithEvents Label_リストからリスト4 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox_ROM検索 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox_アセンブラ As System.Windows.Forms.GroupBox
+    Friend WithEvents ProgressBar1 As System.Windows.Forms.ProgressBar
+    Friend WithEvents SaveFileDialog1 As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents ToolStripMenuItem_JSR As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem_JMP As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem1_分岐 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem_M1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem_M2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem_M1M2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem_JSR_1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem_JSR_2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem_JSR_3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem_分岐_1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem_分岐_2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem_分岐_3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem_JMP_1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem_JMP_2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem_JMP_3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ニーモニック詳細ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CmbBox_バンク設定_LOROM As System.Windows.Forms.ComboBox
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents ファイルFToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ファイルを開くToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItem_オプション As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItem_オペコード表 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItem_論理演算計算 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuItem_終了 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TxtBox_NESファイル As System.Windows.Forms.TextBox
+    Friend WithEvents MenuItem_保存 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem_行挿入 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 行削除ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Button_リスト1_アドレスジャンプ As System.Windows.Forms.Button
+    Friend WithEvents Button_リスト2_アドレスジャンプ As System.Windows.Forms.Button
+    Friend WithEvents Button_リスト3_アドレスジャンプ As System.Windows.Forms.Button
+    Friend WithEvents Button_リスト4_アドレスジャンプ As System.Windows.Forms.Button
+    Friend WithEvents Lbl_ROM As System.Windows.Forms.Label
+    Friend WithEvents LinkLabel_COP_N As System.Windows.Forms.LinkLabel
+
+End Class

@@ -1,0 +1,53 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ToolStripSeparator10 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator11 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem_大文字 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem_小文字 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator12 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents TabPage_リスト3 As System.Windows.Forms.TabPage
+    Friend WithEvents Buttonリスト3_マーキングクリア2 As System.Windows.Forms.Button
+    Friend WithEvents Buttonリスト3_マーキングクリア1 As System.Windows.Forms.Button
+    Friend WithEvents Button_リスト3_アドレスジャンプ As System.Windows.Forms.Button
+    Friend WithEvents Label_リストからリスト3 As System.Windows.Forms.Label
+    Friend WithEvents ListView_リスト3_アセンブラ表示 As System.Windows.Forms.ListView
+    Friend WithEvents RadioButton_リスト3_マーキング1 As System.Windows.Forms.RadioButton
+    Friend WithEvents TextBox_リスト3_マーキング1 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_リスト3_アドレスジャンプ As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_リスト3_マーキング2 As System.Windows.Forms.TextBox
+    Friend WithEvents Button_リスト3_マーキング戻る2 As System.Windows.Forms.Button
+    Friend WithEvents Label_リスト3_アドレスジャンプ As System.Windows.Forms.Label
+    Friend WithEvents Button_リスト3_マーキング戻る1 As System.Windows.Forms.Button
+    Friend WithEvents RadioButton_リスト3_マーキング2 As System.Windows.Forms.RadioButton
+    Friend WithEvents ToolStripSeparator13 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem_デバッグ As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator14 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem_チェック青 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem_チェック赤 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem1_チェック黄 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem_チェック外す As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Button_JP_BM1 As System.Windows.Forms.Button
+    Friend WithEvents Button_CL_BM1 As System.Windows.Forms.Button
+    Friend WithEvents Button_BM1 As System.Windows.Forms.Button
+    Friend WithEvents ComboBox_BM1 As System.Windows.Forms.ComboBox
+    Friend WithEvents TextBox_BM1 As System.Windows.Forms.TextBox
+    Friend WithEvents Button_JP_BM2 As System.Windows.Forms.Button
+    Friend WithEvents Button_CL_BM2 As System.Windows.Forms.Button
+    Friend WithEvents Button_BM2 As System.Windows.Forms.Button
+    Friend WithEvents ComboBox_BM2 As System.Windows.Forms.ComboBox
+    Friend WithEvents TextBox_BM2 As System.Windows.Forms.TextBox
+    Friend WithEvents Button_JP_BM3 As System.Windows.Forms.Button
+    Friend WithEvents Button_CL_BM3 As System.Windows.Forms.Button
+    Friend WithEvents Button_BM3 As System.Windows.Forms.Button
+    Friend WithEvents ComboBox_BM3 As System.Windows.Forms.ComboBox
+    Friend WithEvents TextBox_BM3 As System.Windows.Forms.TextBox
+    Friend WithEvents ToolStripMenuItem_BM As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator16 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Button_リスト1_アドレスクリア As System.Windows.Forms.Button
+    Friend WithEvents Button_TCL_BM1 As System.Windows.Forms.Button
+    Friend WithEvents Button_リスト2_アドレスクリア As System.Windows.Forms.Button
+    Friend WithEvents Button_TCL_BM2 As System.Windows.Forms.Button
+    Friend WithEvents Button_リスト3_アドレスクリア As System.Windows.Forms.Button
+    Friend WithEvents Button_TCL_BM3 As System.Windows.Forms.Button
+End Class

@@ -1,0 +1,52 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox_アセンブラ As System.Windows.Forms.GroupBox
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage_リスト1 As System.Windows.Forms.TabPage
+    Friend WithEvents ListView_リスト1_アセンブラ表示 As System.Windows.Forms.ListView
+    Friend WithEvents RadioButton_リスト1_マーキング1 As System.Windows.Forms.RadioButton
+    Friend WithEvents TextBox_リスト1_マーキング1 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_リスト1_アドレスジャンプ As System.Windows.Forms.TextBox
+    Friend WithEvents Button_リスト1_マーキング戻る2 As System.Windows.Forms.Button
+    Friend WithEvents Label_リスト1_アドレスジャンプ As System.Windows.Forms.Label
+    Friend WithEvents Button_リスト1_マーキング戻る1 As System.Windows.Forms.Button
+    Friend WithEvents RadioButton_リスト1_マーキング2 As System.Windows.Forms.RadioButton
+    Friend WithEvents TextBox_リスト1_マーキング2 As System.Windows.Forms.TextBox
+    Friend WithEvents TabPage_リスト2 As System.Windows.Forms.TabPage
+    Friend WithEvents ListView_リスト2_アセンブラ表示 As System.Windows.Forms.ListView
+    Friend WithEvents RadioButton_リスト2_マーキング1 As System.Windows.Forms.RadioButton
+    Friend WithEvents TextBox_リスト2_マーキング1 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_リスト2_アドレスジャンプ As System.Windows.Forms.TextBox
+    Friend WithEvents Button_リスト2_マーキング戻る2 As System.Windows.Forms.Button
+    Friend WithEvents Label_リスト2_アドレスジャンプ As System.Windows.Forms.Label
+    Friend WithEvents Button_リスト2_マーキング戻る1 As System.Windows.Forms.Button
+    Friend WithEvents RadioButton_リスト2_マーキング2 As System.Windows.Forms.RadioButton
+    Friend WithEvents TextBox_リスト2_マーキング2 As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents Button_アセンブラ表示 As System.Windows.Forms.Button
+    Friend WithEvents TextBox_コードデータ_OP As System.Windows.Forms.TextBox
+    Friend WithEvents RadioButton_コードデータ As System.Windows.Forms.RadioButton
+    Friend WithEvents TextBox_コードデータ_DATA As System.Windows.Forms.TextBox
+    Friend WithEvents Button_ROM検索_クリア As System.Windows.Forms.Button
+    Friend WithEvents Button_ROM検索 As System.Windows.Forms.Button
+    Friend WithEvents ProgressBar1 As System.Windows.Forms.ProgressBar
+    Friend WithEvents SaveFileDialog1 As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents ListView_ROMアドレス検索 As System.Windows.Forms.ListView
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents TextBox_コード3行_1行 As System.Windows.Forms.TextBox
+    Friend WithEvents RadioButton_コード3行 As System.Windows.Forms.RadioButton
+    Friend WithEvents NumericUpDown_コード3行_1行 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents TextBox_コード3行_3行 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_コード3行_2行 As System.Windows.Forms.TextBox
+    Friend WithEvents NumericUpDown_コード3行_2行 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label2_コードデータ_1000h As System.Windows.Forms.Label
+    Friend WithEvents NumericUpDown_コードデータ_1000h As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label_CALL別1000単位_2 As System.Windows.Forms.Label
+    Friend WithEvents NumericUpDown_CALL別1000単位 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents RadioButton_CALL別1000単位 As System.Windows.Forms.RadioButton
+    Friend WithEvents TabPage_リスト3 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage_リスト4 As System.Windows.Forms.TabPage
+End Class

@@ -1,0 +1,53 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ToolStripMenuItem_M2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem_M1M2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ComboBox_レジスタ As System.Windows.Forms.ComboBox
+    Friend WithEvents RadioButton_レジスタ As System.Windows.Forms.RadioButton
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ニーモニック詳細ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents MenuItem_ファイル As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItem_ファイルを開く As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuItem_保存 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuItem_終了 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItem_オプション As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItem_オペコード表 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItem_論理演算 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItem_メモリパップ推測 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TextBox_ファイル名 As System.Windows.Forms.TextBox
+    Friend WithEvents CkBox_リスト4 As System.Windows.Forms.CheckBox
+    Friend WithEvents CkBox_リスト3 As System.Windows.Forms.CheckBox
+    Friend WithEvents CkBox_リスト2 As System.Windows.Forms.CheckBox
+    Friend WithEvents CkBox_リスト1 As System.Windows.Forms.CheckBox
+    Friend WithEvents Lbl_リスト4 As System.Windows.Forms.Label
+    Friend WithEvents Lbl_リスト3 As System.Windows.Forms.Label
+    Friend WithEvents Lbl_リスト2 As System.Windows.Forms.Label
+    Friend WithEvents Lbl_リスト1 As System.Windows.Forms.Label
+    Friend WithEvents CmbBox_バンクタイプ As System.Windows.Forms.ComboBox
+    Friend WithEvents Lbl_タイプ As System.Windows.Forms.Label
+    Friend WithEvents CmbBox_リスト4_ROM As System.Windows.Forms.ComboBox
+    Friend WithEvents CmbBox_リスト3_ROM As System.Windows.Forms.ComboBox
+    Friend WithEvents CmbBox_リスト2_ROM As System.Windows.Forms.ComboBox
+    Friend WithEvents CmbBox_リスト1_ROM As System.Windows.Forms.ComboBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents ToolStripMenuItem_行挿入 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 行削除ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents CmbBox_開始 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Button_リスト1_アドレスジャンプ As System.Windows.Forms.Button
+    Friend WithEvents Button_リスト2_アドレスジャンプ As System.Windows.Forms.Button
+    Friend WithEvents Button_リスト3_アドレスジャンプ As System.Windows.Forms.Button
+    Friend WithEvents Button_リスト4_アドレスジャンプ As System.Windows.Forms.Button
+    Friend WithEvents RadioButton_IO As System.Windows.Forms.RadioButton
+    Friend WithEvents ComboBox_INOUT As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBox_bank As System.Windows.Forms.ComboBox
+    Friend WithEvents RadioButton_bank As System.Windows.Forms.RadioButton
+    Friend WithEvents LinkLabel_INI As System.Windows.Forms.LinkLabel
+    Friend WithEvents LinkLabel_STA As System.Windows.Forms.LinkLabel
+End Class

@@ -1,0 +1,34 @@
+Partial Public Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TextBox_BM1 As System.Windows.Forms.TextBox
+    Friend WithEvents Button_JP_BM2 As System.Windows.Forms.Button
+    Friend WithEvents Button_CL_BM2 As System.Windows.Forms.Button
+    Friend WithEvents Button_BM2 As System.Windows.Forms.Button
+    Friend WithEvents ComboBox_BM2 As System.Windows.Forms.ComboBox
+    Friend WithEvents TextBox_BM2 As System.Windows.Forms.TextBox
+    Friend WithEvents Button_JP_BM3 As System.Windows.Forms.Button
+    Friend WithEvents Button_CL_BM3 As System.Windows.Forms.Button
+    Friend WithEvents Button_BM3 As System.Windows.Forms.Button
+    Friend WithEvents ComboBox_BM3 As System.Windows.Forms.ComboBox
+    Friend WithEvents TextBox_BM3 As System.Windows.Forms.TextBox
+    Friend WithEvents Button_JP_BM4 As System.Windows.Forms.Button
+    Friend WithEvents Button_CL_BM4 As System.Windows.Forms.Button
+    Friend WithEvents Button_BM4 As System.Windows.Forms.Button
+    Friend WithEvents ComboBox_BM4 As System.Windows.Forms.ComboBox
+    Friend WithEvents TextBox_BM4 As System.Windows.Forms.TextBox
+    Friend WithEvents ToolStripMenuItem_BM As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator11 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Button_TCL_BM1 As System.Windows.Forms.Button
+    Friend WithEvents Button_リスト2_アドレスクリア As System.Windows.Forms.Button
+    Friend WithEvents Button_TCL_BM2 As System.Windows.Forms.Button
+    Friend WithEvents Button_リスト3_アドレスクリア As System.Windows.Forms.Button
+    Friend WithEvents Button_TCL_BM3 As System.Windows.Forms.Button
+    Friend WithEvents Button_TCL_BM4 As System.Windows.Forms.Button
+    Friend WithEvents Button_リスト4_アドレスクリア As System.Windows.Forms.Button
+    Friend WithEvents Button_CL_BM1 As System.Windows.Forms.Button
+    Friend WithEvents Button_リスト1_アドレスクリア As System.Windows.Forms.Button
+    Friend WithEvents ToolStripMenuItem_チェック緑 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem_チェックオレンジ As System.Windows.Forms.ToolStripMenuItem
+
+End Class

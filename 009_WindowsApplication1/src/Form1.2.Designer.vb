@@ -1,0 +1,67 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents RadioButton_リスト1_マーキング2 As System.Windows.Forms.RadioButton
+    Friend WithEvents TextBox_リスト1_マーキング2 As System.Windows.Forms.TextBox
+    Friend WithEvents ListView_リスト4_アセンブラ表示 As System.Windows.Forms.ListView
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage_リスト2 As System.Windows.Forms.TabPage
+    Friend WithEvents Label_リストからリスト2 As System.Windows.Forms.Label
+    Friend WithEvents ListView_リスト2_アセンブラ表示 As System.Windows.Forms.ListView
+    Friend WithEvents RadioButton_リスト2_マーキング1 As System.Windows.Forms.RadioButton
+    Friend WithEvents TextBox_リスト2_マーキング1 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_リスト2_アドレスジャンプ As System.Windows.Forms.TextBox
+    Friend WithEvents Button_リスト2_マーキング戻る2 As System.Windows.Forms.Button
+    Friend WithEvents Label_リスト2_アドレスジャンプ As System.Windows.Forms.Label
+    Friend WithEvents Button_リスト2_マーキング戻る1 As System.Windows.Forms.Button
+    Friend WithEvents RadioButton_リスト2_マーキング2 As System.Windows.Forms.RadioButton
+    Friend WithEvents TextBox_リスト2_マーキング2 As System.Windows.Forms.TextBox
+    Friend WithEvents TabPage_リスト3 As System.Windows.Forms.TabPage
+    Friend WithEvents TextBox_リスト3_マーキング2 As System.Windows.Forms.TextBox
+    Friend WithEvents TabPage_リスト4 As System.Windows.Forms.TabPage
+    Friend WithEvents Label_リストからリスト4 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox_ROM検索 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox_アセンブラ As System.Windows.Forms.GroupBox
+    Friend WithEvents ProgressBar1 As System.Windows.Forms.ProgressBar
+    Friend WithEvents SaveFileDialog1 As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents Label2_バンクアドレス As System.Windows.Forms.Label
+    Friend WithEvents TextBox_バンクアドレス_終 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_バンクアドレス_開 As System.Windows.Forms.TextBox
+    Friend WithEvents RadioButton_バンクアドレス As System.Windows.Forms.RadioButton
+    Friend WithEvents Label1_バンクアドレス As System.Windows.Forms.Label
+    Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents ToolStripMenuItem_JSR As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem_JMP As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem1_分岐 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem_M1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem_M2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem_M1M2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem_JSR_1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem_JSR_2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem_JSR_3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem_分岐_1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem_分岐_2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem_分岐_3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem_JMP_1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem_JMP_2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem_JMP_3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ニーモニック詳細ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CmbBox_BANK As System.Windows.Forms.ComboBox
+    Friend WithEvents CmbBox_リスト4_ROM範囲 As System.Windows.Forms.ComboBox
+    Friend WithEvents CmbBox_リスト3_ROM範囲 As System.Windows.Forms.ComboBox
+    Friend WithEvents CmbBox_リスト2_ROM範囲 As System.Windows.Forms.ComboBox
+    Friend WithEvents CmbBox_リスト1_ROM範囲 As System.Windows.Forms.ComboBox
+    Friend WithEvents Lbl_リスト4_アドレス As System.Windows.Forms.Label
+    Friend WithEvents Lbl_リスト3_アドレス As System.Windows.Forms.Label
+    Friend WithEvents Lbl_リスト2_アドレス As System.Windows.Forms.Label
+    Friend WithEvents Lbl_リスト1_アドレス As System.Windows.Forms.Label
+    Friend WithEvents CkBox_リスト4 As System.Windows.Forms.CheckBox
+    Friend WithEvents CkBox_リスト3 As System.Windows.Forms.CheckBox
+    Friend WithEvents CkBox_リスト2 As System.Windows.Forms.CheckBox
+    Friend WithEvents CkBox_リスト1 As System.Windows.Forms.CheckBox
+
+End Class

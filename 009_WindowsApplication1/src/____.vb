@@ -1,0 +1,32 @@
+Public Class ファイル
+
+    Private Sub ファイル_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' False means read once into memory; True means re-read the file on each disassembly.
+        If My.Settings.ファイル読込設定 = False Then
+            RB_mem_R.Checked = True
+        Else
+            RB_file_R.Checked = True
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Saving here keeps the choice when the window is closed from the title bar.
+    ''' </summary>
+    Private Sub Form1_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
+        If RB_mem_R.Checked = True Then
+            My.Settings.ファイル読込設定 = False
+        Else
+            My.Settings.ファイル読込設定 = True
+        End If
+    End Sub
+
+    Private Sub Button_close_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_close.Click
+        If RB_mem_R.Checked = True Then
+            My.Settings.ファイル読込設定 = False
+        Else
+            My.Settings.ファイル読込設定 = True
+        End If
+
+        Me.Close()
+    End Sub
+End Class

@@ -1,0 +1,318 @@
+Partial Public Class Form1
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' Fills every row of opcode, indexed by the opcode byte, before any listing reads it. opcode
+    ''' must accept first indices 0 to 255 and second indices 0 to 3, or the first assignment that
+    ''' falls outside throws IndexOutOfRangeException. Each row is written whole, so calling this
+    ''' again just rewrites the same 1024 cells with the same values.
+    ''' </summary>
+    Public Sub code6280()
+        ' Column 0 is the mnemonic, column 1 the byte count including the opcode byte, column 2
+        ' the addressing mode code and column 3 the operand flag. All four are strings, so a
+        ' reader must convert columns 1 to 3 before doing arithmetic or comparing them. Compared
+        ' as text, "20" sorts before "3".
+        opcode(&H0, 0) = "BRK" : opcode(&H0, 1) = "1" : opcode(&H0, 2) = "0" : opcode(&H0, 3) = "0"
+        opcode(&H1, 0) = "ORA" : opcode(&H1, 1) = "2" : opcode(&H1, 2) = "12" : opcode(&H1, 3) = "0"
+        opcode(&H2, 0) = "SXY" : opcode(&H2, 1) = "1" : opcode(&H2, 2) = "0" : opcode(&H2, 3) = "0"
+        ' Column 3 is nonzero here. ST0, ST1 and ST2 carry 3, 4 and 5, TMA and TAM carry 2, TST at
+        ' &H93 and &HB3 carries 6, and many 3-byte rows carry 1. These values differ from row to
+        ' row by design, so a pattern must not be copied across rows that share a mode.
+        opcode(&H3, 0) = "ST0" : opcode(&H3, 1) = "2" : opcode(&H3, 2) = "2" : opcode(&H3, 3) = "3"
+        opcode(&H4, 0) = "TSB" : opcode(&H4, 1) = "2" : opcode(&H4, 2) = "7" : opcode(&H4, 3) = "0"
+        opcode(&H5, 0) = "ORA" : opcode(&H5, 1) = "2" : opcode(&H5, 2) = "7" : opcode(&H5, 3) = "0"
+        opcode(&H6, 0) = "ASL" : opcode(&H6, 1) = "2" : opcode(&H6, 2) = "7" : opcode(&H6, 3) = "0"
+        opcode(&H7, 0) = "RMB0" : opcode(&H7, 1) = "2" : opcode(&H7, 2) = "7" : opcode(&H7, 3) = "0"
+        opcode(&H8, 0) = "PHP" : opcode(&H8, 1) = "1" : opcode(&H8, 2) = "0" : opcode(&H8, 3) = "0"
+        opcode(&H9, 0) = "ORA" : opcode(&H9, 1) = "2" : opcode(&H9, 2) = "2" : opcode(&H9, 3) = "0"
+        ' Mode 1 with length 1 appears only on ASL, ROL, LSR, ROR, INC and DEC. These are the
+        ' single-byte forms of mnemonics that also have 2- and 3-byte rows, so the mnemonic alone
+        ' does not fix the length.
+        opcode(&HA, 0) = "ASL" : opcode(&HA, 1) = "1" : opcode(&HA, 2) = "1" : opcode(&HA, 3) = "0"
+        ' Opcodes with no instruction are filled as "DB", one byte long with mode 0 and flag 0, so
+        ' each such byte takes up only itself. Any value read from memory therefore finds a row,
+        ' and decoding resumes at the very next byte.
+        opcode(&HB, 0) = "DB" : opcode(&HB, 1) = "1" : opcode(&HB, 2) = "0" : opcode(&HB, 3) = "0"
+        ' Flag 1 appears only on 3-byte rows with mode 14, 15 or 16. Rows that share those modes
+        ' but carry flag 0 (JSR and JMP at &H20 and &H4C) differ on purpose, not by accident.
+        opcode(&HC, 0) = "TSB" : opcode(&HC, 1) = "3" : opcode(&HC, 2) = "14" : opcode(&HC, 3) = "1"
+        opcode(&HD, 0) = "ORA" : opcode(&HD, 1) = "3" : opcode(&HD, 2) = "14" : opcode(&HD, 3) = "1"
+        opcode(&HE, 0) = "ASL" : opcode(&HE, 1) = "3" : opcode(&HE, 2) = "14" : opcode(&HE, 3) = "1"
+        ' Every BBR and BBS row has length 3 and mode 10. That is 1 opcode byte, 1 zero-page byte
+        ' and 1 relative offset byte, so the offset is the third byte and not the second as in the
+        ' plain branches.
+        opcode(&HF, 0) = "BBR0" : opcode(&HF, 1) = "3" : opcode(&HF, 2) = "10" : opcode(&HF, 3) = "0"
+        ' Mode 20 appears only on 2-byte branch rows (BPL, BMI, BVC, BVS, BCC, BCS, BNE, BEQ, BRA,
+        ' BSR). Their single operand byte is a signed offset from the address after the
+        ' instruction. For example, &HFE at &H8000 gives &H8002 - 2 = &H8000.
+        opcode(&H10, 0) = "BPL" : opcode(&H10, 1) = "2" : opcode(&H10, 2) = "20" : opcode(&H10, 3) = "0"
+        opcode(&H11, 0) = "ORA" : opcode(&H11, 1) = "2" : opcode(&H11, 2) = "13" : opcode(&H11, 3) = "0"
+        ' Mode 11 appears only on the 2-byte rows in column 2 of each upper block (&H12, &H32, ...
+        ' &HF2). It stays distinct from mode 12 at &H01, &H21, ... and from mode 13 at &H11, &H31,
+        ' ..., even though all three are 2 bytes long.
+        opcode(&H12, 0) = "ORA" : opcode(&H12, 1) = "2" : opcode(&H12, 2) = "11" : opcode(&H12, 3) = "0"
+        opcode(&H13, 0) = "ST1" : opcode(&H13, 1) = "2" : opcode(&H13, 2) = "2" : opcode(&H13, 3) = "4"
+        opcode(&H14, 0) = "TRB" : opcode(&H14, 1) = "2" : opcode(&H14, 2) = "7" : opcode(&H14, 3) = "0"
+        opcode(&H15, 0) = "ORA" : opcode(&H15, 1) = "2" : opcode(&H15, 2) = "8" : opcode(&H15, 3) = "0"
+        opcode(&H16, 0) = "ASL" : opcode(&H16, 1) = "2" : opcode(&H16, 2) = "8" : opcode(&H16, 3) = "0"
+        opcode(&H17, 0) = "RMB1" : opcode(&H17, 1) = "2" : opcode(&H17, 2) = "7" : opcode(&H17, 3) = "0"
+        opcode(&H18, 0) = "CLC" : opcode(&H18, 1) = "1" : opcode(&H18, 2) = "0" : opcode(&H18, 3) = "0"
+        opcode(&H19, 0) = "ORA" : opcode(&H19, 1) = "3" : opcode(&H19, 2) = "16" : opcode(&H19, 3) = "1"
+        opcode(&H1A, 0) = "INC" : opcode(&H1A, 1) = "1" : opcode(&H1A, 2) = "1" : opcode(&H1A, 3) = "0"
+        opcode(&H1B, 0) = "DB" : opcode(&H1B, 1) = "1" : opcode(&H1B, 2) = "0" : opcode(&H1B, 3) = "0"
+        opcode(&H1C, 0) = "TRB" : opcode(&H1C, 1) = "3" : opcode(&H1C, 2) = "14" : opcode(&H1C, 3) = "1"
+        opcode(&H1D, 0) = "ORA" : opcode(&H1D, 1) = "3" : opcode(&H1D, 2) = "15" : opcode(&H1D, 3) = "1"
+        opcode(&H1E, 0) = "ASL" : opcode(&H1E, 1) = "3" : opcode(&H1E, 2) = "15" : opcode(&H1E, 3) = "1"
+        opcode(&H1F, 0) = "BBR1" : opcode(&H1F, 1) = "3" : opcode(&H1F, 2) = "10" : opcode(&H1F, 3) = "0"
+        ' JSR and JMP at &H4C use mode 14 like the data-access rows but keep flag 0. Any change to
+        ' how flag 1 rows are listed leaves these two untouched.
+        opcode(&H20, 0) = "JSR" : opcode(&H20, 1) = "3" : opcode(&H20, 2) = "14" : opcode(&H20, 3) = "0"
+        opcode(&H21, 0) = "AND" : opcode(&H21, 1) = "2" : opcode(&H21, 2) = "12" : opcode(&H21, 3) = "0"
+        opcode(&H22, 0) = "SAX" : opcode(&H22, 1) = "1" : opcode(&H22, 2) = "0" : opcode(&H22, 3) = "0"
+        opcode(&H23, 0) = "ST2" : opcode(&H23, 1) = "2" : opcode(&H23, 2) = "2" : opcode(&H23, 3) = "5"
+        opcode(&H24, 0) = "BIT" : opcode(&H24, 1) = "2" : opcode(&H24, 2) = "7" : opcode(&H24, 3) = "0"
+        opcode(&H25, 0) = "AND" : opcode(&H25, 1) = "2" : opcode(&H25, 2) = "7" : opcode(&H25, 3) = "0"
+        opcode(&H26, 0) = "ROL" : opcode(&H26, 1) = "2" : opcode(&H26, 2) = "7" : opcode(&H26, 3) = "0"
+        opcode(&H27, 0) = "RMB2" : opcode(&H27, 1) = "2" : opcode(&H27, 2) = "7" : opcode(&H27, 3) = "0"
+        opcode(&H28, 0) = "PLP" : opcode(&H28, 1) = "1" : opcode(&H28, 2) = "0" : opcode(&H28, 3) = "0"
+        opcode(&H29, 0) = "AND" : opcode(&H29, 1) = "2" : opcode(&H29, 2) = "2" : opcode(&H29, 3) = "0"
+        opcode(&H2A, 0) = "ROL" : opcode(&H2A, 1) = "1" : opcode(&H2A, 2) = "1" : opcode(&H2A, 3) = "0"
+        opcode(&H2B, 0) = "DB" : opcode(&H2B, 1) = "1" : opcode(&H2B, 2) = "0" : opcode(&H2B, 3) = "0"
+        opcode(&H2C, 0) = "BIT" : opcode(&H2C, 1) = "3" : opcode(&H2C, 2) = "14" : opcode(&H2C, 3) = "1"
+        opcode(&H2D, 0) = "AND" : opcode(&H2D, 1) = "3" : opcode(&H2D, 2) = "14" : opcode(&H2D, 3) = "1"
+        opcode(&H2E, 0) = "ROL" : opcode(&H2E, 1) = "3" : opcode(&H2E, 2) = "14" : opcode(&H2E, 3) = "1"
+        opcode(&H2F, 0) = "BBR2" : opcode(&H2F, 1) = "3" : opcode(&H2F, 2) = "10" : opcode(&H2F, 3) = "0"
+        opcode(&H30, 0) = "BMI" : opcode(&H30, 1) = "2" : opcode(&H30, 2) = "20" : opcode(&H30, 3) = "0"
+        opcode(&H31, 0) = "AND" : opcode(&H31, 1) = "2" : opcode(&H31, 2) = "13" : opcode(&H31, 3) = "0"
+        opcode(&H32, 0) = "AND" : opcode(&H32, 1) = "2" : opcode(&H32, 2) = "11" : opcode(&H32, 3) = "0"
+        opcode(&H33, 0) = "DB" : opcode(&H33, 1) = "1" : opcode(&H33, 2) = "0" : opcode(&H33, 3) = "0"
+        opcode(&H34, 0) = "BIT" : opcode(&H34, 1) = "2" : opcode(&H34, 2) = "8" : opcode(&H34, 3) = "0"
+        opcode(&H35, 0) = "AND" : opcode(&H35, 1) = "2" : opcode(&H35, 2) = "8" : opcode(&H35, 3) = "0"
+        opcode(&H36, 0) = "ROL" : opcode(&H36, 1) = "2" : opcode(&H36, 2) = "8" : opcode(&H36, 3) = "0"
+        opcode(&H37, 0) = "RMB3" : opcode(&H37, 1) = "2" : opcode(&H37, 2) = "7" : opcode(&H37, 3) = "0"
+        opcode(&H38, 0) = "SEC" : opcode(&H38, 1) = "1" : opcode(&H38, 2) = "0" : opcode(&H38, 3) = "0"
+        opcode(&H39, 0) = "AND" : opcode(&H39, 1) = "3" : opcode(&H39, 2) = "16" : opcode(&H39, 3) = "1"
+        opcode(&H3A, 0) = "DEC" : opcode(&H3A, 1) = "1" : opcode(&H3A, 2) = "1" : opcode(&H3A, 3) = "0"
+        opcode(&H3B, 0) = "DB" : opcode(&H3B, 1) = "1" : opcode(&H3B, 2) = "0" : opcode(&H3B, 3) = "0"
+        opcode(&H3C, 0) = "BIT" : opcode(&H3C, 1) = "3" : opcode(&H3C, 2) = "15" : opcode(&H3C, 3) = "1"
+        opcode(&H3D, 0) = "AND" : opcode(&H3D, 1) = "3" : opcode(&H3D, 2) = "15" : opcode(&H3D, 3) = "1"
+        opcode(&H3E, 0) = "ROL" : opcode(&H3E, 1) = "3" : opcode(&H3E, 2) = "15" : opcode(&H3E, 3) = "1"
+        opcode(&H3F, 0) = "BBR3" : opcode(&H3F, 1) = "3" : opcode(&H3F, 2) = "10" : opcode(&H3F, 3) = "0"
+        opcode(&H40, 0) = "RTI" : opcode(&H40, 1) = "1" : opcode(&H40, 2) = "0" : opcode(&H40, 3) = "0"
+        opcode(&H41, 0) = "EOR" : opcode(&H41, 1) = "2" : opcode(&H41, 2) = "12" : opcode(&H41, 3) = "0"
+        opcode(&H42, 0) = "SAY" : opcode(&H42, 1) = "1" : opcode(&H42, 2) = "0" : opcode(&H42, 3) = "0"
+        ' TMA here and TAM at &H53 are the only rows with flag 2. Both are 2 bytes with mode 2,
+        ' the same layout as the immediate rows that carry flag 0.
+        opcode(&H43, 0) = "TMA" : opcode(&H43, 1) = "2" : opcode(&H43, 2) = "2" : opcode(&H43, 3) = "2"
+        opcode(&H44, 0) = "BSR" : opcode(&H44, 1) = "2" : opcode(&H44, 2) = "20" : opcode(&H44, 3) = "0"
+        opcode(&H45, 0) = "EOR" : opcode(&H45, 1) = "2" : opcode(&H45, 2) = "7" : opcode(&H45, 3) = "0"
+        opcode(&H46, 0) = "LSR" : opcode(&H46, 1) = "2" : opcode(&H46, 2) = "7" : opcode(&H46, 3) = "0"
+        opcode(&H47, 0) = "RMB4" : opcode(&H47, 1) = "2" : opcode(&H47, 2) = "7" : opcode(&H47, 3) = "0"
+        opcode(&H48, 0) = "PHA" : opcode(&H48, 1) = "1" : opcode(&H48, 2) = "0" : opcode(&H48, 3) = "0"
+        opcode(&H49, 0) = "EOR" : opcode(&H49, 1) = "2" : opcode(&H49, 2) = "2" : opcode(&H49, 3) = "0"
+        opcode(&H4A, 0) = "LSR" : opcode(&H4A, 1) = "1" : opcode(&H4A, 2) = "1" : opcode(&H4A, 3) = "0"
+        opcode(&H4B, 0) = "DB" : opcode(&H4B, 1) = "1" : opcode(&H4B, 2) = "0" : opcode(&H4B, 3) = "0"
+        opcode(&H4C, 0) = "JMP" : opcode(&H4C, 1) = "3" : opcode(&H4C, 2) = "14" : opcode(&H4C, 3) = "0"
+        opcode(&H4D, 0) = "EOR" : opcode(&H4D, 1) = "3" : opcode(&H4D, 2) = "14" : opcode(&H4D, 3) = "1"
+        opcode(&H4E, 0) = "LSR" : opcode(&H4E, 1) = "3" : opcode(&H4E, 2) = "14" : opcode(&H4E, 3) = "1"
+        opcode(&H4F, 0) = "BBR4" : opcode(&H4F, 1) = "3" : opcode(&H4F, 2) = "10" : opcode(&H4F, 3) = "0"
+        opcode(&H50, 0) = "BVC" : opcode(&H50, 1) = "2" : opcode(&H50, 2) = "20" : opcode(&H50, 3) = "0"
+        opcode(&H51, 0) = "EOR" : opcode(&H51, 1) = "2" : opcode(&H51, 2) = "13" : opcode(&H51, 3) = "0"
+        opcode(&H52, 0) = "EOR" : opcode(&H52, 1) = "2" : opcode(&H52, 2) = "11" : opcode(&H52, 3) = "0"
+        opcode(&H53, 0) = "TAM" : opcode(&H53, 1) = "2" : opcode(&H53, 2) = "2" : opcode(&H53, 3) = "2"
+        opcode(&H54, 0) = "CSL" : opcode(&H54, 1) = "1" : opcode(&H54, 2) = "0" : opcode(&H54, 3) = "0"
+        opcode(&H55, 0) = "EOR" : opcode(&H55, 1) = "2" : opcode(&H55, 2) = "8" : opcode(&H55, 3) = "0"
+        opcode(&H56, 0) = "LSR" : opcode(&H56, 1) = "2" : opcode(&H56, 2) = "8" : opcode(&H56, 3) = "0"
+        opcode(&H57, 0) = "RMB5" : opcode(&H57, 1) = "2" : opcode(&H57, 2) = "7" : opcode(&H57, 3) = "0"
+        opcode(&H58, 0) = "CLI" : opcode(&H58, 1) = "1" : opcode(&H58, 2) = "0" : opcode(&H58, 3) = "0"
+        opcode(&H59, 0) = "EOR" : opcode(&H59, 1) = "3" : opcode(&H59, 2) = "16" : opcode(&H59, 3) = "1"
+        opcode(&H5A, 0) = "PHY" : opcode(&H5A, 1) = "1" : opcode(&H5A, 2) = "0" : opcode(&H5A, 3) = "0"
+        opcode(&H5B, 0) = "DB" : opcode(&H5B, 1) = "1" : opcode(&H5B, 2) = "0" : opcode(&H5B, 3) = "0"
+        ' &H5C and &HDC follow the same "DB" pattern as the other undefined rows. Giving either
+        ' one a longer length would make it swallow the bytes that follow it.
+        opcode(&H5C, 0) = "DB" : opcode(&H5C, 1) = "1" : opcode(&H5C, 2) = "0" : opcode(&H5C, 3) = "0"
+        opcode(&H5D, 0) = "EOR" : opcode(&H5D, 1) = "3" : opcode(&H5D, 2) = "15" : opcode(&H5D, 3) = "1"
+        opcode(&H5E, 0) = "LSR" : opcode(&H5E, 1) = "3" : opcode(&H5E, 2) = "15" : opcode(&H5E, 3) = "1"
+        opcode(&H5F, 0) = "BBR5" : opcode(&H5F, 1) = "3" : opcode(&H5F, 2) = "10" : opcode(&H5F, 3) = "0"
+        opcode(&H60, 0) = "RTS" : opcode(&H60, 1) = "1" : opcode(&H60, 2) = "0" : opcode(&H60, 3) = "0"
+        opcode(&H61, 0) = "ADC" : opcode(&H61, 1) = "2" : opcode(&H61, 2) = "12" : opcode(&H61, 3) = "0"
+        opcode(&H62, 0) = "CLA" : opcode(&H62, 1) = "1" : opcode(&H62, 2) = "0" : opcode(&H62, 3) = "0"
+        opcode(&H63, 0) = "DB" : opcode(&H63, 1) = "1" : opcode(&H63, 2) = "0" : opcode(&H63, 3) = "0"
+        opcode(&H64, 0) = "STZ" : opcode(&H64, 1) = "2" : opcode(&H64, 2) = "7" : opcode(&H64, 3) = "0"
+        opcode(&H65, 0) = "ADC" : opcode(&H65, 1) = "2" : opcode(&H65, 2) = "7" : opcode(&H65, 3) = "0"
+        opcode(&H66, 0) = "ROR" : opcode(&H66, 1) = "2" : opcode(&H66, 2) = "7" : opcode(&H66, 3) = "0"
+        opcode(&H67, 0) = "RMB6" : opcode(&H67, 1) = "2" : opcode(&H67, 2) = "7" : opcode(&H67, 3) = "0"
+        opcode(&H68, 0) = "PLA" : opcode(&H68, 1) = "1" : opcode(&H68, 2) = "0" : opcode(&H68, 3) = "0"
+        opcode(&H69, 0) = "ADC" : opcode(&H69, 1) = "2" : opcode(&H69, 2) = "2" : opcode(&H69, 3) = "0"
+        opcode(&H6A, 0) = "ROR" : opcode(&H6A, 1) = "1" : opcode(&H6A, 2) = "1" : opcode(&H6A, 3) = "0"
+        opcode(&H6B, 0) = "DB" : opcode(&H6B, 1) = "1" : opcode(&H6B, 2) = "0" : opcode(&H6B, 3) = "0"
+        ' Mode 17 here and mode 18 at &H7C occur on no other row. Both are 3-byte JMP entries, so
+        ' they share their length with JMP at &H4C but not its mode.
+        opcode(&H6C, 0) = "JMP" : opcode(&H6C, 1) = "3" : opcode(&H6C, 2) = "17" : opcode(&H6C, 3) = "0"
+        opcode(&H6D, 0) = "ADC" : opcode(&H6D, 1) = "3" : opcode(&H6D, 2) = "14" : opcode(&H6D, 3) = "1"
+        opcode(&H6E, 0) = "ROR" : opcode(&H6E, 1) = "3" : opcode(&H6E, 2) = "14" : opcode(&H6E, 3) = "1"
+        opcode(&H6F, 0) = "BBR6" : opcode(&H6F, 1) = "3" : opcode(&H6F, 2) = "10" : opcode(&H6F, 3) = "0"
+        opcode(&H70, 0) = "BVS" : opcode(&H70, 1) = "2" : opcode(&H70, 2) = "20" : opcode(&H70, 3) = "0"
+        opcode(&H71, 0) = "ADC" : opcode(&H71, 1) = "2" : opcode(&H71, 2) = "13" : opcode(&H71, 3) = "0"
+        opcode(&H72, 0) = "ADC" : opcode(&H72, 1) = "2" : opcode(&H72, 2) = "11" : opcode(&H72, 3) = "0"
+        ' The five block transfer rows (TII, TDD, TIN, TIA, TAI) are the only rows with length 7
+        ' and mode 19. That is 1 opcode byte plus three 16-bit words, 1 + 2 + 2 + 2 = 7. A shorter
+        ' count would start the next instruction inside these operand words.
+        opcode(&H73, 0) = "TII" : opcode(&H73, 1) = "7" : opcode(&H73, 2) = "19" : opcode(&H73, 3) = "0"
+        opcode(&H74, 0) = "STZ" : opcode(&H74, 1) = "2" : opcode(&H74, 2) = "8" : opcode(&H74, 3) = "0"
+        opcode(&H75, 0) = "ADC" : opcode(&H75, 1) = "2" : opcode(&H75, 2) = "8" : opcode(&H75, 3) = "0"
+        opcode(&H76, 0) = "ROR" : opcode(&H76, 1) = "2" : opcode(&H76, 2) = "8" : opcode(&H76, 3) = "0"
+        opcode(&H77, 0) = "RMB7" : opcode(&H77, 1) = "2" : opcode(&H77, 2) = "7" : opcode(&H77, 3) = "0"
+        opcode(&H78, 0) = "SEI" : opcode(&H78, 1) = "1" : opcode(&H78, 2) = "0" : opcode(&H78, 3) = "0"
+        opcode(&H79, 0) = "ADC" : opcode(&H79, 1) = "3" : opcode(&H79, 2) = "16" : opcode(&H79, 3) = "1"
+        opcode(&H7A, 0) = "PLY" : opcode(&H7A, 1) = "1" : opcode(&H7A, 2) = "0" : opcode(&H7A, 3) = "0"
+        opcode(&H7B, 0) = "DB" : opcode(&H7B, 1) = "1" : opcode(&H7B, 2) = "0" : opcode(&H7B, 3) = "0"
+        opcode(&H7C, 0) = "JMP" : opcode(&H7C, 1) = "3" : opcode(&H7C, 2) = "18" : opcode(&H7C, 3) = "0"
+        opcode(&H7D, 0) = "ADC" : opcode(&H7D, 1) = "3" : opcode(&H7D, 2) = "15" : opcode(&H7D, 3) = "1"
+        opcode(&H7E, 0) = "ROR" : opcode(&H7E, 1) = "3" : opcode(&H7E, 2) = "15" : opcode(&H7E, 3) = "1"
+        opcode(&H7F, 0) = "BBR7" : opcode(&H7F, 1) = "3" : opcode(&H7F, 2) = "10" : opcode(&H7F, 3) = "0"
+        opcode(&H80, 0) = "BRA" : opcode(&H80, 1) = "2" : opcode(&H80, 2) = "20" : opcode(&H80, 3) = "0"
+        opcode(&H81, 0) = "STA" : opcode(&H81, 1) = "2" : opcode(&H81, 2) = "12" : opcode(&H81, 3) = "0"
+        opcode(&H82, 0) = "CLX" : opcode(&H82, 1) = "1" : opcode(&H82, 2) = "0" : opcode(&H82, 3) = "0"
+        ' TST has four rows with two lengths. &H83 and &HA3 are 3 bytes (opcode, immediate byte,
+        ' zero-page byte), while &H93 and &HB3 are 4 bytes (opcode, immediate byte, 16-bit
+        ' address, 1 + 1 + 2 = 4). Each of the four rows has its own mode code, so the rows cannot
+        ' be merged.
+        opcode(&H83, 0) = "TST" : opcode(&H83, 1) = "3" : opcode(&H83, 2) = "3" : opcode(&H83, 3) = "0"
+        opcode(&H84, 0) = "STY" : opcode(&H84, 1) = "2" : opcode(&H84, 2) = "7" : opcode(&H84, 3) = "0"
+        opcode(&H85, 0) = "STA" : opcode(&H85, 1) = "2" : opcode(&H85, 2) = "7" : opcode(&H85, 3) = "0"
+        opcode(&H86, 0) = "STX" : opcode(&H86, 1) = "2" : opcode(&H86, 2) = "7" : opcode(&H86, 3) = "0"
+        opcode(&H87, 0) = "SMB0" : opcode(&H87, 1) = "2" : opcode(&H87, 2) = "7" : opcode(&H87, 3) = "0"
+        opcode(&H88, 0) = "DEY" : opcode(&H88, 1) = "1" : opcode(&H88, 2) = "0" : opcode(&H88, 3) = "0"
+        opcode(&H89, 0) = "BIT" : opcode(&H89, 1) = "2" : opcode(&H89, 2) = "2" : opcode(&H89, 3) = "0"
+        opcode(&H8A, 0) = "TXA" : opcode(&H8A, 1) = "1" : opcode(&H8A, 2) = "0" : opcode(&H8A, 3) = "0"
+        opcode(&H8B, 0) = "DB" : opcode(&H8B, 1) = "1" : opcode(&H8B, 2) = "0" : opcode(&H8B, 3) = "0"
+        opcode(&H8C, 0) = "STY" : opcode(&H8C, 1) = "3" : opcode(&H8C, 2) = "14" : opcode(&H8C, 3) = "1"
+        opcode(&H8D, 0) = "STA" : opcode(&H8D, 1) = "3" : opcode(&H8D, 2) = "14" : opcode(&H8D, 3) = "1"
+        opcode(&H8E, 0) = "STX" : opcode(&H8E, 1) = "3" : opcode(&H8E, 2) = "14" : opcode(&H8E, 3) = "1"
+        opcode(&H8F, 0) = "BBS0" : opcode(&H8F, 1) = "3" : opcode(&H8F, 2) = "10" : opcode(&H8F, 3) = "0"
+        opcode(&H90, 0) = "BCC" : opcode(&H90, 1) = "2" : opcode(&H90, 2) = "20" : opcode(&H90, 3) = "0"
+        opcode(&H91, 0) = "STA" : opcode(&H91, 1) = "2" : opcode(&H91, 2) = "13" : opcode(&H91, 3) = "0"
+        opcode(&H92, 0) = "STA" : opcode(&H92, 1) = "2" : opcode(&H92, 2) = "11" : opcode(&H92, 3) = "0"
+        ' This row and &HB3 are the only ones with flag 6. The flag follows the 4-byte TST forms,
+        ' not the mnemonic, since the 3-byte TST rows keep 0.
+        opcode(&H93, 0) = "TST" : opcode(&H93, 1) = "4" : opcode(&H93, 2) = "4" : opcode(&H93, 3) = "6"
+        opcode(&H94, 0) = "STY" : opcode(&H94, 1) = "2" : opcode(&H94, 2) = "8" : opcode(&H94, 3) = "0"
+        opcode(&H95, 0) = "STA" : opcode(&H95, 1) = "2" : opcode(&H95, 2) = "8" : opcode(&H95, 3) = "0"
+        ' STX here and LDX at &HB6 carry mode 9 where the neighbouring STY, STA, LDY and LDA rows
+        ' carry 8. Copying the column from a neighbour would change how these two are listed.
+        opcode(&H96, 0) = "STX" : opcode(&H96, 1) = "2" : opcode(&H96, 2) = "9" : opcode(&H96, 3) = "0"
+        opcode(&H97, 0) = "SMB1" : opcode(&H97, 1) = "2" : opcode(&H97, 2) = "7" : opcode(&H97, 3) = "0"
+        opcode(&H98, 0) = "TYA" : opcode(&H98, 1) = "1" : opcode(&H98, 2) = "0" : opcode(&H98, 3) = "0"
+        opcode(&H99, 0) = "STA" : opcode(&H99, 1) = "3" : opcode(&H99, 2) = "16" : opcode(&H99, 3) = "1"
+        opcode(&H9A, 0) = "TXS" : opcode(&H9A, 1) = "1" : opcode(&H9A, 2) = "0" : opcode(&H9A, 3) = "0"
+        opcode(&H9B, 0) = "DB" : opcode(&H9B, 1) = "1" : opcode(&H9B, 2) = "0" : opcode(&H9B, 3) = "0"
+        opcode(&H9C, 0) = "STZ" : opcode(&H9C, 1) = "3" : opcode(&H9C, 2) = "14" : opcode(&H9C, 3) = "1"
+        opcode(&H9D, 0) = "STA" : opcode(&H9D, 1) = "3" : opcode(&H9D, 2) = "15" : opcode(&H9D, 3) = "1"
+        opcode(&H9E, 0) = "STZ" : opcode(&H9E, 1) = "3" : opcode(&H9E, 2) = "15" : opcode(&H9E, 3) = "1"
+        opcode(&H9F, 0) = "BBS1" : opcode(&H9F, 1) = "3" : opcode(&H9F, 2) = "10" : opcode(&H9F, 3) = "0"
+        opcode(&HA0, 0) = "LDY" : opcode(&HA0, 1) = "2" : opcode(&HA0, 2) = "2" : opcode(&HA0, 3) = "0"
+        opcode(&HA1, 0) = "LDA" : opcode(&HA1, 1) = "2" : opcode(&HA1, 2) = "12" : opcode(&HA1, 3) = "0"
+        opcode(&HA2, 0) = "LDX" : opcode(&HA2, 1) = "2" : opcode(&HA2, 2) = "2" : opcode(&HA2, 3) = "0"
+        opcode(&HA3, 0) = "TST" : opcode(&HA3, 1) = "3" : opcode(&HA3, 2) = "5" : opcode(&HA3, 3) = "0"
+        opcode(&HA4, 0) = "LDY" : opcode(&HA4, 1) = "2" : opcode(&HA4, 2) = "7" : opcode(&HA4, 3) = "0"
+        opcode(&HA5, 0) = "LDA" : opcode(&HA5, 1) = "2" : opcode(&HA5, 2) = "7" : opcode(&HA5, 3) = "0"
+        opcode(&HA6, 0) = "LDX" : opcode(&HA6, 1) = "2" : opcode(&HA6, 2) = "7" : opcode(&HA6, 3) = "0"
+        opcode(&HA7, 0) = "SMB2" : opcode(&HA7, 1) = "2" : opcode(&HA7, 2) = "7" : opcode(&HA7, 3) = "0"
+        opcode(&HA8, 0) = "TAY" : opcode(&HA8, 1) = "1" : opcode(&HA8, 2) = "0" : opcode(&HA8, 3) = "0"
+        opcode(&HA9, 0) = "LDA" : opcode(&HA9, 1) = "2" : opcode(&HA9, 2) = "2" : opcode(&HA9, 3) = "0"
+        opcode(&HAA, 0) = "TAX" : opcode(&HAA, 1) = "1" : opcode(&HAA, 2) = "0" : opcode(&HAA, 3) = "0"
+        opcode(&HAB, 0) = "DB" : opcode(&HAB, 1) = "1" : opcode(&HAB, 2) = "0" : opcode(&HAB, 3) = "0"
+        opcode(&HAC, 0) = "LDY" : opcode(&HAC, 1) = "3" : opcode(&HAC, 2) = "14" : opcode(&HAC, 3) = "1"
+        opcode(&HAD, 0) = "LDA" : opcode(&HAD, 1) = "3" : opcode(&HAD, 2) = "14" : opcode(&HAD, 3) = "1"
+        opcode(&HAE, 0) = "LDX" : opcode(&HAE, 1) = "3" : opcode(&HAE, 2) = "14" : opcode(&HAE, 3) = "1"
+        opcode(&HAF, 0) = "BBS2" : opcode(&HAF, 1) = "3" : opcode(&HAF, 2) = "10" : opcode(&HAF, 3) = "0"
+        opcode(&HB0, 0) = "BCS" : opcode(&HB0, 1) = "2" : opcode(&HB0, 2) = "20" : opcode(&HB0, 3) = "0"
+        opcode(&HB1, 0) = "LDA" : opcode(&HB1, 1) = "2" : opcode(&HB1, 2) = "13" : opcode(&HB1, 3) = "0"
+        opcode(&HB2, 0) = "LDA" : opcode(&HB2, 1) = "2" : opcode(&HB2, 2) = "11" : opcode(&HB2, 3) = "0"
+        opcode(&HB3, 0) = "TST" : opcode(&HB3, 1) = "4" : opcode(&HB3, 2) = "6" : opcode(&HB3, 3) = "6"
+        opcode(&HB4, 0) = "LDY" : opcode(&HB4, 1) = "2" : opcode(&HB4, 2) = "8" : opcode(&HB4, 3) = "0"
+        opcode(&HB5, 0) = "LDA" : opcode(&HB5, 1) = "2" : opcode(&HB5, 2) = "8" : opcode(&HB5, 3) = "0"
+        opcode(&HB6, 0) = "LDX" : opcode(&HB6, 1) = "2" : opcode(&HB6, 2) = "9" : opcode(&HB6, 3) = "0"
+        opcode(&HB7, 0) = "SMB3" : opcode(&HB7, 1) = "2" : opcode(&HB7, 2) = "7" : opcode(&HB7, 3) = "0"
+        opcode(&HB8, 0) = "CLV" : opcode(&HB8, 1) = "1" : opcode(&HB8, 2) = "0" : opcode(&HB8, 3) = "0"
+        opcode(&HB9, 0) = "LDA" : opcode(&HB9, 1) = "3" : opcode(&HB9, 2) = "16" : opcode(&HB9, 3) = "1"
+        opcode(&HBA, 0) = "TSX" : opcode(&HBA, 1) = "1" : opcode(&HBA, 2) = "0" : opcode(&HBA, 3) = "0"
+        opcode(&HBB, 0) = "DB" : opcode(&HBB, 1) = "1" : opcode(&HBB, 2) = "0" : opcode(&HBB, 3) = "0"
+        opcode(&HBC, 0) = "LDY" : opcode(&HBC, 1) = "3" : opcode(&HBC, 2) = "15" : opcode(&HBC, 3) = "1"
+        opcode(&HBD, 0) = "LDA" : opcode(&HBD, 1) = "3" : opcode(&HBD, 2) = "15" : opcode(&HBD, 3) = "1"
+        ' LDX at &HBE carries mode 16 while LDY and LDA beside it carry 15. This row breaks the
+        ' column pattern, and the difference must be kept.
+        opcode(&HBE, 0) = "LDX" : opcode(&HBE, 1) = "3" : opcode(&HBE, 2) = "16" : opcode(&HBE, 3) = "1"
+        opcode(&HBF, 0) = "BBS3" : opcode(&HBF, 1) = "3" : opcode(&HBF, 2) = "10" : opcode(&HBF, 3) = "0"
+        opcode(&HC0, 0) = "CPY" : opcode(&HC0, 1) = "2" : opcode(&HC0, 2) = "2" : opcode(&HC0, 3) = "0"
+        opcode(&HC1, 0) = "CMP" : opcode(&HC1, 1) = "2" : opcode(&HC1, 2) = "12" : opcode(&HC1, 3) = "0"
+        opcode(&HC2, 0) = "CLY" : opcode(&HC2, 1) = "1" : opcode(&HC2, 2) = "0" : opcode(&HC2, 3) = "0"
+        opcode(&HC3, 0) = "TDD" : opcode(&HC3, 1) = "7" : opcode(&HC3, 2) = "19" : opcode(&HC3, 3) = "0"
+        opcode(&HC4, 0) = "CPY" : opcode(&HC4, 1) = "2" : opcode(&HC4, 2) = "7" : opcode(&HC4, 3) = "0"
+        opcode(&HC5, 0) = "CMP" : opcode(&HC5, 1) = "2" : opcode(&HC5, 2) = "7" : opcode(&HC5, 3) = "0"
+        opcode(&HC6, 0) = "DEC" : opcode(&HC6, 1) = "2" : opcode(&HC6, 2) = "7" : opcode(&HC6, 3) = "0"
+        opcode(&HC7, 0) = "SMB4" : opcode(&HC7, 1) = "2" : opcode(&HC7, 2) = "7" : opcode(&HC7, 3) = "0"
+        opcode(&HC8, 0) = "INY" : opcode(&HC8, 1) = "1" : opcode(&HC8, 2) = "0" : opcode(&HC8, 3) = "0"
+        opcode(&HC9, 0) = "CMP" : opcode(&HC9, 1) = "2" : opcode(&HC9, 2) = "2" : opcode(&HC9, 3) = "0"
+        opcode(&HCA, 0) = "DEX" : opcode(&HCA, 1) = "1" : opcode(&HCA, 2) = "0" : opcode(&HCA, 3) = "0"
+        opcode(&HCB, 0) = "DB" : opcode(&HCB, 1) = "1" : opcode(&HCB, 2) = "0" : opcode(&HCB, 3) = "0"
+        opcode(&HCC, 0) = "CPY" : opcode(&HCC, 1) = "3" : opcode(&HCC, 2) = "14" : opcode(&HCC, 3) = "1"
+        opcode(&HCD, 0) = "CMP" : opcode(&HCD, 1) = "3" : opcode(&HCD, 2) = "14" : opcode(&HCD, 3) = "1"
+        opcode(&HCE, 0) = "DEC" : opcode(&HCE, 1) = "3" : opcode(&HCE, 2) = "14" : opcode(&HCE, 3) = "1"
+        opcode(&HCF, 0) = "BBS4" : opcode(&HCF, 1) = "3" : opcode(&HCF, 2) = "10" : opcode(&HCF, 3) = "0"
+        opcode(&HD0, 0) = "BNE" : opcode(&HD0, 1) = "2" : opcode(&HD0, 2) = "20" : opcode(&HD0, 3) = "0"
+        opcode(&HD1, 0) = "CMP" : opcode(&HD1, 1) = "2" : opcode(&HD1, 2) = "13" : opcode(&HD1, 3) = "0"
+        opcode(&HD2, 0) = "CMP" : opcode(&HD2, 1) = "2" : opcode(&HD2, 2) = "11" : opcode(&HD2, 3) = "0"
+        opcode(&HD3, 0) = "TIN" : opcode(&HD3, 1) = "7" : opcode(&HD3, 2) = "19" : opcode(&HD3, 3) = "0"
+        opcode(&HD4, 0) = "CSH" : opcode(&HD4, 1) = "1" : opcode(&HD4, 2) = "0" : opcode(&HD4, 3) = "0"
+        opcode(&HD5, 0) = "CMP" : opcode(&HD5, 1) = "2" : opcode(&HD5, 2) = "8" : opcode(&HD5, 3) = "0"
+        opcode(&HD6, 0) = "DEC" : opcode(&HD6, 1) = "2" : opcode(&HD6, 2) = "8" : opcode(&HD6, 3) = "0"
+        opcode(&HD7, 0) = "SMB5" : opcode(&HD7, 1) = "2" : opcode(&HD7, 2) = "7" : opcode(&HD7, 3) = "0"
+        opcode(&HD8, 0) = "CLD" : opcode(&HD8, 1) = "1" : opcode(&HD8, 2) = "0" : opcode(&HD8, 3) = "0"
+        opcode(&HD9, 0) = "CMP" : opcode(&HD9, 1) = "3" : opcode(&HD9, 2) = "16" : opcode(&HD9, 3) = "1"
+        opcode(&HDA, 0) = "PHX" : opcode(&HDA, 1) = "1" : opcode(&HDA, 2) = "0" : opcode(&HDA, 3) = "0"
+        opcode(&HDB, 0) = "DB" : opcode(&HDB, 1) = "1" : opcode(&HDB, 2) = "0" : opcode(&HDB, 3) = "0"
+        opcode(&HDC, 0) = "DB" : opcode(&HDC, 1) = "1" : opcode(&HDC, 2) = "0" : opcode(&HDC, 3) = "0"
+        opcode(&HDD, 0) = "CMP" : opcode(&HDD, 1) = "3" : opcode(&HDD, 2) = "15" : opcode(&HDD, 3) = "1"
+        opcode(&HDE, 0) = "DEC" : opcode(&HDE, 1) = "3" : opcode(&HDE, 2) = "15" : opcode(&HDE, 3) = "1"
+        opcode(&HDF, 0) = "BBS5" : opcode(&HDF, 1) = "3" : opcode(&HDF, 2) = "10" : opcode(&HDF, 3) = "0"
+        opcode(&HE0, 0) = "CPX" : opcode(&HE0, 1) = "2" : opcode(&HE0, 2) = "2" : opcode(&HE0, 3) = "0"
+        opcode(&HE1, 0) = "SBC" : opcode(&HE1, 1) = "2" : opcode(&HE1, 2) = "12" : opcode(&HE1, 3) = "0"
+        ' &HE2 is a "DB" row even though &H02, &H22, &H42, &H62, &H82 and &HC2 are 1-byte register
+        ' instructions. The column is therefore not uniform and has to be edited row by row.
+        opcode(&HE2, 0) = "DB" : opcode(&HE2, 1) = "1" : opcode(&HE2, 2) = "0" : opcode(&HE2, 3) = "0"
+        opcode(&HE3, 0) = "TIA" : opcode(&HE3, 1) = "7" : opcode(&HE3, 2) = "19" : opcode(&HE3, 3) = "0"
+        opcode(&HE4, 0) = "CPX" : opcode(&HE4, 1) = "2" : opcode(&HE4, 2) = "7" : opcode(&HE4, 3) = "0"
+        opcode(&HE5, 0) = "SBC" : opcode(&HE5, 1) = "2" : opcode(&HE5, 2) = "7" : opcode(&HE5, 3) = "0"
+        opcode(&HE6, 0) = "INC" : opcode(&HE6, 1) = "2" : opcode(&HE6, 2) = "7" : opcode(&HE6, 3) = "0"
+        opcode(&HE7, 0) = "SMB6" : opcode(&HE7, 1) = "2" : opcode(&HE7, 2) = "7" : opcode(&HE7, 3) = "0"
+        opcode(&HE8, 0) = "INX" : opcode(&HE8, 1) = "1" : opcode(&HE8, 2) = "0" : opcode(&HE8, 3) = "0"
+        opcode(&HE9, 0) = "SBC" : opcode(&HE9, 1) = "2" : opcode(&HE9, 2) = "2" : opcode(&HE9, 3) = "0"
+        opcode(&HEA, 0) = "NOP" : opcode(&HEA, 1) = "1" : opcode(&HEA, 2) = "0" : opcode(&HEA, 3) = "0"
+        opcode(&HEB, 0) = "DB" : opcode(&HEB, 1) = "1" : opcode(&HEB, 2) = "0" : opcode(&HEB, 3) = "0"
+        opcode(&HEC, 0) = "CPX" : opcode(&HEC, 1) = "3" : opcode(&HEC, 2) = "14" : opcode(&HEC, 3) = "1"
+        opcode(&HED, 0) = "SBC" : opcode(&HED, 1) = "3" : opcode(&HED, 2) = "14" : opcode(&HED, 3) = "1"
+        opcode(&HEE, 0) = "INC" : opcode(&HEE, 1) = "3" : opcode(&HEE, 2) = "14" : opcode(&HEE, 3) = "1"
+        opcode(&HEF, 0) = "BBS6" : opcode(&HEF, 1) = "3" : opcode(&HEF, 2) = "10" : opcode(&HEF, 3) = "0"
+        opcode(&HF0, 0) = "BEQ" : opcode(&HF0, 1) = "2" : opcode(&HF0, 2) = "20" : opcode(&HF0, 3) = "0"
+        opcode(&HF1, 0) = "SBC" : opcode(&HF1, 1) = "2" : opcode(&HF1, 2) = "13" : opcode(&HF1, 3) = "0"
+        opcode(&HF2, 0) = "SBC" : opcode(&HF2, 1) = "2" : opcode(&HF2, 2) = "11" : opcode(&HF2, 3) = "0"
+        opcode(&HF3, 0) = "TAI" : opcode(&HF3, 1) = "7" : opcode(&HF3, 2) = "19" : opcode(&HF3, 3) = "0"
+        opcode(&HF4, 0) = "SET" : opcode(&HF4, 1) = "1" : opcode(&HF4, 2) = "0" : opcode(&HF4, 3) = "0"
+        opcode(&HF5, 0) = "SBC" : opcode(&HF5, 1) = "2" : opcode(&HF5, 2) = "8" : opcode(&HF5, 3) = "0"
+        opcode(&HF6, 0) = "INC" : opcode(&HF6, 1) = "2" : opcode(&HF6, 2) = "8" : opcode(&HF6, 3) = "0"
+        opcode(&HF7, 0) = "SMB7" : opcode(&HF7, 1) = "2" : opcode(&HF7, 2) = "7" : opcode(&HF7, 3) = "0"
+        opcode(&HF8, 0) = "SED" : opcode(&HF8, 1) = "1" : opcode(&HF8, 2) = "0" : opcode(&HF8, 3) = "0"
+        opcode(&HF9, 0) = "SBC" : opcode(&HF9, 1) = "3" : opcode(&HF9, 2) = "16" : opcode(&HF9, 3) = "1"
+        opcode(&HFA, 0) = "PLX" : opcode(&HFA, 1) = "1" : opcode(&HFA, 2) = "0" : opcode(&HFA, 3) = "0"
+        opcode(&HFB, 0) = "DB" : opcode(&HFB, 1) = "1" : opcode(&HFB, 2) = "0" : opcode(&HFB, 3) = "0"
+        opcode(&HFC, 0) = "DB" : opcode(&HFC, 1) = "1" : opcode(&HFC, 2) = "0" : opcode(&HFC, 3) = "0"
+        opcode(&HFD, 0) = "SBC" : opcode(&HFD, 1) = "3" : opcode(&HFD, 2) = "15" : opcode(&HFD, 3) = "1"
+        opcode(&HFE, 0) = "INC" : opcode(&HFE, 1) = "3" : opcode(&HFE, 2) = "15" : opcode(&HFE, 3) = "1"
+        ' This is the last of 256 rows, so every byte value from &H00 to &HFF is covered. A row
+        ' deleted here would leave its cells holding whatever opcode held before, not an empty or
+        ' default entry.
+        opcode(&HFF, 0) = "BBS7" : opcode(&HFF, 1) = "3" : opcode(&HFF, 2) = "10" : opcode(&HFF, 3) = "0"
+    End Sub
+End Class

@@ -1,0 +1,66 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TextBox_リスト6_マーキング1 As System.Windows.Forms.TextBox
+    Friend WithEvents RadioButton_リスト6_マーキング2 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton_リスト6_マーキング1 As System.Windows.Forms.RadioButton
+    Friend WithEvents Button_リスト5_アドレスジャンプ As System.Windows.Forms.Button
+    Friend WithEvents TextBox_リスト5_アドレスジャンプ As System.Windows.Forms.TextBox
+    Friend WithEvents Label_リスト5_アドレスジャンプ As System.Windows.Forms.Label
+    Friend WithEvents Label_リストからリスト5 As System.Windows.Forms.Label
+    Friend WithEvents Button_リスト5_マーキング戻る2 As System.Windows.Forms.Button
+    Friend WithEvents Button_リスト5_マーキング戻る1 As System.Windows.Forms.Button
+    Friend WithEvents TextBox_リスト5_マーキング2 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_リスト5_マーキング1 As System.Windows.Forms.TextBox
+    Friend WithEvents RadioButton_リスト5_マーキング2 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton_リスト5_マーキング1 As System.Windows.Forms.RadioButton
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label_リスト6_rom As System.Windows.Forms.Label
+    Friend WithEvents Label_リスト5_rom As System.Windows.Forms.Label
+    Friend WithEvents Label_リスト4_rom As System.Windows.Forms.Label
+    Friend WithEvents Label_リスト3_rom As System.Windows.Forms.Label
+    Friend WithEvents Label_リスト2_rom As System.Windows.Forms.Label
+    Friend WithEvents Label_リスト1_rom As System.Windows.Forms.Label
+    Friend WithEvents Label_リスト6_bank As System.Windows.Forms.Label
+    Friend WithEvents Label_リスト5_bank As System.Windows.Forms.Label
+    Friend WithEvents Label_リスト4_bank As System.Windows.Forms.Label
+    Friend WithEvents Label_リスト3_bank As System.Windows.Forms.Label
+    Friend WithEvents Label_リスト2_bank As System.Windows.Forms.Label
+    Friend WithEvents Label_リスト1_bank As System.Windows.Forms.Label
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents 選択行コピーToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 選択リストコピーToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 行ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 行数指定ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Buttonリスト1_マーキングクリア2 As System.Windows.Forms.Button
+    Friend WithEvents Buttonリスト1_マーキングクリア1 As System.Windows.Forms.Button
+    Friend WithEvents Buttonリスト2_マーキングクリア2 As System.Windows.Forms.Button
+    Friend WithEvents Buttonリスト2_マーキングクリア1 As System.Windows.Forms.Button
+    Friend WithEvents Buttonリスト3_マーキングクリア2 As System.Windows.Forms.Button
+    Friend WithEvents Buttonリスト3_マーキングクリア1 As System.Windows.Forms.Button
+    Friend WithEvents Buttonリスト4_マーキングクリア2 As System.Windows.Forms.Button
+    Friend WithEvents Buttonリスト4_マーキングクリア1 As System.Windows.Forms.Button
+    Friend WithEvents Buttonリスト5_マーキングクリア2 As System.Windows.Forms.Button
+    Friend WithEvents Buttonリスト5_マーキングクリア1 As System.Windows.Forms.Button
+    Friend WithEvents Buttonリスト6_マーキングクリア2 As System.Windows.Forms.Button
+    Friend WithEvents Buttonリスト6_マーキングクリア1 As System.Windows.Forms.Button
+    Friend WithEvents ToolStripMenuItem_JSR_4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem_JSR_5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem_JSR_6 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem_JSR_7 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem_JMP_4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem_JMP_5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem_JMP_6 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem_JMP_7 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem_分岐_4 As System.Windows.Forms.ToolStripMenuItem
+
+End Class
