@@ -1,0 +1,75 @@
+Imports System.Reflection
+
+' The forms are thread-bound and share their default instances, so no two tests run at once.
+<Assembly: Xunit.CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>Drives the forms as a user does: events raised through their own On... methods.</summary>
+Public Module UI
+
+    ''' <summary>Raises a control's event, e.g. Raise(list, "ColumnClick", New ColumnClickEventArgs(1)).</summary>
+    Public Sub Raise(target As Control, eventName As String, e As EventArgs)
+        target.GetType().GetMethod("On" & eventName, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public,
+                                   Nothing, {e.GetType()}, Nothing).Invoke(target, {e})
+    End Sub
+
+    ''' <summary>Drops files on a control (DragEnter, then DragDrop).</summary>
+    Public Sub Drop(target As Control, ParamArray files As String())
+        Dim data As New DataObject(DataFormats.FileDrop, files)
+        Raise(target, "DragEnter", New DragEventArgs(data, 0, 0, 0, DragDropEffects.All, DragDropEffects.None))
+        Raise(target, "DragDrop", New DragEventArgs(data, 0, 0, 0, DragDropEffects.All, DragDropEffects.Copy))
+    End Sub
+
+    ''' <summary>Runs act; each modal window it opens (a dialog, a MessageBox) is handed to answer,
+    ''' which must close it. Returns each answered window's caption and texts (a MessageBox's message
+    ''' first), as "caption:text|text".</summary>
+    Public Function WithModal(act As Action, answer As Action(Of Form)) As List(Of String)
+        Dim seen As New List(Of String)
+        Dim t As New Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms
+                                   If f.Modal AndAlso f.Visible Then
+                                       seen.Add(f.Text & ":" & String.Join("|", Texts(f)))
+                                       answer(f)
+                                       Exit For
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+        Try
+            act()
+        Finally
+            t.Stop()
+        End Try
+        Return seen
+    End Function
+
+    ''' <summary>Closes a modal window with the given result, e.g. OK on a MessageBox.</summary>
+    Public Sub Answer(f As Form, result As DialogResult)
+        f.DialogResult = result
+    End Sub
+
+    ''' <summary>Answers Mono's open or save dialog with a full path.</summary>
+    Public Sub ChooseFile(f As Form, path As String)
+        Dim all = Controls(f)
+        all.OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = path
+        all.OfType(Of Button).First(Function(b) b.Text = "Save" OrElse b.Text = "Open").PerformClick()
+    End Sub
+
+    Private Function Controls(c As Control) As List(Of Control)
+        Dim all As New List(Of Control)
+        For Each child As Control In c.Controls
+            all.Add(child)
+            all.AddRange(Controls(child))
+        Next
+        Return all
+    End Function
+
+    Private Function Texts(f As Form) As List(Of String)
+        Dim all As New List(Of String)
+        Dim message = f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
+        If message IsNot Nothing Then all.Add(CStr(message.GetValue(f)))
+        all.AddRange(Controls(f).Select(Function(c) c.Text).Where(Function(s) s <> ""))
+        Return all
+    End Function
+
+End Module
