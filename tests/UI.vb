@@ -24,13 +24,14 @@ Public Module UI
     ''' first), as "caption:text|text".</summary>
     Public Function WithModal(act As Action, answer As Action(Of Form)) As List(Of String)
         Dim seen As New List(Of String)
+        Dim answered As New HashSet(Of Form)
         Dim t As New Timer With {.Interval = 50}
+        ' The answer runs after the tick, so that a window it opens in turn is answered too.
         AddHandler t.Tick, Sub()
                                For Each f As Form In Application.OpenForms
-                                   If f.Modal AndAlso f.Visible Then
+                                   If f.Modal AndAlso f.Visible AndAlso answered.Add(f) Then
                                        seen.Add(f.Text & ":" & String.Join("|", Texts(f)))
-                                       answer(f)
-                                       Exit For
+                                       f.BeginInvoke(Sub() answer(f))
                                    End If
                                Next
                            End Sub
@@ -51,8 +52,12 @@ Public Module UI
     ''' <summary>Answers Mono's open or save dialog with a full path.</summary>
     Public Sub ChooseFile(f As Form, path As String)
         Dim all = Controls(f)
-        all.OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = path
-        all.OfType(Of Button).First(Function(b) b.Text = "Save" OrElse b.Text = "Open").PerformClick()
+        Dim name = all.OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
+        Dim ok = all.OfType(Of Button).First(Function(b) b.Text = "Save" OrElse b.Text = "Open")
+        ' Mono's dialog starts on the desktop folder and refuses to leave it if it is missing.
+        IO.Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.Desktop))
+        name.Text = path
+        ok.PerformClick()
     End Sub
 
     Private Function Controls(c As Control) As List(Of Control)

@@ -74,6 +74,7 @@ Public Class NCF作成
         ' The path is shown only after the whole file has been read, so a filled text box marks a
         ' loaded file.
         TextBox1.Text = FullFileName
+        Button_変換.Enabled = True
 
     End Sub
 

@@ -1,5 +1,10 @@
 Public Class コマンドパッチ
 
+    ' The button is usable once a title's commands have been taken in.
+    Private Sub コマンドパッチ_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        Button_取得.Enabled = COM IsNot Nothing
+    End Sub
+
     Private Sub Button_取得_Click(sender As Object, e As EventArgs) Handles Button_取得.Click
 
         ' Clearing first keeps repeated clicks from duplicating rows.
