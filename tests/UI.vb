@@ -31,7 +31,15 @@ Public Module UI
                                For Each f As Form In Application.OpenForms
                                    If f.Modal AndAlso f.Visible AndAlso answered.Add(f) Then
                                        seen.Add(f.Text & ":" & String.Join("|", Texts(f)))
-                                       f.BeginInvoke(Sub() answer(f))
+                                       f.BeginInvoke(Sub()
+                                                         Try
+                                                             answer(f)
+                                                         Catch ex As Exception
+                                                             ' A wrong answer fails the test instead of leaving the window open.
+                                                             seen.Add("answer failed: " & ex.Message)
+                                                             f.DialogResult = DialogResult.Cancel
+                                                         End Try
+                                                     End Sub)
                                    End If
                                Next
                            End Sub

@@ -310,7 +310,7 @@ Public Class Form1
                         End If
 
                         If D_SOUND_ADDR2 = "" Then
-                            SOUND_ADDR2(0) = 0
+                            SOUND_ADDR2(0) = "0000"
                         Else
                             SOUND_ADDR2(0) = D_SOUND_ADDR2
                         End If
@@ -400,7 +400,7 @@ Public Class Form1
                             HES_SIZE(0) = Convert.ToInt32(HES_最大SIZE, 16)
                         End If
                         If D_SOUND_ADDR2 = "" Then
-                            SOUND_ADDR2(0) = 0
+                            SOUND_ADDR2(0) = "0000"
                         Else
                             SOUND_ADDR2(0) = D_SOUND_ADDR2
                         End If
@@ -600,9 +600,12 @@ Public Class Form1
 
         ' Commands run first, then patches, then the header, so header, IRQ and RST bytes written
         ' last overwrite anything a copy or patch put at the same offsets.
-        For I = 0 To COM.Length - 1
-            コマンド実行(COM(I))
-        Next
+        ' A title without commands leaves COM(0) empty, as PACH below.
+        If COM(0) <> "" Then
+            For I = 0 To COM.Length - 1
+                コマンド実行(COM(I))
+            Next
+        End If
         Dim P_LEN As Integer = PACH.Length
         ' PACH is reset to a single empty slot, so an empty first entry means the title has no
         ' patches.
@@ -973,8 +976,9 @@ Public Class Form1
     ''' Selects the first match of the value anywhere in the box, then updates the cursor labels.
     ''' </summary>
     Public Sub 文字検索フォーカス移動(ByVal 検索文字 As String)
-        Dim I As Integer
-        I = RichTextBox_HES_E.Find(検索文字)
+        Dim I As Integer = -1
+        ' An empty line has nothing to select (and Mono's Find throws on an empty string).
+        If 検索文字 <> "" Then I = RichTextBox_HES_E.Find(検索文字)
         If I > -1 Then
             RichTextBox_HES_E.Select(I, 検索文字.Length)
             RichTextBox_HES_E.Focus()
