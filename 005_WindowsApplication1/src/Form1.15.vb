@@ -140,7 +140,7 @@ Partial Public Class デバッグ
         Return 計算結果_hex
     End Function
     ''' <summary>
-    ''' The old bit 7 goes to bit 0 and to C. For example, 81 becomes 03 with C=1.
+    ''' The old C goes to bit 0 and the old bit 7 to C. For example, 81 with C=0 becomes 02 with C=1.
     ''' </summary>
     Private Function 計算ROL(ByVal HEX_データ As String, ByVal N_FLG As Boolean, ByVal Z_FLG As Boolean, ByVal C_FLG As Boolean)
         Dim 計算結果_hex As String
@@ -148,7 +148,7 @@ Partial Public Class デバッグ
         Dim 計算結果2_2 = 計算結果_2.Substring(1, 7)
         Dim C_2 = 計算結果_2.Substring(0, 1)
         Dim C_int = Convert.ToInt32(C_2)
-        計算結果_hex = 変換2_16進(計算結果2_2 & C_2)
+        計算結果_hex = 変換2_16進(計算結果2_2 & CBox_C_flag.SelectedIndex)
         If N_FLG = True Then
             Nフラグ(計算結果_hex)
         End If
@@ -161,7 +161,7 @@ Partial Public Class デバッグ
         Return 計算結果_hex
     End Function
     ''' <summary>
-    ''' The old bit 0 goes to bit 7 and to C. For example, 81 becomes C0 with C=1.
+    ''' The old C goes to bit 7 and the old bit 0 to C. For example, 81 with C=0 becomes 40 with C=1.
     ''' </summary>
     Private Function 計算ROR(ByVal HEX_データ As String, ByVal N_FLG As Boolean, ByVal Z_FLG As Boolean, ByVal C_FLG As Boolean)
         Dim 計算結果_hex As String
@@ -169,7 +169,7 @@ Partial Public Class デバッグ
         Dim 計算結果2_2 = 計算結果_2.Substring(0, 7)
         Dim C_2 = 計算結果_2.Substring(7, 1)
         Dim C_int = Convert.ToInt32(C_2)
-        計算結果_hex = 変換2_16進(C_2 & 計算結果2_2)
+        計算結果_hex = 変換2_16進(CBox_C_flag.SelectedIndex & 計算結果2_2)
         If N_FLG = True Then
             Nフラグ(計算結果_hex)
         End If
@@ -704,8 +704,6 @@ Partial Public Class デバッグ
             Zフラグ(TextBox_X_reg.Text)
         ElseIf ComboBox_X.SelectedIndex = 4 Then
             TextBox_STACK.Text = TextBox_X_reg.Text
-            Nフラグ(TextBox_X_reg.Text)
-            Zフラグ(TextBox_X_reg.Text)
         End If
     End Sub
 

@@ -303,13 +303,10 @@ Partial Public Class デバッグ
 
 #Region "再逆アセリストアドレス移動"
     Sub リストアドレス移動(ByVal アドレス_HEX As String, ByVal コメント As String)
-        Dim リスト(2) As ListView
-        リスト(0) = Form1.ListView_リスト1_アセンブラ表示
-        リスト(1) = Form1.ListView_リスト2_アセンブラ表示
-        リスト(2) = Form1.ListView_リスト3_アセンブラ表示
+        Dim リスト() As ListView = Form1.リスト
 
         JSR_JMP = False
-        For COO As Integer = 0 To 2
+        For COO As Integer = 0 To リスト.Length - 1
             If リスト(COO).Items.Count <> 0 Then
 
                 If JSR_JMP = True Then
@@ -348,20 +345,14 @@ Partial Public Class デバッグ
 #Region "デバッグ_再逆アセ_設定"
     Sub デバッグ_再逆アセ_設定(ByVal ジャンプ_ADDR_HEX As String, ByVal コメント As String)
         Dim タブNo As Integer = Form1.TabControl1.SelectedIndex
-        Dim リスト() As System.Windows.Forms.ListView = {Form1.ListView_リスト1_アセンブラ表示, _
-                                                         Form1.ListView_リスト2_アセンブラ表示, _
-                                                         Form1.ListView_リスト3_アセンブラ表示}
+        Dim リスト() As System.Windows.Forms.ListView = Form1.リスト
 
         Dim ジャンプ_ADDR_INT As Integer = 変換16_10進(ジャンプ_ADDR_HEX)
         Dim FIND_TABNO As Integer
 
-        If ジャンプ_ADDR_INT <= 24575 Then '0〜24575
-            FIND_TABNO = 0
-        ElseIf 24576 <= ジャンプ_ADDR_INT AndAlso ジャンプ_ADDR_INT <= 57343 Then '24576〜57343
-            FIND_TABNO = 1
-        Else '57344〜65535
-            FIND_TABNO = 2
-        End If
+        For COO As Integer = 0 To リスト.Length - 1 'アドレスを含むリスト
+            If Form1.開始アドレス_リスト別(COO) <= ジャンプ_ADDR_INT AndAlso ジャンプ_ADDR_INT < Form1.開始アドレス_リスト別(COO) + Form1.レングス_リスト別(COO) Then FIND_TABNO = COO
+        Next
 
         If リスト(FIND_TABNO).Items.Count = 0 Then
             MsgBox(コメント & "の「$" & ジャンプ_ADDR_HEX & "」が見つかりません。", MsgBoxStyle.Exclamation, "エラー")
@@ -430,9 +421,7 @@ Partial Public Class デバッグ
 
 #Region "検索アドレスの有無_再逆アセ"
     Function ADDR検索有無(ByVal タブNo As Integer, ByVal 検索アドレス_INT As Integer)
-        Dim リスト() As System.Windows.Forms.ListView = {Form1.ListView_リスト1_アセンブラ表示, _
-                                                         Form1.ListView_リスト2_アセンブラ表示, _
-                                                         Form1.ListView_リスト3_アセンブラ表示}
+        Dim リスト() As System.Windows.Forms.ListView = Form1.リスト
 
         Dim 検索アドレス_HEX As String
         Dim FoundItem As System.Windows.Forms.ListViewItem = Nothing
@@ -457,9 +446,7 @@ Partial Public Class デバッグ
     Sub デバッグ再逆アセ(ByVal タブNo As Integer, ByVal 逆アセ行数 As Integer, _
                          ByVal オフセット As Integer, ByVal ジャンプ_ADDR_INT As Integer)
 
-        Dim リスト() As System.Windows.Forms.ListView = {Form1.ListView_リスト1_アセンブラ表示, _
-                                                         Form1.ListView_リスト2_アセンブラ表示, _
-                                                         Form1.ListView_リスト3_アセンブラ表示}
+        Dim リスト() As System.Windows.Forms.ListView = Form1.リスト
 
         Dim 逆アセブンル_HEX As String = リスト(タブNo).SelectedItems(0).SubItems(1).Text
 

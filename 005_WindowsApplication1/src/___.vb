@@ -22,8 +22,8 @@ Partial Public Class デバッグ
                 Exit Sub
             End If
         ElseIf ComboBox_デバッグ.SelectedIndex = 1 Then 'RESET先から始める
-            Dim 下位 As String = 変換10_16進(Form1.M_MAP(&HDFFD))
-            Dim 上位 As String = 変換10_16進(Form1.M_MAP(&HDFFC))
+            Dim 下位 As String = 変換10_16進(Form1.M_MAP(ベクタ + 3))
+            Dim 上位 As String = 変換10_16進(Form1.M_MAP(ベクタ + 2))
             Dim ADDR As String = 下位 & 上位
             リストアドレス移動(ADDR, "RESET先($" & ADDR & ")")
             If JSR_JMP = False Then
@@ -75,8 +75,8 @@ Partial Public Class デバッグ
         ニーモ1 = ニーモエラー & " " & _３00相対
 
         If ComboBox_割込み.SelectedIndex = 1 Then
-            Dim 下位 As String = 変換10_16進(Form1.M_MAP(&HDFFB))
-            Dim 上位 As String = 変換10_16進(Form1.M_MAP(&HDFFA))
+            Dim 下位 As String = 変換10_16進(Form1.M_MAP(ベクタ + 1))
+            Dim 上位 As String = 変換10_16進(Form1.M_MAP(ベクタ))
             Dim ADDR As String = 下位 & 上位
             プッシュNMI_98(アドレス, ADDR, アドレス, "NMI", "JMP -> $" & ADDR)
         ElseIf ComboBox_割込み.SelectedIndex = 2 Then
@@ -84,8 +84,8 @@ Partial Public Class デバッグ
                 MsgBox("Iフラグが1なので割込みできません。", MsgBoxStyle.Exclamation, "IRQエラー")
                 Exit Sub
             End If
-            Dim 下位 As String = 変換10_16進(Form1.M_MAP(&HDFFF))
-            Dim 上位 As String = 変換10_16進(Form1.M_MAP(&HDFFE))
+            Dim 下位 As String = 変換10_16進(Form1.M_MAP(ベクタ + 5))
+            Dim 上位 As String = 変換10_16進(Form1.M_MAP(ベクタ + 4))
             Dim ADDR As String = 下位 & 上位
             プッシュIRQ_99(アドレス, ADDR, アドレス, "IRQ", "JMP -> $" & ADDR)
         End If
@@ -309,8 +309,8 @@ Partial Public Class デバッグ
                 ROG_NEM2(0) = ""
                 デバッグログ(アドレス, ニーモ1)
             Case "97"
-                Dim 下位Z As String = 変換10_16進(Form1.M_MAP(&HDFFF))
-                Dim 上位Z As String = 変換10_16進(Form1.M_MAP(&HDFFE))
+                Dim 下位Z As String = 変換10_16進(Form1.M_MAP(ベクタ + 5))
+                Dim 上位Z As String = 変換10_16進(Form1.M_MAP(ベクタ + 4))
                 Dim ADDRZ As String = 下位Z & 上位Z
                 CBox_B_flag.SelectedIndex = 1 'Bフラグ
                 プッシュBRK_97(アドレス, ADDRZ, アドレス, ニーモ1, "JMP -> $" & ADDRZ)

@@ -614,18 +614,10 @@ Partial Class デバッグ
         End If
 
         If V_FLG = True Then
-            ' V is set only when A is in 1..127 and the 8-bit result is 128 or more. The operand's
-            ' sign is not consulted. For example, 50 + 50 = A0 sets V, while A = 00 never does.
-            If DEC_データ1 >= 1 Then
-                If DEC_データ1 >= 1 And DEC_データ1 <= 127 Then
-                    If DEC_チェックキー >= 128 Then
-                        CBox_V_flag.SelectedIndex = 1
-                    Else
-                        CBox_V_flag.SelectedIndex = 0
-                    End If
-                Else
-                    CBox_V_flag.SelectedIndex = 0
-                End If
+            ' V is set when A and the operand have the same sign and the 8-bit result has the
+            ' other. For example, 50 + 50 = A0 sets V, while 50 + 90 = E0 does not.
+            If ((DEC_データ1 Xor DEC_チェックキー) And (DEC_データ2 Xor DEC_チェックキー) And &H80) <> 0 Then
+                CBox_V_flag.SelectedIndex = 1
             Else
                 CBox_V_flag.SelectedIndex = 0
             End If
@@ -685,14 +677,10 @@ Partial Class デバッグ
         End If
 
         If V_FLG = True Then
-            ' V is set only when A is 128 or more and the result is in 1..127. For example, 80 -
-            ' 01 with C = 1 gives 7F and sets V.
-            If DEC_データ1 >= 128 Then
-                If DEC_計算結果 >= 1 And DEC_計算結果 <= 127 Then
-                    CBox_V_flag.SelectedIndex = 1
-                Else
-                    CBox_V_flag.SelectedIndex = 0
-                End If
+            ' V is set when A and the operand have different signs and the result's sign differs
+            ' from A's. For example, 80 - 01 with C = 1 gives 7F and sets V, and so does 50 - B0.
+            If ((DEC_データ1 Xor DEC_データ2) And (DEC_データ1 Xor DEC_計算結果) And &H80) <> 0 Then
+                CBox_V_flag.SelectedIndex = 1
             Else
                 CBox_V_flag.SelectedIndex = 0
             End If

@@ -61,6 +61,11 @@ Partial Public Class デバッグ
     ''' hex addresses typed into the text boxes.
     ''' </summary>
     Dim アドレス上限設定 As Integer = 24576
+    ''' <summary>
+    ''' NMI vector address (RESET +2, IRQ/BRK +4): the disk's $DFFA, or the cartridge's $FFFA
+    ''' where the NES disassembler sets it.
+    ''' </summary>
+    Public ベクタ As Integer = &HDFFA
     Dim 割込み As String = ""
     ''' <summary>
     ''' A VB upper bound of 8 gives nine elements, indices 0 to 8, not eight.

@@ -425,8 +425,9 @@ Public Class メモリマップ解析
             Dim byte2 As String
             Dim byte3 As String
 
-            ' Starts at 5 because the two-store pattern reads back to cnt2 - 5.
-            For cnt2 = 5 To Form1.ArDataPCE.Length - 1
+            ' Starts at 5 because the two-store pattern reads back to cnt2 - 5, and ends where cnt2 + 2,
+            ' the store's high address byte, is the last byte.
+            For cnt2 = 5 To Form1.ArDataPCE.Length - 3
 
                 'ROM 0000-3fff 0000-1FFF
                 'ROM 0000-3fff 2000-3FFF
@@ -532,7 +533,7 @@ Public Class メモリマップ解析
             Dim byte3 As String
 
             'bank1
-            For cnt2 = 5 To Form1.ArDataPCE.Length - 1
+            For cnt2 = 5 To Form1.ArDataPCE.Length - 3
 
                 ' For writes to $2000-2FFF the full byte is used; it indexes count1k_32kROM's 256
                 ' slots directly. For writes to $3000-3FFF only bit 0 is kept, which matches
@@ -571,7 +572,7 @@ Public Class メモリマップ解析
                     If Form1.ArDataPCE(cnt2 - 2) = &H3E AndAlso (Form1.ArDataPCE(cnt2 - 1) And &H3) <= (SRAM_bank_size - 1) Then
                         count2k_SRAM((Form1.ArDataPCE(cnt2 - 1)) And &H3) = count2k_SRAM((Form1.ArDataPCE(cnt2 - 1)) And &H3) + 1
 
-                    ElseIf Form1.ArDataPCE(cnt2 - 5) = &H3E AndAlso Form1.ArDataPCE(cnt2 - 3) = &HEA AndAlso (Form1.ArDataPCE(cnt2 - 4) And &H7F) <= (SRAM_bank_size - 1) Then
+                    ElseIf Form1.ArDataPCE(cnt2 - 5) = &H3E AndAlso Form1.ArDataPCE(cnt2 - 3) = &HEA AndAlso (Form1.ArDataPCE(cnt2 - 4) And &H3) <= (SRAM_bank_size - 1) Then
                         count2k_SRAM((Form1.ArDataPCE(cnt2 - 4)) And &H3) = count2k_SRAM((Form1.ArDataPCE(cnt2 - 4)) And &H3) + 1
 
                     ElseIf Form1.ArDataPCE(cnt2 - 1) = &HAF Then
@@ -659,7 +660,7 @@ Public Class メモリマップ解析
             Dim str_result1(2) As String
             Dim str_result2(2) As String
 
-            For cnt2 = 5 To Form1.ArDataPCE.Length - 1
+            For cnt2 = 5 To Form1.ArDataPCE.Length - 3
 
                 If Form1.ArDataPCE(cnt2) = &HEA AndAlso Form1.ArDataPCE(cnt2 + 2) >= &H20 AndAlso Form1.ArDataPCE(cnt2 + 2) <= &H3F Then
 

@@ -54,7 +54,56 @@ Partial Module Module1
 
 
         '------------------------------------------------------------------------------
+#If Z80 Then
+        Dim 変化なし As String = vbCrLf & "■フラグレジスタ" & vbCrLf & "S：Z：-：H：-：P/V：N：Cy：" & vbCrLf & "-：-：-：-：-： - ：-： -：" & vbCrLf & "変化なし" & vbCrLf
+#End If
         Select Case CODE02_ST
+#If Z80 Then
+            ' The Z80 parts (011, 008) define Z80. These cases give the Z80 meaning where it
+            ' differs from the GB text below; Select Case runs the first case that matches.
+            Case "08"
+                MSG = "■EX " & NEM2 & vbCrLf
+                MSG &= "「AFレジスタ」と「裏レジスタAF'」を交換します。" & vbCrLf & vbCrLf
+                MSG &= "AF ⇔ AF'" & vbCrLf & vbCrLf
+                MSG &= "■フラグレジスタ" & vbCrLf
+                MSG &= "S：Z：-：H：-：P/V：N：Cy：" & vbCrLf
+                MSG &= "*：*：-：*：-： * ：*： *：" & vbCrLf
+                MSG &= "F'の値になります" & vbCrLf
+            Case "10"
+                MSG = "■DJNZ " & NEM2 & vbCrLf
+                MSG &= "「Bレジスタ」を1つ減算し、0以外なら「" & NEM2 & "」にジャンプします。" & vbCrLf & vbCrLf
+                MSG &= "B ← B - 1" & vbCrLf & 変化なし
+            Case "22", "2A", "32", "3A"
+                ' 22 and 2A move HL (L at the address, H at the address + 1), 32 and 3A move A.
+                CHECK_LV1 = If(CODE02_ST(0) = "2"c, "HL", "A")
+                CHECK_LV2 = "($" & CODE62_ST & CODE32_ST & ")"
+                MSG = "■LD " & NEM2 & vbCrLf
+                If CODE02_ST(1) = "2"c Then
+                    MSG &= "「" & CHECK_LV2 & "のメモリ」に「" & CHECK_LV1 & "レジスタ」を転送します。" & vbCrLf & vbCrLf & CHECK_LV2 & " ← " & CHECK_LV1 & vbCrLf & 変化なし
+                Else
+                    MSG &= "「" & CHECK_LV1 & "レジスタ」に「" & CHECK_LV2 & "のメモリ」を転送します。" & vbCrLf & vbCrLf & CHECK_LV1 & " ← " & CHECK_LV2 & vbCrLf & 変化なし
+                End If
+            Case "D3"
+                MSG = "■OUT " & NEM2 & vbCrLf
+                MSG &= "「ポート$" & CODE32_ST & "」に「Aレジスタ」を出力します。" & vbCrLf & 変化なし
+            Case "DB"
+                MSG = "■IN " & NEM2 & vbCrLf
+                MSG &= "「Aレジスタ」に「ポート$" & CODE32_ST & "」から入力します。" & vbCrLf & 変化なし
+            Case "D9"
+                MSG = "■EXX" & vbCrLf
+                MSG &= "「BC・DE・HLレジスタ」と「裏レジスタBC'・DE'・HL'」を交換します。" & vbCrLf & 変化なし
+            Case "E3", "EB"
+                MSG = "■EX " & NEM2 & vbCrLf
+                MSG &= "「" & NEM2.Replace(",", "」と「") & "」を交換します。" & vbCrLf & 変化なし
+            Case "DD", "FD"
+                IXIY = If(CODE02_ST = "DD", "IX", "IY")
+                DD_FD()
+            Case "E0", "E2", "E4", "E8", "EA", "EC", "F0", "F2", "F4", "F8", "FA", "FC"
+                ' E0-EC test P/V (PO, PE), F0-FC test S (P, M); the low digit 0/8 is RET, 2/A JP, 4/C CALL.
+                MSG = "■" & NEM1.ToUpper & " " & NEM2 & vbCrLf
+                MSG &= If(CODE02_ST(0) = "E"c, "パリティ/オーバーフローフラグ(P/V=", "サインフラグ(S=") & If(CODE02_ST(1) < "8"c, "0", "1") & ")なら、"
+                MSG &= If(NEM1.ToUpper = "RET", "戻ります。", "「$" & CODE62_ST & CODE32_ST & If(NEM1.ToUpper = "JP", "」にジャンプします。", "」を呼び出します。")) & vbCrLf & 変化なし
+#End If
             ' Opcodes are matched as two upper-case hex digits. Every case starts with MSG =
             ' rather than &=, which discards the text from the previous selection. An opcode with
             ' no case leaves MSG untouched, so the earlier description is shown again.
@@ -2993,7 +3042,7 @@ Partial Module Module1
                 MSG &= "「SPレジスタ」と「符号付値」を加算または減算します。" & vbCrLf
                 MSG &= "結果を「SPレジスタ」へ返します。" & vbCrLf
                 MSG &= "※ #$00から7F は符号付で +00から+7F となります" & vbCrLf
-                MSG &= "※ #$80からFF は符号付で -00から-7F となります" & vbCrLf
+                MSG &= "※ #$80からFF は符号付で -80から-01 となります" & vbCrLf
                 MSG &= vbCrLf
                 MSG &= "SP ← SP ± 符号付値" & vbCrLf
                 MSG &= vbCrLf
@@ -3289,7 +3338,7 @@ Partial Module Module1
                 MSG &= "「SPレジスタ」と「符号付値」を加算または減算します。" & vbCrLf
                 MSG &= "結果を「HLレジスタ」へ返します。" & vbCrLf
                 MSG &= "※ #$00から7F は符号付で +00から+7F となります" & vbCrLf
-                MSG &= "※ #$80からFF は符号付で -00から-7F となります" & vbCrLf
+                MSG &= "※ #$80からFF は符号付で -80から-01 となります" & vbCrLf
                 MSG &= vbCrLf
                 MSG &= "HL ← SP ± 符号付値" & vbCrLf
                 MSG &= vbCrLf

@@ -375,8 +375,7 @@ Partial Module Module1
                 MSG = MSG & "N [減算をしない ：N=0、減算をした  ：N=1]" & vbCrLf
                 MSG = MSG & "Cy[実行前のbit0が入ります]" & vbCrLf
 
-            ' SWAP exchanges the two 4-bit halves. Its flag table uses the same "-" row as the
-            ' bit-reset groups, so the help reads "変化なし".
+            ' SWAP exchanges the two 4-bit halves. Z follows the result; N, H and Cy are cleared.
             Case "30", "31", "32", "33", "34", "35", "37"
                 MSG = "■SWAP " & NEM2 & vbCrLf
                 MSG = MSG & "「" & NEM2 & "レジスタ」を下位4ビットと上位4ビットに入れ替えます。" & vbCrLf
@@ -394,8 +393,8 @@ Partial Module Module1
                 MSG = MSG & vbCrLf
                 MSG = MSG & "■フラグレジスタ" & vbCrLf
                 MSG = MSG & "S：Z：-：H：-：P/V：N：Cy：" & vbCrLf
-                MSG = MSG & "-：-：-：-：-： - ：-： -：" & vbCrLf
-                MSG = MSG & "変化なし" & vbCrLf
+                MSG = MSG & "-：*：-：0：-： - ：0： 0：" & vbCrLf
+                MSG = MSG & "Z [結果が$00以外：Z=0、結果が$00   ：Z=1]" & vbCrLf
 
             Case "36"
                 MSG = "■SWAP " & NEM2 & vbCrLf
@@ -412,8 +411,8 @@ Partial Module Module1
                 MSG = MSG & vbCrLf
                 MSG = MSG & "■フラグレジスタ" & vbCrLf
                 MSG = MSG & "S：Z：-：H：-：P/V：N：Cy：" & vbCrLf
-                MSG = MSG & "-：-：-：-：-： - ：-： -：" & vbCrLf
-                MSG = MSG & "変化なし" & vbCrLf
+                MSG = MSG & "-：*：-：0：-： - ：0： 0：" & vbCrLf
+                MSG = MSG & "Z [結果が$00以外：Z=0、結果が$00   ：Z=1]" & vbCrLf
 
             ' SRL always feeds 0 into bit7, unlike SRA. The old bit0 goes to Cy.
             Case "38", "39", "3A", "3B", "3C", "3D", "3F"

@@ -313,10 +313,11 @@ Public Class 保存
                     ArData(0) = &H47 '"GBS"
                     ArData(1) = &H42
                     ArData(2) = &H53
+                    ArData(3) = 1 'バージョン
                     '06〜13
                     ArData(4) = 曲数
                     ' 16-bit header fields are stored low byte first. Header bytes not assigned
-                    ' here, including 3 and 5, stay 0 from array creation.
+                    ' here, including 5, stay 0 from array creation.
                     ArData(6) = ロードL
                     ArData(7) = ロードH 'ロードアドレス
                     ArData(8) = INITL

@@ -1360,7 +1360,8 @@ Public Class 論理演算
 
     ''' <summary>
     ''' Swaps the two halves of the value. In 1-byte mode these are the nibbles (0x1F gives 0xF1).
-    ''' In 2-byte mode they are the bytes (0x12AB gives 0xAB12). No flags are computed.
+    ''' In 2-byte mode they are the bytes (0x12AB gives 0xAB12). Z follows the result; H, N and C are
+    ''' cleared, as SWAP does on the GB CPU.
     ''' </summary>
     Sub swap()
         Dim MODE_8_16 As Integer '8ビットか16ビットかの指定
@@ -1394,11 +1395,15 @@ Public Class 論理演算
             Txt_表示3_1016進.Text = 計算10
             Txt_結果.Text = 計算16
             Txt_7BIT_S.Text = "-"
-            Txt_6BIT_Z.Text = "-"
-            Txt_4BIT_H.Text = "-"
+            If 計算10 = 0 Then
+                Txt_6BIT_Z.Text = 1
+            Else
+                Txt_6BIT_Z.Text = 0
+            End If
+            Txt_4BIT_H.Text = 0
             Txt_2BIT_P.Text = "-"
-            Txt_1BIT_N.Text = "-"
-            Txt_0BIT_C.Text = "-"
+            Txt_1BIT_N.Text = 0
+            Txt_0BIT_C.Text = 0
         Else
             Dim 進10実験 As Integer = Convert.ToInt32(Txt_入力1.Text)
             Dim 進10実験2 As Integer
@@ -1422,11 +1427,15 @@ Public Class 論理演算
             Txt_表示3_1016進.Text = 計算16
             Txt_結果.Text = 計算10
             Txt_7BIT_S.Text = "-"
-            Txt_6BIT_Z.Text = "-"
-            Txt_4BIT_H.Text = "-"
+            If 計算10 = 0 Then
+                Txt_6BIT_Z.Text = 1
+            Else
+                Txt_6BIT_Z.Text = 0
+            End If
+            Txt_4BIT_H.Text = 0
             Txt_2BIT_P.Text = "-"
-            Txt_1BIT_N.Text = "-"
-            Txt_0BIT_C.Text = "-"
+            Txt_1BIT_N.Text = 0
+            Txt_0BIT_C.Text = 0
         End If
     End Sub
 

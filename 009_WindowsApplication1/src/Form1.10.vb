@@ -32,9 +32,8 @@ Partial Public Class Form1
             逆アセ開始(&H4000 - 1, ROMアドレス + &H4000 - 1)
 
             タブ設定2_リスト3()
-            ' The M_MAP offset is the CPU start address minus 8000: C000 gives 4000 here, and E000
-            ' gives 6000 for list 4.
-            Array.Copy(ROM_DATA, ROM_START_ADDR, M_MAP, &H4000, &H4000)
+            ' M_MAP is indexed by CPU address: C000 here, and E000 for list 4.
+            Array.Copy(ROM_DATA, ROM_START_ADDR, M_MAP, &HC000, &H4000)
             ' With 固定, the box is cleared afterwards, so later calls skip this tab until it is
             ' checked again.
             If 固定 = True Then
@@ -60,7 +59,7 @@ Partial Public Class Form1
             逆アセ開始(&H2000 - 1, ROMアドレス + &H2000 - 1)
 
             タブ設定2_リスト4()
-            Array.Copy(ROM_DATA, ROM_START_ADDR, M_MAP, &H6000, &H2000)
+            Array.Copy(ROM_DATA, ROM_START_ADDR, M_MAP, &HE000, &H2000)
             If 固定 = True Then
                 CkBox_リスト4.Checked = False
             End If

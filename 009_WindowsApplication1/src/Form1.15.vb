@@ -438,4 +438,60 @@ Partial Public Class Form1
 		End If
 	End Sub
 
+	''' <summary>
+	''' Lists every offset where a 3-byte instruction's data operand falls in the bank-register range:
+	''' the CmbBox_BANK entry while that list is shown, else the two hex boxes. Entries read
+	''' "$8000:" one address, "$8000-:" its 8 KB window, "$8000/01:" or "$FC84-87:" an end that keeps
+	''' the start's upper digits, "$88/8F00:" $8800-$8F00, "$***0:" any address ending in 0.
+	''' </summary>
+	Public Sub ROM検索_バンク()
+		検索毎クリア()
+
+		Dim 見つけたか As Boolean = False
+		Dim 検索A As String
+		Dim 開始 As String
+		Dim 終了 As String
+		Dim 下位桁 As Integer = -1
+		If CmbBox_BANK.Visible = True Then
+			検索A = CmbBox_BANK.SelectedItem.ToString
+			Dim 範囲() As String = 検索A.Split(":"c)(0).Trim.TrimStart("$"c).Split("-"c, "/"c)
+			開始 = 範囲(0).PadRight(4, "0"c)
+			If 開始.StartsWith("*") Then
+				下位桁 = Convert.ToInt32(開始.Substring(3), 16)
+				開始 = "0000"
+				終了 = "FFFF"
+			ElseIf 範囲.Length = 1 Then
+				終了 = 開始
+			ElseIf 範囲(1) = "" Then
+				終了 = Hex(Convert.ToInt32(開始, 16) Or &H1FFF)
+			Else
+				終了 = 開始.Substring(0, 4 - 範囲(1).Length) & 範囲(1)
+			End If
+		Else
+			開始 = TextBox_バンクアドレス_開.Text
+			終了 = TextBox_バンクアドレス_終.Text
+			検索A = "$" & 開始 & "-$" & 終了
+		End If
+
+		Dim 検索開始番地 As Integer = Convert.ToInt32(開始, 16)
+		Dim 検索終了番地 As Integer = Convert.ToInt32(終了, 16)
+		Dim 番地 As Integer
+		For 検索中ROM_ADD2 As Integer = 0 To (PRG_SIZE_INT * 1024 - 3)
+			' Flag 1 marks the same absolute and absolute-indexed opcodes as the I/O search.
+			If opcode(ROM_DATA(検索中ROM_ADD2), 3) = "1" Then
+				番地 = ROM_DATA(検索中ROM_ADD2 + 2) * &H100 + ROM_DATA(検索中ROM_ADD2 + 1)
+				If 番地 >= 検索開始番地 AndAlso 番地 <= 検索終了番地 AndAlso (下位桁 = -1 OrElse (番地 And &HF) = 下位桁) Then
+					見つけたか = True
+					Dim 検索中A配列2 As String() = {Hex(検索中ROM_ADD2).PadLeft(6, "0"c), "$" + Hex(番地).PadLeft(4, "0"c)}
+					Me.ListView_ROMアドレス検索.Items.Add(New System.Windows.Forms.ListViewItem(検索中A配列2))
+				End If
+			End If
+		Next
+
+		If 見つけたか = False Then
+			Dim ListView_ROM検索_骨格A As String() = {"なし", 検索A}
+			Me.ListView_ROMアドレス検索.Items.Add(New System.Windows.Forms.ListViewItem(ListView_ROM検索_骨格A))
+		End If
+	End Sub
+
 End Class

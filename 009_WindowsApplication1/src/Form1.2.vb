@@ -8,7 +8,7 @@ Partial Public Class Form1
 #Region "変数(参照型)"
 
     ''ファイルデータ用
-    Public M_MAP(32767) As Byte ' .nes fileMemory
+    Public M_MAP(65535) As Byte ' .nes fileMemory (CPUアドレス)
 
 #End Region
 

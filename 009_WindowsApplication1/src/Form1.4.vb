@@ -225,6 +225,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub ToolStripMenuItem_デバッグ_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem_デバッグ.Click
+        デバッグ.ベクタ = &HFFFA     'カートリッジのベクタ
         デバッグ.Show()
     End Sub
 

@@ -189,7 +189,7 @@ Partial Public Class Form1
 
 
     ''' <summary>
-    ''' Lists $8000-$9FFF from the bank chosen in list 1's combo and copies it to M_MAP offset 0.
+    ''' Lists $8000-$9FFF from the bank chosen in list 1's combo and copies it to M_MAP at $8000.
     ''' There is no fixed option, so list 1 stays checked.
     ''' </summary>
     Sub 逆アセ_リスト1_8K_8000()
@@ -219,7 +219,7 @@ Partial Public Class Form1
             タブ設定2_リスト1()
             ' Throws when ROM_START_ADDR + 8192 runs past the end of ROM_DATA. The Catch in the
             ' button handler then skips every window not yet listed.
-            Array.Copy(ROM_DATA, ROM_START_ADDR, M_MAP, 0, 8192)
+            Array.Copy(ROM_DATA, ROM_START_ADDR, M_MAP, &H8000, 8192)
         End If
     End Sub
 
@@ -246,7 +246,7 @@ Partial Public Class Form1
             逆アセ開始(16383, ROMアドレス + 16384 - 1)
 
             タブ設定2_リスト1()
-            Array.Copy(ROM_DATA, ROM_START_ADDR, M_MAP, 0, 16384)
+            Array.Copy(ROM_DATA, ROM_START_ADDR, M_MAP, &H8000, 16384)
 
             ' A fixed bank is listed once and then unchecked, so later clicks skip this window and
             ' keep its listing and its M_MAP bytes.
@@ -277,7 +277,7 @@ Partial Public Class Form1
             逆アセ開始(32767, ROMアドレス + 32768 - 1)
 
             タブ設定2_リスト1()
-            Array.Copy(ROM_DATA, ROM_START_ADDR, M_MAP, 0, 32768)
+            Array.Copy(ROM_DATA, ROM_START_ADDR, M_MAP, &H8000, 32768)
         End If
     End Sub
 
@@ -351,14 +351,14 @@ Partial Public Class Form1
 
                 ' A 16K image goes into both halves, so $8000-$BFFF and $C000-$FFFF hold the same
                 ' bytes whichever start address was chosen.
-                Array.Copy(ROM_DATA, ROM_START_ADDR, M_MAP, 0, 16384)
-                Array.Copy(ROM_DATA, ROM_START_ADDR, M_MAP, 16384, 16384)
+                Array.Copy(ROM_DATA, ROM_START_ADDR, M_MAP, &H8000, 16384)
+                Array.Copy(ROM_DATA, ROM_START_ADDR, M_MAP, &HC000, 16384)
 
             Else
                 レングス_リスト別(0) = 32768 '8000
                 逆アセ開始(32767, ROMアドレス + 32768 - 1)
 
-                Array.Copy(ROM_DATA, ROM_START_ADDR, M_MAP, 0, 32768)
+                Array.Copy(ROM_DATA, ROM_START_ADDR, M_MAP, &H8000, 32768)
 
             End If
 
@@ -367,7 +367,7 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Offset 8192 in M_MAP is $A000 - $8000.
+    ''' M_MAP is indexed by CPU address, so this window goes to $A000.
     ''' </summary>
     Sub 逆アセ_リスト2_8K_A000(ByVal 固定 As Boolean)
         If CkBox_リスト2.Checked = True Then
@@ -391,7 +391,7 @@ Partial Public Class Form1
             逆アセ開始(8191, ROMアドレス + 8192 - 1)
 
             タブ設定2_リスト2()
-            Array.Copy(ROM_DATA, ROM_START_ADDR, M_MAP, 8192, 8192)
+            Array.Copy(ROM_DATA, ROM_START_ADDR, M_MAP, &HA000, 8192)
 
 
 
@@ -422,7 +422,7 @@ Partial Public Class Form1
             逆アセ開始(8191, ROMアドレス + 8192 - 1)
 
             タブ設定2_リスト2()
-            Array.Copy(ROM_DATA, ROM_START_ADDR, M_MAP, 16384, 8192)
+            Array.Copy(ROM_DATA, ROM_START_ADDR, M_MAP, &HC000, 8192)
 
             If 固定 = True Then
                 CkBox_リスト2.Checked = False
@@ -452,7 +452,7 @@ Partial Public Class Form1
             逆アセ開始(16383, ROMアドレス + 16384 - 1)
 
             タブ設定2_リスト2()
-            Array.Copy(ROM_DATA, ROM_START_ADDR, M_MAP, 8192, 16384)
+            Array.Copy(ROM_DATA, ROM_START_ADDR, M_MAP, &HA000, 16384)
 
 
             If 固定 = True Then
@@ -486,7 +486,7 @@ Partial Public Class Form1
             逆アセ開始(16383, ROMアドレス + 16384 - 1)
 
             タブ設定2_リスト2()
-            Array.Copy(ROM_DATA, ROM_START_ADDR, M_MAP, 16384, 16384)
+            Array.Copy(ROM_DATA, ROM_START_ADDR, M_MAP, &HC000, 16384)
 
             If 固定 = True Then
                 CkBox_リスト2.Checked = False
@@ -519,7 +519,7 @@ Partial Public Class Form1
 
 
             タブ設定2_リスト2()
-            Array.Copy(ROM_DATA, ROM_START_ADDR, M_MAP, 8192, 24576)
+            Array.Copy(ROM_DATA, ROM_START_ADDR, M_MAP, &HA000, 24576)
 
 
             If 固定 = True Then
@@ -549,7 +549,7 @@ Partial Public Class Form1
             逆アセ開始(8191, ROMアドレス + 8192 - 1)
 
             タブ設定2_リスト3()
-            Array.Copy(ROM_DATA, ROM_START_ADDR, M_MAP, 16384, 8192)
+            Array.Copy(ROM_DATA, ROM_START_ADDR, M_MAP, &HC000, 8192)
 
 
             If 固定 = True Then
@@ -579,7 +579,7 @@ Partial Public Class Form1
             逆アセ開始(8191, ROMアドレス + 8192 - 1)
 
             タブ設定2_リスト3()
-            Array.Copy(ROM_DATA, ROM_START_ADDR, M_MAP, 24576, 8192)
+            Array.Copy(ROM_DATA, ROM_START_ADDR, M_MAP, &HE000, 8192)
 
 
             If 固定 = True Then

@@ -912,7 +912,7 @@ Public Class 保存
                     fs.Write(WORK, 0, WORK.Length)
                     fs.Close()
 
-                    Dim WriteFile As New System.IO.StreamWriter(System.IO.Path.GetFileNameWithoutExtension(SaveFileDialog1.FileName) + "1.txt", False, System.Text.Encoding.GetEncoding(932))
+                    Dim WriteFile As New System.IO.StreamWriter(System.IO.Path.ChangeExtension(SaveFileDialog1.FileName, Nothing) + "1.txt", False, System.Text.Encoding.GetEncoding(932))
 
                     For LOOP_ = 0 To 最大選択行 - 2
                         ' One line per patched row: address, offset from the base in brackets, old
@@ -1083,7 +1083,7 @@ Public Class 保存
                     Dim 書込完了行 As Integer
                     書込完了行 = 書込番地LST.Length
 
-                    WriteFile = New System.IO.StreamWriter(System.IO.Path.GetFileNameWithoutExtension(SaveFileDialog1.FileName) + "2.txt", False, System.Text.Encoding.GetEncoding(932))
+                    WriteFile = New System.IO.StreamWriter(System.IO.Path.ChangeExtension(SaveFileDialog1.FileName, Nothing) + "2.txt", False, System.Text.Encoding.GetEncoding(932))
                     For LOOP_ = 0 To 書込完了行 - 2
                         WriteFile.WriteLine(書込番地LST(LOOP_) + " : " + 書込番地LST2(LOOP_))
                     Next

@@ -28,11 +28,11 @@ Public Class 行編集
         If type = 0 Then Exit Sub
         If TxtBox_add.Text = "" Then Exit Sub
         ' The empty Then branch lets a two-byte instruction fall through to the refresh when OPR1
-        ' is filled. A three-byte one refreshes if either operand is filled. One-byte instructions
+        ' is filled. A three-byte one refreshes only when both operands are filled. One-byte instructions
         ' and type 0 never refresh, because their operand text does not depend on the address.
         If type = 2 And TxtBox_OPR1.Text <> "" Then
         ElseIf type = 3 Then
-            If TxtBox_OPR1.Text = "" And TxtBox_OPR2.Text = "" Then Exit Sub
+            If TxtBox_OPR1.Text = "" Or TxtBox_OPR2.Text = "" Then Exit Sub
         Else
             Exit Sub
         End If
@@ -265,7 +265,7 @@ Public Class 行編集
         ElseIf Form1.TabControl1.SelectedIndex = 2 Then
             lv = Form1.ListView_リスト3_アセンブラ表示
         Else
-            lv = Form1.ListView_リスト4_アセンブラ表示
+            lv = Form1.リスト(3)
         End If
 
         ' An empty list exits without inserting, so a first row cannot be added here.
@@ -346,7 +346,7 @@ Public Class 行編集
         ElseIf Form1.TabControl1.SelectedIndex = 2 Then
             lv = Form1.ListView_リスト3_アセンブラ表示
         Else
-            lv = Form1.ListView_リスト4_アセンブラ表示
+            lv = Form1.リスト(3)
         End If
 
         If lv.Items.Count = 0 Then Exit Sub
@@ -490,7 +490,7 @@ Public Class 行編集
         ElseIf Form1.TabControl1.SelectedIndex = 2 Then
             lv = Form1.ListView_リスト3_アセンブラ表示
         Else
-            lv = Form1.ListView_リスト4_アセンブラ表示
+            lv = Form1.リスト(3)
         End If
 
         If lv.Items.Count = 0 Then Exit Sub
@@ -523,7 +523,7 @@ Public Class 行編集
         ElseIf Form1.TabControl1.SelectedIndex = 2 Then
             lv = Form1.ListView_リスト3_アセンブラ表示
         Else
-            lv = Form1.ListView_リスト4_アセンブラ表示
+            lv = Form1.リスト(3)
         End If
 
 
@@ -558,7 +558,7 @@ Public Class 行編集
         ElseIf Form1.TabControl1.SelectedIndex = 2 Then
             lv = Form1.ListView_リスト3_アセンブラ表示
         Else
-            lv = Form1.ListView_リスト4_アセンブラ表示
+            lv = Form1.リスト(3)
         End If
 
         If lv.Items.Count = 0 Then Exit Sub
@@ -616,7 +616,7 @@ Public Class 行編集
         ElseIf Form1.TabControl1.SelectedIndex = 2 Then
             lv = Form1.ListView_リスト3_アセンブラ表示
         Else
-            lv = Form1.ListView_リスト4_アセンブラ表示
+            lv = Form1.リスト(3)
         End If
 
         If lv.Items.Count = 0 Then Exit Sub

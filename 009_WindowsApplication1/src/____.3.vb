@@ -620,7 +620,7 @@ Public Class 論理演算
             Txt_結果.Text = Hex3
             Txt_N.Text = Binary3.Substring(0, 1)
 
-            If Stepnum1 >= 1 AndAlso Stepnum1 <= 127 AndAlso Stepnum3 >= 128 Then
+            If ((Stepnum1 Xor Stepnum3) And (Stepnum2 Xor Stepnum3) And &H80) <> 0 Then
                 Txt_V.Text = 1
             Else
                 Txt_V.Text = 0
@@ -680,7 +680,7 @@ Public Class 論理演算
             Txt_結果.Text = Stepnum3
             Txt_N.Text = Binary3.Substring(0, 1)
 
-            If Stepnum1 >= 1 AndAlso Stepnum1 <= 127 AndAlso Stepnum3 >= 128 Then
+            If ((Stepnum1 Xor Stepnum3) And (Stepnum2 Xor Stepnum3) And &H80) <> 0 Then
                 Txt_V.Text = 1
             Else
                 Txt_V.Text = 0
@@ -756,7 +756,7 @@ Public Class 論理演算
             Txt_N.Text = Binary3.Substring(0, 1)
             'V
             If Me.RB_SBC.Checked Then
-                If Stepnum1 >= 128 AndAlso Stepnum3 >= 1 AndAlso Stepnum3 <= 127 Then
+                If ((Stepnum1 Xor Stepnum2) And (Stepnum1 Xor Stepnum3) And &H80) <> 0 Then
                     Txt_V.Text = 1
                 Else
                     Txt_V.Text = 0
@@ -819,7 +819,7 @@ Public Class 論理演算
             Txt_N.Text = Binary3.Substring(0, 1)
             'V
             If Me.RB_SBC.Checked Then
-                If Stepnum1 >= 128 AndAlso Stepnum3 >= 1 AndAlso Stepnum3 <= 127 Then
+                If ((Stepnum1 Xor Stepnum2) And (Stepnum1 Xor Stepnum3) And &H80) <> 0 Then
                     Txt_V.Text = 1
                 Else
                     Txt_V.Text = 0
