@@ -7,12 +7,16 @@ Partial Public Class Form1
 
 #Region "変数宣言"
     Public Sub 拡張子判定()
-        ' Only exactly ".SPC" or ".spc" passes, so a mixed-case extension is ignored without a
-        ' message.
+        ' Only exactly ".SPC"/".spc" (a dump) or ".DSP"/".dsp" (a saved listing) passes, so a
+        ' mixed-case extension is ignored without a message.
         If (System.IO.Path.GetExtension(FullFileName) = ".SPC") OrElse (System.IO.Path.GetExtension(FullFileName) = ".spc") Then
 
             ファイル読込()
             ファイル読込後処理()
+
+        ElseIf (System.IO.Path.GetExtension(FullFileName) = ".DSP") OrElse (System.IO.Path.GetExtension(FullFileName) = ".dsp") Then
+
+            ファイル読込2()
 
         End If
     End Sub
@@ -152,7 +156,7 @@ Partial Public Class Form1
             ofd.FileName = ""
             ofd.InitialDirectory = ""
             ofd.Filter = _
-                    "SPCファイル(*.spc)|*.spc"
+                    "SPCファイル(*.spc)|*.spc|ファイル(*.dsp)|*.dsp"
             ofd.FilterIndex = 1
             ofd.Title = "SPCファイルを選択してください"
             ofd.RestoreDirectory = True

@@ -380,7 +380,7 @@ Partial Public Class Form1
             ElseIf (SPC(SPC_MAP_ROM(ROM_ADD), 3) = "3") Then                             ' オペレンド03
                 ST3 = SPC(SPC_MAP_ROM(ROM_ADD), 1) & BYTE1_H(ROM_ADD, 1) & SPC(SPC_MAP_ROM(ROM_ADD), 2)
             ElseIf (SPC(SPC_MAP_ROM(ROM_ADD), 3) = "4") Then                             ' オペレンド04
-                ST3 = SPC(SPC_MAP_ROM(ROM_ADD), 1) & BYTE1_H(ROM_ADD, 1) & SPC(SPC_MAP_ROM(ROM_ADD), 2) & BYTE1_H(ROM_ADD, 2)
+                ST3 = SPC(SPC_MAP_ROM(ROM_ADD), 1) & BYTE1_H(ROM_ADD, 2) & SPC(SPC_MAP_ROM(ROM_ADD), 2) & BYTE1_H(ROM_ADD, 1)
             ElseIf (SPC(SPC_MAP_ROM(ROM_ADD), 3) = "5") Then                             ' オペレンド05
                 ST3 = SPC(SPC_MAP_ROM(ROM_ADD), 1) & WORD_H(ROM_ADD, 1)
             ElseIf (SPC(SPC_MAP_ROM(ROM_ADD), 3) = "6") Then                             ' オペレンド06
@@ -469,34 +469,36 @@ Partial Public Class Form1
     Public Sub ST4_IO1()
         ' This reads the global ROMアドレス, which still points at the current opcode because it is
         ' called before アセンブラ表示. Bytes F8 and F9 match no entry, so ST4 stays at the "" set before
-        ' the call.
-        If (SPC_MAP_ROM(ROMアドレス + 1) = &HF0) Then
+        ' the call. Format 4 rows (dp,#imm) hold the destination in the second operand byte.
+        Dim IO As Integer = ROMアドレス + 1
+        If (SPC(SPC_MAP_ROM(ROMアドレス), 3) = "4") Then IO = ROMアドレス + 2
+        If (SPC_MAP_ROM(IO) = &HF0) Then
             ST4 = "(test)"
-        ElseIf (SPC_MAP_ROM(ROMアドレス + 1) = &HF1) Then
+        ElseIf (SPC_MAP_ROM(IO) = &HF1) Then
             ST4 = "Control"
-        ElseIf (SPC_MAP_ROM(ROMアドレス + 1) = &HF2) Then
+        ElseIf (SPC_MAP_ROM(IO) = &HF2) Then
             ST4 = "DSP Reg Add"
-        ElseIf (SPC_MAP_ROM(ROMアドレス + 1) = &HF3) Then
+        ElseIf (SPC_MAP_ROM(IO) = &HF3) Then
             ST4 = "DSP Reg Data"
-        ElseIf (SPC_MAP_ROM(ROMアドレス + 1) = &HF4) Then
+        ElseIf (SPC_MAP_ROM(IO) = &HF4) Then
             ST4 = "Port-0"
-        ElseIf (SPC_MAP_ROM(ROMアドレス + 1) = &HF5) Then
+        ElseIf (SPC_MAP_ROM(IO) = &HF5) Then
             ST4 = "Port-1"
-        ElseIf (SPC_MAP_ROM(ROMアドレス + 1) = &HF6) Then
+        ElseIf (SPC_MAP_ROM(IO) = &HF6) Then
             ST4 = "Port-2"
-        ElseIf (SPC_MAP_ROM(ROMアドレス + 1) = &HF7) Then
+        ElseIf (SPC_MAP_ROM(IO) = &HF7) Then
             ST4 = "Port-3"
-        ElseIf (SPC_MAP_ROM(ROMアドレス + 1) = &HFA) Then
+        ElseIf (SPC_MAP_ROM(IO) = &HFA) Then
             ST4 = "Timer-0"
-        ElseIf (SPC_MAP_ROM(ROMアドレス + 1) = &HFB) Then
+        ElseIf (SPC_MAP_ROM(IO) = &HFB) Then
             ST4 = "Timer-1"
-        ElseIf (SPC_MAP_ROM(ROMアドレス + 1) = &HFC) Then
+        ElseIf (SPC_MAP_ROM(IO) = &HFC) Then
             ST4 = "Timer-2"
-        ElseIf (SPC_MAP_ROM(ROMアドレス + 1) = &HFD) Then
+        ElseIf (SPC_MAP_ROM(IO) = &HFD) Then
             ST4 = "Counter-0"
-        ElseIf (SPC_MAP_ROM(ROMアドレス + 1) = &HFE) Then
+        ElseIf (SPC_MAP_ROM(IO) = &HFE) Then
             ST4 = "Counter-1"
-        ElseIf (SPC_MAP_ROM(ROMアドレス + 1) = &HFF) Then
+        ElseIf (SPC_MAP_ROM(IO) = &HFF) Then
             ST4 = "Counter-2"
         End If
     End Sub

@@ -273,7 +273,8 @@ Partial Public Class Form1
                     SPC_MAP_ROM(i) = &H1B OrElse SPC_MAP_ROM(i) = &H3B OrElse SPC_MAP_ROM(i) = &H5B OrElse SPC_MAP_ROM(i) = &H7B OrElse
                     SPC_MAP_ROM(i) = &H9B OrElse SPC_MAP_ROM(i) = &HBB OrElse SPC_MAP_ROM(i) = &HDE OrElse SPC_MAP_ROM(i) = &HD4 OrElse
                     SPC_MAP_ROM(i) = &HDB OrElse SPC_MAP_ROM(i) = &HD9 OrElse SPC_MAP_ROM(i) = &HD7 OrElse SPC_MAP_ROM(i) = &HC7 Then
-                    If SPC_MAP_ROM(i + 1) = TH Then
+                    ' Format 4 rows (dp,#imm) hold the destination in the second operand byte.
+                    If SPC_MAP_ROM(i + If(SPC(SPC_MAP_ROM(i), 3) = "4", 2, 1)) = TH Then
                         If1 = True
                         Dim Mes As String = IOWR
                         Dim msg(1) As String
@@ -512,12 +513,12 @@ kansi2:
             TXT1_2 = "JMP"
         End If
 
-        ' For example, a value of 3 gives HH = &H3000, so the scan covers &H3000 to &H3FFC.
+        ' For example, a value of 3 gives HH = &H3000, so the scan covers &H3000 to &H3FFD.
         Dim HH As Integer = Convert.ToInt32(Me.NumericUpDown_CALL別1000単位.Value * &H1000)
 
-        ' Stops 4 bytes short of the block end, since WORD_H reads the bytes after i. A block that
-        ' starts past the image end throws, and the caller catches it.
-        For i = HH To HH + &H1000 - &H4
+        ' Stops 3 bytes short of the block end, since WORD_H reads the two bytes after i. A block
+        ' that starts past the image end throws, and the caller catches it.
+        For i = HH To HH + &H1000 - &H3
             If NUM2 = 999 Then
 
                 If SPC_MAP_ROM(i) = NUM1 Then

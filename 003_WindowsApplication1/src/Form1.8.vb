@@ -661,7 +661,8 @@ Partial Public Class Form1
                 If (SPC_MAP_ROM(index) = &H10) OrElse (SPC_MAP_ROM(index) = &H2F) OrElse _
                 (SPC_MAP_ROM(index) = &H30) OrElse (SPC_MAP_ROM(index) = &H50) OrElse _
                 (SPC_MAP_ROM(index) = &H70) OrElse (SPC_MAP_ROM(index) = &H90) OrElse _
-                (SPC_MAP_ROM(index) = &HB0) OrElse (SPC_MAP_ROM(index) = &HD0) OrElse (SPC_MAP_ROM(index) = &HF0) Then
+                (SPC_MAP_ROM(index) = &HB0) OrElse (SPC_MAP_ROM(index) = &HD0) OrElse (SPC_MAP_ROM(index) = &HF0) OrElse _
+                (SPC_MAP_ROM(index) = &HFE) Then
                     ' For these opcodes the byte after the opcode is a signed displacement counted
                     ' from the end of the two-byte instruction, so the target is index + 2 +
                     ' displacement. A byte of 128 or more is negative: index - (255 - b) + 1
@@ -676,7 +677,7 @@ Partial Public Class Form1
                     End If
                 End If
                 '第二オペコード
-                If (SPC_MAP_ROM(index) = &H2E) OrElse (SPC_MAP_ROM(index) = &H6E) OrElse _
+                If (SPC_MAP_ROM(index) = &H2E) OrElse (SPC_MAP_ROM(index) = &H6E) OrElse (SPC_MAP_ROM(index) = &HDE) OrElse _
                 (SPC_MAP_ROM(index) = &H3) OrElse (SPC_MAP_ROM(index) = &H13) OrElse _
                 (SPC_MAP_ROM(index) = &H23) OrElse (SPC_MAP_ROM(index) = &H33) OrElse _
                 (SPC_MAP_ROM(index) = &H43) OrElse (SPC_MAP_ROM(index) = &H53) OrElse _

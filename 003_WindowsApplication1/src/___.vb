@@ -382,7 +382,7 @@ Public Class 行編集
         ElseIf Form1.SPC(数値, 3) = "3" Then
             TxtBox_mne2.Text = Form1.SPC(数値, 1) & OPR1.PadLeft(2, "0") & Form1.SPC(数値, 2)
         ElseIf Form1.SPC(数値, 3) = "4" Then
-            TxtBox_mne2.Text = Form1.SPC(数値, 1) & OPR1.PadLeft(2, "0") & Form1.SPC(数値, 2) & OPR2.PadLeft(2, "0")
+            TxtBox_mne2.Text = Form1.SPC(数値, 1) & OPR2.PadLeft(2, "0") & Form1.SPC(数値, 2) & OPR1.PadLeft(2, "0")
         ElseIf Form1.SPC(数値, 3) = "5" Then
             ' Values 5 and 6 print a 16-bit operand high byte first, that is OPR2 then OPR1.
             TxtBox_mne2.Text = Form1.SPC(数値, 1) & OPR2.PadLeft(2, "0") & OPR1.PadLeft(2, "0")

@@ -88,6 +88,8 @@ Public Class 再逆アセ
             d_L = 3
         ElseIf Mov_vl.Length = 14 Then
             d_L = 4
+        ElseIf Mov_vl.Length = 20 Then
+            d_L = 6
         End If
 
         Add_txt = ITEMS_s.Text
