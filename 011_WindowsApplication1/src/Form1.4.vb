@@ -325,7 +325,6 @@ Partial Public Class Form1
                             ' A negative displacement is printed as its size: &HFE gives 256 -
                             ' &HFE = 2, shown as (IX-02).
                             TMP = 256 - ArDataPCE(ROM_ADD + 2)
-                            TMP = TMP And 127
                             ST3 = "(IX" & "-" & Hex(TMP).PadLeft(2, "0") & ")"
                         End If
 
@@ -336,7 +335,6 @@ Partial Public Class Form1
                             ST3 = oc_DDCB(ArDataPCE(ROM_ADD + 3), 1) & "IX+" & Hex(ArDataPCE(ROM_ADD + 2)).PadLeft(2, "0") & ")"
                         Else
                             TMP = 256 - ArDataPCE(ROM_ADD + 2)
-                            TMP = TMP And 127
                             ST3 = oc_DDCB(ArDataPCE(ROM_ADD + 3), 1) & "IX" & "-" & Hex(TMP).PadLeft(2, "0") & ")"
                         End If
 
@@ -365,7 +363,6 @@ Partial Public Class Form1
                             ST3 = opcode_DD(ArDataPCE(ROM_ADD + 1), 1) & "+" & Hex(ArDataPCE(ROM_ADD + 2)).PadLeft(2, "0") & ")"
                         Else
                             TMP = 256 - ArDataPCE(ROM_ADD + 2)
-                            TMP = TMP And 127
                             ST3 = opcode_DD(ArDataPCE(ROM_ADD + 1), 1) & "-" & Hex(TMP).PadLeft(2, "0") & ")"
                         End If
 
@@ -375,7 +372,6 @@ Partial Public Class Form1
                             ST3 = "(IX+" & Hex(ArDataPCE(ROM_ADD + 2)).PadLeft(2, "0") & opcode_DD(ArDataPCE(ROM_ADD + 1), 1)
                         Else
                             TMP = 256 - ArDataPCE(ROM_ADD + 2)
-                            TMP = TMP And 127
                             ST3 = "(IX" & "-" & Hex(TMP).PadLeft(2, "0") & opcode_DD(ArDataPCE(ROM_ADD + 1), 1)
                         End If
 
@@ -395,7 +391,6 @@ Partial Public Class Form1
                             ST3 = "(IX+" & Hex(ArDataPCE(ROM_ADD + 2)).PadLeft(2, "0") & "),#$" & Hex(ArDataPCE(ROM_ADD + 3)).PadLeft(2, "0")
                         Else
                             TMP = 256 - ArDataPCE(ROM_ADD + 2)
-                            TMP = TMP And 127
                             ST3 = "(IX" & "-" & Hex(TMP).PadLeft(2, "0") & "),#$" & Hex(ArDataPCE(ROM_ADD + 3)).PadLeft(2, "0")
                         End If
 
@@ -499,7 +494,6 @@ Partial Public Class Form1
                             ST3 = "(IY+" & Hex(ArDataPCE(ROM_ADD + 2)).PadLeft(2, "0") & ")"
                         Else
                             TMP = 256 - ArDataPCE(ROM_ADD + 2)
-                            TMP = TMP And 127
                             ST3 = "(IY" & "-" & Hex(TMP).PadLeft(2, "0") & ")"
                         End If
 
@@ -510,7 +504,6 @@ Partial Public Class Form1
                             ST3 = oc_DDCB(ArDataPCE(ROM_ADD + 3), 1) & "IY+" & Hex(ArDataPCE(ROM_ADD + 2)).PadLeft(2, "0") & ")"
                         Else
                             TMP = 256 - ArDataPCE(ROM_ADD + 2)
-                            TMP = TMP And 127
                             ST3 = oc_DDCB(ArDataPCE(ROM_ADD + 3), 1) & "IY" & "-" & Hex(TMP).PadLeft(2, "0") & ")"
                         End If
 
@@ -538,7 +531,6 @@ Partial Public Class Form1
                             ST3 = opcode_FD(ArDataPCE(ROM_ADD + 1), 1) & "+" & Hex(ArDataPCE(ROM_ADD + 2)).PadLeft(2, "0") & ")"
                         Else
                             TMP = 256 - ArDataPCE(ROM_ADD + 2)
-                            TMP = TMP And 127
                             ST3 = opcode_FD(ArDataPCE(ROM_ADD + 1), 1) & "-" & Hex(TMP).PadLeft(2, "0") & ")"
                         End If
 
@@ -548,7 +540,6 @@ Partial Public Class Form1
                             ST3 = "(IY+" & Hex(ArDataPCE(ROM_ADD + 2)).PadLeft(2, "0") & opcode_FD(ArDataPCE(ROM_ADD + 1), 1)
                         Else
                             TMP = 256 - ArDataPCE(ROM_ADD + 2)
-                            TMP = TMP And 127
                             ST3 = "(IY" & "-" & Hex(TMP).PadLeft(2, "0") & opcode_FD(ArDataPCE(ROM_ADD + 1), 1)
                         End If
 
@@ -565,7 +556,6 @@ Partial Public Class Form1
                             ST3 = "(IY+" & Hex(ArDataPCE(ROM_ADD + 2)).PadLeft(2, "0") & "),#$" & Hex(ArDataPCE(ROM_ADD + 3)).PadLeft(2, "0")
                         Else
                             TMP = 256 - ArDataPCE(ROM_ADD + 2)
-                            TMP = TMP And 127
                             ST3 = "(IY" & "-" & Hex(TMP).PadLeft(2, "0") & "),#$" & Hex(ArDataPCE(ROM_ADD + 3)).PadLeft(2, "0")
                         End If
 

@@ -62,8 +62,8 @@ Partial Public Class Form1
         ComboBox_レジスタ.Items.Add("IN *,(C) (*:B-A ALL)")
         ComboBox_レジスタ.Items.Add("OUTI")
         ComboBox_レジスタ.Items.Add("OUTD")
-        ComboBox_レジスタ.Items.Add("OUTIR")
-        ComboBox_レジスタ.Items.Add("OUTDR")
+        ComboBox_レジスタ.Items.Add("OTIR")
+        ComboBox_レジスタ.Items.Add("OTDR")
         ComboBox_レジスタ.Items.Add("OUTI-DR")
         ComboBox_レジスタ.Items.Add("INI")
         ComboBox_レジスタ.Items.Add("IND")
@@ -398,13 +398,13 @@ Partial Public Class Form1
             ba = &HED
             l1 = &HB3
             l2 = &HB3
-            検索名 = "OUTIR"
+            検索名 = "OTIR"
             cnt = 1
         ElseIf ComboBox_レジスタ.SelectedIndex = 56 Then
             ba = &HED
             l1 = &HBB
             l2 = &HBB
-            検索名 = "OUTDR"
+            検索名 = "OTDR"
             cnt = 1
 
         ElseIf ComboBox_レジスタ.SelectedIndex = 57 Then

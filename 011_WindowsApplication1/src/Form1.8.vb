@@ -247,7 +247,7 @@ Partial Public Class Form1
             ' This uses the same bounds and whole-image scan as the CALL search.
             For IX = 0 To ArDataPCE.Length - 3
                 ' These are the Z80 JP nn and JP cc,nn opcodes checked here.
-                If ArDataPCE(IX) = 194 OrElse ArDataPCE(IX) = 195 OrElse ArDataPCE(IX) = 202 OrElse ArDataPCE(IX) = 210 OrElse ArDataPCE(IX) = 218 OrElse ArDataPCE(IX) = 226 OrElse ArDataPCE(IX) = 242 OrElse ArDataPCE(IX) = 250 Then
+                If ArDataPCE(IX) = 194 OrElse ArDataPCE(IX) = 195 OrElse ArDataPCE(IX) = 202 OrElse ArDataPCE(IX) = 210 OrElse ArDataPCE(IX) = 218 OrElse ArDataPCE(IX) = 226 OrElse ArDataPCE(IX) = 234 OrElse ArDataPCE(IX) = 242 OrElse ArDataPCE(IX) = 250 Then
                     If ArDataPCE(IX + 1) = UP AndAlso ArDataPCE(IX + 2) = LO Then
                         FLG = True
                         Dim ARY() As String = {Hex(IX).PadLeft(6, "0"), "JP:" & HHA}

@@ -1222,7 +1222,7 @@ Partial Module Module1
                 MSG = MSG & "N [減算をしない ：N=0、減算をした  ：N=1]" & vbCrLf
 
             Case "B3"
-                MSG = "■OUTIR" & vbCrLf
+                MSG = "■OTIR" & vbCrLf
                 MSG = MSG & "C  : I/Oポート指定" & vbCrLf
                 MSG = MSG & "B  : ループ回数" & vbCrLf
                 MSG = MSG & "HL : データ取得先アドレス" & vbCrLf
@@ -1318,7 +1318,7 @@ Partial Module Module1
                 MSG = MSG & "N [減算をしない ：N=0、減算をした  ：N=1]" & vbCrLf
 
             Case "BB"
-                MSG = "■OUTDR" & vbCrLf
+                MSG = "■OTDR" & vbCrLf
                 MSG = MSG & "C  : I/Oポート指定" & vbCrLf
                 MSG = MSG & "B  : ループ回数" & vbCrLf
                 MSG = MSG & "HL : データ取得先アドレス" & vbCrLf

@@ -193,9 +193,9 @@ Partial Module Module1
                 MSG = MSG & "( " & IXIY & " ± 符号付値 ) ← ( " & IXIY & " ± 符号付値 ) + 1" & vbCrLf
                 ' These three displacement note lines recur word for word in every indexed case
                 ' below.
-                MSG += "※[00/80  : 符号付値は 00]" & vbCrLf
+                MSG += "※[00     : 符号付値は 00]" & vbCrLf
                 MSG += "※[01～7F : 符号付値は +01～+7F]" & vbCrLf
-                MSG += "※[81～FF : 符号付値は -7F～-01]" & vbCrLf
+                MSG += "※[80～FF : 符号付値は -80～-01]" & vbCrLf
                 MSG += vbCrLf
                 MSG += "■例" & vbCrLf
                 ' Every indexed example loads the register with C000 and uses displacement +02, so
@@ -223,9 +223,9 @@ Partial Module Module1
                 MSG = MSG & "結果を「(" & IXIY & "レジスタ±符号付値)のメモリ」に返します。" & vbCrLf
                 MSG += vbCrLf
                 MSG = MSG & "( " & IXIY & " ± 符号付値 ) ← ( " & IXIY & " ± 符号付値 ) - 1" & vbCrLf
-                MSG += "※[00/80  : 符号付値は 00]" & vbCrLf
+                MSG += "※[00     : 符号付値は 00]" & vbCrLf
                 MSG += "※[01～7F : 符号付値は +01～+7F]" & vbCrLf
-                MSG += "※[81～FF : 符号付値は -7F～-01]" & vbCrLf
+                MSG += "※[80～FF : 符号付値は -80～-01]" & vbCrLf
                 MSG += vbCrLf
                 MSG += "■例" & vbCrLf
                 MSG = MSG & "LD  " & IXIY & ",#$C000    ; " & IXIY & "=C000" & vbCrLf
@@ -252,9 +252,9 @@ Partial Module Module1
                 MSG = MSG & "「(" & IXIY & "レジスタ±符号付値)のメモリ」に「即値" & CODE92_ST & "」を転送します。" & vbCrLf
                 MSG += vbCrLf
                 MSG = MSG & "( " & IXIY & " ± 符号付値 ) ← 即値" & vbCrLf
-                MSG += "※[00/80  : 符号付値は 00]" & vbCrLf
+                MSG += "※[00     : 符号付値は 00]" & vbCrLf
                 MSG += "※[01～7F : 符号付値は +01～+7F]" & vbCrLf
-                MSG += "※[81～FF : 符号付値は -7F～-01]" & vbCrLf
+                MSG += "※[80～FF : 符号付値は -80～-01]" & vbCrLf
                 MSG += vbCrLf
                 MSG += "■例" & vbCrLf
                 MSG = MSG & "LD  " & IXIY & ",#$C000    ; " & IXIY & "=C000" & vbCrLf
@@ -294,9 +294,9 @@ Partial Module Module1
                 MSG = MSG & "「Bレジスタ」に「(" & IXIY & "レジスタ±符号付値)のメモリ」を転送します。" & vbCrLf
                 MSG += vbCrLf
                 MSG = MSG & "B ← ( " & IXIY & " ± 符号付値 )" & vbCrLf
-                MSG += "※[00/80  : 符号付値は 00]" & vbCrLf
+                MSG += "※[00     : 符号付値は 00]" & vbCrLf
                 MSG += "※[01～7F : 符号付値は +01～+7F]" & vbCrLf
-                MSG += "※[81～FF : 符号付値は -7F～-01]" & vbCrLf
+                MSG += "※[80～FF : 符号付値は -80～-01]" & vbCrLf
                 MSG += vbCrLf
                 MSG += "■例" & vbCrLf
                 MSG = MSG & "LD  " & IXIY & ",#$C000    ; " & IXIY & "=C000" & vbCrLf
@@ -313,9 +313,9 @@ Partial Module Module1
                 MSG = MSG & "「Cレジスタ」に「(" & IXIY & "レジスタ±符号付値)のメモリ」を転送します。" & vbCrLf
                 MSG += vbCrLf
                 MSG = MSG & "C ← ( " & IXIY & " ± 符号付値 )" & vbCrLf
-                MSG += "※[00/80  : 符号付値は 00]" & vbCrLf
+                MSG += "※[00     : 符号付値は 00]" & vbCrLf
                 MSG += "※[01～7F : 符号付値は +01～+7F]" & vbCrLf
-                MSG += "※[81～FF : 符号付値は -7F～-01]" & vbCrLf
+                MSG += "※[80～FF : 符号付値は -80～-01]" & vbCrLf
                 MSG += vbCrLf
                 MSG += "■例" & vbCrLf
                 MSG = MSG & "LD  " & IXIY & ",#$C000    ; " & IXIY & "=C000" & vbCrLf
@@ -332,9 +332,9 @@ Partial Module Module1
                 MSG = MSG & "「Dレジスタ」に「(" & IXIY & "レジスタ±符号付値)のメモリ」を転送します。" & vbCrLf
                 MSG += vbCrLf
                 MSG = MSG & "D ← ( " & IXIY & " ± 符号付値 )" & vbCrLf
-                MSG += "※[00/80  : 符号付値は 00]" & vbCrLf
+                MSG += "※[00     : 符号付値は 00]" & vbCrLf
                 MSG += "※[01～7F : 符号付値は +01～+7F]" & vbCrLf
-                MSG += "※[81～FF : 符号付値は -7F～-01]" & vbCrLf
+                MSG += "※[80～FF : 符号付値は -80～-01]" & vbCrLf
                 MSG += vbCrLf
                 MSG += "■例" & vbCrLf
                 MSG = MSG & "LD  " & IXIY & ",#$C000    ; " & IXIY & "=C000" & vbCrLf
@@ -351,9 +351,9 @@ Partial Module Module1
                 MSG = MSG & "「Eレジスタ」に「(" & IXIY & "レジスタ±符号付値)のメモリ」を転送します。" & vbCrLf
                 MSG += vbCrLf
                 MSG = MSG & "E ← ( " & IXIY & " ± 符号付値 )" & vbCrLf
-                MSG += "※[00/80  : 符号付値は 00]" & vbCrLf
+                MSG += "※[00     : 符号付値は 00]" & vbCrLf
                 MSG += "※[01～7F : 符号付値は +01～+7F]" & vbCrLf
-                MSG += "※[81～FF : 符号付値は -7F～-01]" & vbCrLf
+                MSG += "※[80～FF : 符号付値は -80～-01]" & vbCrLf
                 MSG += vbCrLf
                 MSG += "■例" & vbCrLf
                 MSG = MSG & "LD  " & IXIY & ",#$C000    ; " & IXIY & "=C000" & vbCrLf
@@ -370,9 +370,9 @@ Partial Module Module1
                 MSG = MSG & "「Hレジスタ」に「(" & IXIY & "レジスタ±符号付値)のメモリ」を転送します。" & vbCrLf
                 MSG += vbCrLf
                 MSG = MSG & "H ← ( " & IXIY & " ± 符号付値 )" & vbCrLf
-                MSG += "※[00/80  : 符号付値は 00]" & vbCrLf
+                MSG += "※[00     : 符号付値は 00]" & vbCrLf
                 MSG += "※[01～7F : 符号付値は +01～+7F]" & vbCrLf
-                MSG += "※[81～FF : 符号付値は -7F～-01]" & vbCrLf
+                MSG += "※[80～FF : 符号付値は -80～-01]" & vbCrLf
                 MSG += vbCrLf
                 MSG += "■例" & vbCrLf
                 MSG = MSG & "LD  " & IXIY & ",#$C000    ; " & IXIY & "=C000" & vbCrLf
@@ -389,9 +389,9 @@ Partial Module Module1
                 MSG = MSG & "「Lレジスタ」に「(" & IXIY & "レジスタ±符号付値)のメモリ」を転送します。" & vbCrLf
                 MSG += vbCrLf
                 MSG = MSG & "L ← ( " & IXIY & " ± 符号付値 )" & vbCrLf
-                MSG += "※[00/80  : 符号付値は 00]" & vbCrLf
+                MSG += "※[00     : 符号付値は 00]" & vbCrLf
                 MSG += "※[01～7F : 符号付値は +01～+7F]" & vbCrLf
-                MSG += "※[81～FF : 符号付値は -7F～-01]" & vbCrLf
+                MSG += "※[80～FF : 符号付値は -80～-01]" & vbCrLf
                 MSG += vbCrLf
                 MSG += "■例" & vbCrLf
                 MSG = MSG & "LD  " & IXIY & ",#$C000    ; " & IXIY & "=C000" & vbCrLf
@@ -411,9 +411,9 @@ Partial Module Module1
                 MSG = MSG & "「(" & IXIY & "レジスタ±符号付値)のメモリ」に「Bレジスタ」を転送します。" & vbCrLf
                 MSG += vbCrLf
                 MSG = MSG & "( " & IXIY & " ± 符号付値 ) ← B" & vbCrLf
-                MSG += "※[00/80  : 符号付値は 00]" & vbCrLf
+                MSG += "※[00     : 符号付値は 00]" & vbCrLf
                 MSG += "※[01～7F : 符号付値は +01～+7F]" & vbCrLf
-                MSG += "※[81～FF : 符号付値は -7F～-01]" & vbCrLf
+                MSG += "※[80～FF : 符号付値は -80～-01]" & vbCrLf
                 MSG += vbCrLf
                 MSG += "■例" & vbCrLf
                 MSG += "LD  B,#$98      ; B=98" & vbCrLf
@@ -430,9 +430,9 @@ Partial Module Module1
                 MSG = MSG & "「(" & IXIY & "レジスタ±符号付値)のメモリ」に「Cレジスタ」を転送します。" & vbCrLf
                 MSG += vbCrLf
                 MSG = MSG & "( " & IXIY & " ± 符号付値 ) ← C" & vbCrLf
-                MSG += "※[00/80  : 符号付値は 00]" & vbCrLf
+                MSG += "※[00     : 符号付値は 00]" & vbCrLf
                 MSG += "※[01～7F : 符号付値は +01～+7F]" & vbCrLf
-                MSG += "※[81～FF : 符号付値は -7F～-01]" & vbCrLf
+                MSG += "※[80～FF : 符号付値は -80～-01]" & vbCrLf
                 MSG += vbCrLf
                 MSG += "■例" & vbCrLf
                 MSG += "LD  C,#$98      ; C=98" & vbCrLf
@@ -449,9 +449,9 @@ Partial Module Module1
                 MSG = MSG & "「(" & IXIY & "レジスタ±符号付値)のメモリ」に「Dレジスタ」を転送します。" & vbCrLf
                 MSG += vbCrLf
                 MSG = MSG & "( " & IXIY & " ± 符号付値 ) ← D" & vbCrLf
-                MSG += "※[00/80  : 符号付値は 00]" & vbCrLf
+                MSG += "※[00     : 符号付値は 00]" & vbCrLf
                 MSG += "※[01～7F : 符号付値は +01～+7F]" & vbCrLf
-                MSG += "※[81～FF : 符号付値は -7F～-01]" & vbCrLf
+                MSG += "※[80～FF : 符号付値は -80～-01]" & vbCrLf
                 MSG += vbCrLf
                 MSG += "■例" & vbCrLf
                 MSG += "LD  D,#$98      ; D=98" & vbCrLf
@@ -468,9 +468,9 @@ Partial Module Module1
                 MSG = MSG & "「(" & IXIY & "レジスタ±符号付値)のメモリ」に「Eレジスタ」を転送します。" & vbCrLf
                 MSG += vbCrLf
                 MSG = MSG & "( " & IXIY & " ± 符号付値 ) ← E" & vbCrLf
-                MSG += "※[00/80  : 符号付値は 00]" & vbCrLf
+                MSG += "※[00     : 符号付値は 00]" & vbCrLf
                 MSG += "※[01～7F : 符号付値は +01～+7F]" & vbCrLf
-                MSG += "※[81～FF : 符号付値は -7F～-01]" & vbCrLf
+                MSG += "※[80～FF : 符号付値は -80～-01]" & vbCrLf
                 MSG += vbCrLf
                 MSG += "■例" & vbCrLf
                 MSG += "LD  E,#$98      ; E=98" & vbCrLf
@@ -487,9 +487,9 @@ Partial Module Module1
                 MSG = MSG & "「(" & IXIY & "レジスタ±符号付値)のメモリ」に「Hレジスタ」を転送します。" & vbCrLf
                 MSG += vbCrLf
                 MSG = MSG & "( " & IXIY & " ± 符号付値 ) ← H" & vbCrLf
-                MSG += "※[00/80  : 符号付値は 00]" & vbCrLf
+                MSG += "※[00     : 符号付値は 00]" & vbCrLf
                 MSG += "※[01～7F : 符号付値は +01～+7F]" & vbCrLf
-                MSG += "※[81～FF : 符号付値は -7F～-01]" & vbCrLf
+                MSG += "※[80～FF : 符号付値は -80～-01]" & vbCrLf
                 MSG += vbCrLf
                 MSG += "■例" & vbCrLf
                 MSG += "LD  H,#$98      ; H=98" & vbCrLf
@@ -506,9 +506,9 @@ Partial Module Module1
                 MSG = MSG & "「(" & IXIY & "レジスタ±符号付値)のメモリ」に「Lレジスタ」を転送します。" & vbCrLf
                 MSG += vbCrLf
                 MSG = MSG & "( " & IXIY & " ± 符号付値 ) ← L" & vbCrLf
-                MSG += "※[00/80  : 符号付値は 00]" & vbCrLf
+                MSG += "※[00     : 符号付値は 00]" & vbCrLf
                 MSG += "※[01～7F : 符号付値は +01～+7F]" & vbCrLf
-                MSG += "※[81～FF : 符号付値は -7F～-01]" & vbCrLf
+                MSG += "※[80～FF : 符号付値は -80～-01]" & vbCrLf
                 MSG += vbCrLf
                 MSG += "■例" & vbCrLf
                 MSG += "LD  L,#$98      ; L=98" & vbCrLf
@@ -525,9 +525,9 @@ Partial Module Module1
                 MSG = MSG & "「(" & IXIY & "レジスタ±符号付値)のメモリ」に「Aレジスタ」を転送します。" & vbCrLf
                 MSG += vbCrLf
                 MSG = MSG & "( " & IXIY & " ± 符号付値 ) ← A" & vbCrLf
-                MSG += "※[00/80  : 符号付値は 00]" & vbCrLf
+                MSG += "※[00     : 符号付値は 00]" & vbCrLf
                 MSG += "※[01～7F : 符号付値は +01～+7F]" & vbCrLf
-                MSG += "※[81～FF : 符号付値は -7F～-01]" & vbCrLf
+                MSG += "※[80～FF : 符号付値は -80～-01]" & vbCrLf
                 MSG += vbCrLf
                 MSG += "■例" & vbCrLf
                 MSG += "LD  A,#$98      ; A=98" & vbCrLf
@@ -544,9 +544,9 @@ Partial Module Module1
                 MSG = MSG & "「Aレジスタ」に「(" & IXIY & "レジスタ±符号付値)のメモリ」を転送します。" & vbCrLf
                 MSG += vbCrLf
                 MSG = MSG & "A ← ( " & IXIY & " ± 符号付値 )" & vbCrLf
-                MSG += "※[00/80  : 符号付値は 00]" & vbCrLf
+                MSG += "※[00     : 符号付値は 00]" & vbCrLf
                 MSG += "※[01～7F : 符号付値は +01～+7F]" & vbCrLf
-                MSG += "※[81～FF : 符号付値は -7F～-01]" & vbCrLf
+                MSG += "※[80～FF : 符号付値は -80～-01]" & vbCrLf
                 MSG += vbCrLf
                 MSG += "■例" & vbCrLf
                 MSG = MSG & "LD  " & IXIY & ",#$C000    ; " & IXIY & "=C000" & vbCrLf
@@ -566,9 +566,9 @@ Partial Module Module1
                 MSG += "「結果を「Aレジスタ」に返します。" & vbCrLf
                 MSG += vbCrLf
                 MSG = MSG & "A ← A + ( " & IXIY & " ± 符号付値 )" & vbCrLf
-                MSG += "※[00/80  : 符号付値は 00]" & vbCrLf
+                MSG += "※[00     : 符号付値は 00]" & vbCrLf
                 MSG += "※[01～7F : 符号付値は +01～+7F]" & vbCrLf
-                MSG += "※[81～FF : 符号付値は -7F～-01]" & vbCrLf
+                MSG += "※[80～FF : 符号付値は -80～-01]" & vbCrLf
                 MSG += vbCrLf
                 MSG += "■例" & vbCrLf
                 MSG += "LD  A,#$55       ; A=55" & vbCrLf
@@ -591,9 +591,9 @@ Partial Module Module1
                 MSG += "結果を「Aレジスタ」に返します。" & vbCrLf
                 MSG += vbCrLf
                 MSG = MSG & "A ← A + ( " & IXIY & " ± 符号付値 ) + Cy" & vbCrLf
-                MSG += "※[00/80  : 符号付値は 00]" & vbCrLf
+                MSG += "※[00     : 符号付値は 00]" & vbCrLf
                 MSG += "※[01～7F : 符号付値は +01～+7F]" & vbCrLf
-                MSG += "※[81～FF : 符号付値は -7F～-01]" & vbCrLf
+                MSG += "※[80～FF : 符号付値は -80～-01]" & vbCrLf
                 MSG += vbCrLf
                 MSG += "■例1 実行前のキャリーが0の場合" & vbCrLf
                 MSG += "LD  A,#$25       ; A=25" & vbCrLf
@@ -631,9 +631,9 @@ Partial Module Module1
                 MSG += "結果を「Aレジスタ」に返します。" & vbCrLf
                 MSG += vbCrLf
                 MSG = MSG & "A ← A - ( " & IXIY & " ± 符号付値 )" & vbCrLf
-                MSG += "※[00/80  : 符号付値は 00]" & vbCrLf
+                MSG += "※[00     : 符号付値は 00]" & vbCrLf
                 MSG += "※[01～7F : 符号付値は +01～+7F]" & vbCrLf
-                MSG += "※[81～FF : 符号付値は -7F～-01]" & vbCrLf
+                MSG += "※[80～FF : 符号付値は -80～-01]" & vbCrLf
                 MSG += vbCrLf
                 MSG += "■例" & vbCrLf
                 MSG += "LD  A,#$46 ; A=46" & vbCrLf
@@ -660,9 +660,9 @@ Partial Module Module1
                 MSG += "結果を「Aレジスタ」に返します。" & vbCrLf
                 MSG += vbCrLf
                 MSG = MSG & "A ← A - ( " & IXIY & " ± 符号付値 ) - Cy" & vbCrLf
-                MSG += "※[00/80  : 符号付値は 00]" & vbCrLf
+                MSG += "※[00     : 符号付値は 00]" & vbCrLf
                 MSG += "※[01～7F : 符号付値は +01～+7F]" & vbCrLf
-                MSG += "※[81～FF : 符号付値は -7F～-01]" & vbCrLf
+                MSG += "※[80～FF : 符号付値は -80～-01]" & vbCrLf
                 MSG += vbCrLf
                 MSG += "■例1 実行前のキャリーが0の場合" & vbCrLf
                 MSG += "LD  A,#$46       ; A=46" & vbCrLf
@@ -696,9 +696,9 @@ Partial Module Module1
                 MSG += "結果を「Aレジスタ」に返します。" & vbCrLf
                 MSG += vbCrLf
                 MSG = MSG & "A ← A AND ( " & IXIY & " ± 符号付値 )" & vbCrLf
-                MSG += "※[00/80  : 符号付値は 00]" & vbCrLf
+                MSG += "※[00     : 符号付値は 00]" & vbCrLf
                 MSG += "※[01～7F : 符号付値は +01～+7F]" & vbCrLf
-                MSG += "※[81～FF : 符号付値は -7F～-01]" & vbCrLf
+                MSG += "※[80～FF : 符号付値は -80～-01]" & vbCrLf
                 MSG += vbCrLf
                 MSG += "■AND 真理値表" & vbCrLf
                 MSG += "A B OUT" & vbCrLf
@@ -732,9 +732,9 @@ Partial Module Module1
                 MSG += "結果を「Aレジスタ」に返します。" & vbCrLf
                 MSG += vbCrLf
                 MSG = MSG & "A ← A XOR ( " & IXIY & " ± 符号付値 )" & vbCrLf
-                MSG += "※[00/80  : 符号付値は 00]" & vbCrLf
+                MSG += "※[00     : 符号付値は 00]" & vbCrLf
                 MSG += "※[01～7F : 符号付値は +01～+7F]" & vbCrLf
-                MSG += "※[81～FF : 符号付値は -7F～-01]" & vbCrLf
+                MSG += "※[80～FF : 符号付値は -80～-01]" & vbCrLf
                 MSG += vbCrLf
                 MSG += "■XOR 真理値表" & vbCrLf
                 MSG += "A B OUT" & vbCrLf
@@ -767,9 +767,9 @@ Partial Module Module1
                 MSG += "結果を「Aレジスタ」に返します。" & vbCrLf
                 MSG += vbCrLf
                 MSG = MSG & "A ← A OR ( " & IXIY & " ± 符号付値 )" & vbCrLf
-                MSG += "※[00/80  : 符号付値は 00]" & vbCrLf
+                MSG += "※[00     : 符号付値は 00]" & vbCrLf
                 MSG += "※[01～7F : 符号付値は +01～+7F]" & vbCrLf
-                MSG += "※[81～FF : 符号付値は -7F～-01]" & vbCrLf
+                MSG += "※[80～FF : 符号付値は -80～-01]" & vbCrLf
                 MSG += vbCrLf
                 MSG += "■OR 真理値表" & vbCrLf
                 MSG += "A B OUT" & vbCrLf
@@ -804,9 +804,9 @@ Partial Module Module1
                 MSG += "結果をフラグへ返します。(フラグのみ変化)" & vbCrLf
                 MSG += vbCrLf
                 MSG = MSG & "[S Z H V N Cy] ← A - ( " & IXIY & " ± 符号付値)" & vbCrLf
-                MSG += "※[00/80  : 符号付値は 00]" & vbCrLf
+                MSG += "※[00     : 符号付値は 00]" & vbCrLf
                 MSG += "※[01～7F : 符号付値は +01～+7F]" & vbCrLf
-                MSG += "※[81～FF : 符号付値は -7F～-01]" & vbCrLf
+                MSG += "※[80～FF : 符号付値は -80～-01]" & vbCrLf
                 MSG += vbCrLf
                 MSG += "■例1" & vbCrLf
                 MSG += "LD  A,#$55       ; A=55" & vbCrLf
@@ -854,9 +854,9 @@ Partial Module Module1
 
                         MSG += "Cy << M << bit7" & vbCrLf
                         MSG += vbCrLf
-                        MSG += "※[00/80  : 符号付値は 00]" & vbCrLf
+                        MSG += "※[00     : 符号付値は 00]" & vbCrLf
                         MSG += "※[01～7F : 符号付値は +01～+7F]" & vbCrLf
-                        MSG += "※[81～FF : 符号付値は -7F～-01]" & vbCrLf
+                        MSG += "※[80～FF : 符号付値は -80～-01]" & vbCrLf
                         MSG += vbCrLf
                         MSG += "■例" & vbCrLf
                         MSG = MSG & "LD  " & IXIY & ",#$C000    ; " & IXIY & "=C000" & vbCrLf
@@ -886,9 +886,9 @@ Partial Module Module1
 
                         MSG += "bit0 >> M >> Cy" & vbCrLf
                         MSG += vbCrLf
-                        MSG += "※[00/80  : 符号付値は 00]" & vbCrLf
+                        MSG += "※[00     : 符号付値は 00]" & vbCrLf
                         MSG += "※[01～7F : 符号付値は +01～+7F]" & vbCrLf
-                        MSG += "※[81～FF : 符号付値は -7F～-01]" & vbCrLf
+                        MSG += "※[80～FF : 符号付値は -80～-01]" & vbCrLf
                         MSG += vbCrLf
                         MSG += "■例" & vbCrLf
                         MSG = MSG & "LD  " & IXIY & ",#$C000    ; " & IXIY & "=C000" & vbCrLf
@@ -917,9 +917,9 @@ Partial Module Module1
                         MSG += vbCrLf
                         MSG += "Cy << M << 実行前Cy" & vbCrLf
                         MSG += vbCrLf
-                        MSG += "※[00/80  : 符号付値は 00]" & vbCrLf
+                        MSG += "※[00     : 符号付値は 00]" & vbCrLf
                         MSG += "※[01～7F : 符号付値は +01～+7F]" & vbCrLf
-                        MSG += "※[81～FF : 符号付値は -7F～-01]" & vbCrLf
+                        MSG += "※[80～FF : 符号付値は -80～-01]" & vbCrLf
                         MSG += vbCrLf
                         MSG += "■例1 実行前のキャリーが0の場合" & vbCrLf
                         MSG = MSG & "LD  " & IXIY & ",#$C000    ; " & IXIY & "=C000" & vbCrLf
@@ -960,9 +960,9 @@ Partial Module Module1
                         MSG += vbCrLf
                         MSG += "実行前Cy >> M >> Cy" & vbCrLf
                         MSG += vbCrLf
-                        MSG += "※[00/80  : 符号付値は 00]" & vbCrLf
+                        MSG += "※[00     : 符号付値は 00]" & vbCrLf
                         MSG += "※[01～7F : 符号付値は +01～+7F]" & vbCrLf
-                        MSG += "※[81～FF : 符号付値は -7F～-01]" & vbCrLf
+                        MSG += "※[80～FF : 符号付値は -80～-01]" & vbCrLf
                         MSG += vbCrLf
                         MSG += "■例1 実行前のキャリーが0の場合" & vbCrLf
                         MSG = MSG & "LD  " & IXIY & ",#$C000    ; " & IXIY & "=C000" & vbCrLf
@@ -1002,9 +1002,9 @@ Partial Module Module1
 
                         MSG += "Cy << M << 0" & vbCrLf
                         MSG += vbCrLf
-                        MSG += "※[00/80  : 符号付値は 00]" & vbCrLf
+                        MSG += "※[00     : 符号付値は 00]" & vbCrLf
                         MSG += "※[01～7F : 符号付値は +01～+7F]" & vbCrLf
-                        MSG += "※[81～FF : 符号付値は -7F～-01]" & vbCrLf
+                        MSG += "※[80～FF : 符号付値は -80～-01]" & vbCrLf
                         MSG += vbCrLf
                         MSG += "■例" & vbCrLf
                         MSG = MSG & "LD  " & IXIY & ",#$C000    ; " & IXIY & "=C000" & vbCrLf
@@ -1034,9 +1034,9 @@ Partial Module Module1
 
                         MSG += "bit7 >> M >> Cy" & vbCrLf
                         MSG += vbCrLf
-                        MSG += "※[00/80  : 符号付値は 00]" & vbCrLf
+                        MSG += "※[00     : 符号付値は 00]" & vbCrLf
                         MSG += "※[01～7F : 符号付値は +01～+7F]" & vbCrLf
-                        MSG += "※[81～FF : 符号付値は -7F～-01]" & vbCrLf
+                        MSG += "※[80～FF : 符号付値は -80～-01]" & vbCrLf
                         MSG += vbCrLf
                         MSG += "■例1" & vbCrLf
                         MSG = MSG & "LD  " & IXIY & ",#$C000    ; " & IXIY & "=C000" & vbCrLf
@@ -1075,9 +1075,9 @@ Partial Module Module1
 
                         MSG += "0 >> M >> Cy" & vbCrLf
                         MSG += vbCrLf
-                        MSG += "※[00/80  : 符号付値は 00]" & vbCrLf
+                        MSG += "※[00     : 符号付値は 00]" & vbCrLf
                         MSG += "※[01～7F : 符号付値は +01～+7F]" & vbCrLf
-                        MSG += "※[81～FF : 符号付値は -7F～-01]" & vbCrLf
+                        MSG += "※[80～FF : 符号付値は -80～-01]" & vbCrLf
                         MSG += vbCrLf
                         MSG += "■例" & vbCrLf
                         MSG = MSG & "LD  " & IXIY & ",#$C000    ; " & IXIY & "=C000" & vbCrLf
@@ -1107,9 +1107,9 @@ Partial Module Module1
                         ' Z is the inverse of the tested bit, so a 0 bit gives Z=1.
                         MSG += "「0ならZ=1、1ならZ=0」になります。(フラグのみ変化)" & vbCrLf
                         MSG += vbCrLf
-                        MSG += "※[00/80  : 符号付値は 00]" & vbCrLf
+                        MSG += "※[00     : 符号付値は 00]" & vbCrLf
                         MSG += "※[01～7F : 符号付値は +01～+7F]" & vbCrLf
-                        MSG += "※[81～FF : 符号付値は -7F～-01]" & vbCrLf
+                        MSG += "※[80～FF : 符号付値は -80～-01]" & vbCrLf
                         MSG += vbCrLf
                         MSG += "■例" & vbCrLf
                         MSG = MSG & "LD  " & IXIY & ",C000   ; " & IXIY & "=C000" & vbCrLf
@@ -1167,9 +1167,9 @@ Partial Module Module1
                         MSG = MSG & "「(" & IXIY & "レジスタ±符号付値)のメモリ」のbit" & NEM2.Substring(0, 1) & "を0にします。" & vbCrLf
                         MSG = MSG & "結果を「(" & IXIY & "レジスタ±符号付値)のメモリ」に返します。" & vbCrLf
                         MSG += vbCrLf
-                        MSG += "※[00/80  : 符号付値は 00]" & vbCrLf
+                        MSG += "※[00     : 符号付値は 00]" & vbCrLf
                         MSG += "※[01～7F : 符号付値は +01～+7F]" & vbCrLf
-                        MSG += "※[81～FF : 符号付値は -7F～-01]" & vbCrLf
+                        MSG += "※[80～FF : 符号付値は -80～-01]" & vbCrLf
                         MSG += vbCrLf
                         MSG += "■例" & vbCrLf
                         MSG = MSG & "LD  " & IXIY & ",C000   ; " & IXIY & "=C000" & vbCrLf
@@ -1207,9 +1207,9 @@ Partial Module Module1
                         MSG = MSG & "「(" & IXIY & "レジスタ±符号付値)のメモリ」のbit" & NEM2.Substring(0, 1) & "を1にします。" & vbCrLf
                         MSG = MSG & "結果を「(" & IXIY & "レジスタ±符号付値)のメモリ」に返します。" & vbCrLf
                         MSG += vbCrLf
-                        MSG += "※[00/80  : 符号付値は 00]" & vbCrLf
+                        MSG += "※[00     : 符号付値は 00]" & vbCrLf
                         MSG += "※[01～7F : 符号付値は +01～+7F]" & vbCrLf
-                        MSG += "※[81～FF : 符号付値は -7F～-01]" & vbCrLf
+                        MSG += "※[80～FF : 符号付値は -80～-01]" & vbCrLf
                         MSG += vbCrLf
                         MSG += "■例" & vbCrLf
                         MSG = MSG & "LD  " & IXIY & ",C000   ; " & IXIY & "=C000" & vbCrLf
