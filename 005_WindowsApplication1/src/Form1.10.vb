@@ -566,10 +566,10 @@ Partial Public Class Form1
         テキストボタンNo取得(mButton.Name)
 
         Dim txtBM As String 'テキストボックスの内容を参照
+        If BM_TEXT(TEXTBUTTON_No).Text = "" Then Exit Sub
         ' PadLeft makes a short address four digits long, so "A00" is stored as "0A00" and matches
         ' the address column by prefix.
         txtBM = BM_TEXT(TEXTBUTTON_No).Text.PadLeft(4, "0"c)
-        If txtBM = "" Then Exit Sub
         BM_COMB(TEXTBUTTON_No).Items.Add(txtBM)
         ' Selecting the new entry makes it the target of the jump and delete buttons.
         BM_COMB(TEXTBUTTON_No).SelectedIndex = BM_COMB(TEXTBUTTON_No).Items.Count - 1
@@ -597,6 +597,7 @@ Partial Public Class Form1
 
         '指定のコンボボックスにアイテムが無ければ、抜ける
         If BM_COMB(TEXTBUTTON_No).Items.Count = 0 Then Exit Sub
+        If BM_COMB(TEXTBUTTON_No).SelectedIndex < 0 Then Exit Sub
         ' Removes only the entry currently selected in that combo box.
         BM_COMB(TEXTBUTTON_No).Items.RemoveAt(BM_COMB(TEXTBUTTON_No).SelectedIndex)
 

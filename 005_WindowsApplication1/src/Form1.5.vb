@@ -10,6 +10,8 @@ Partial Public Class Form1
                     Dim ArData_cp() As Byte = DirectCast(ArData.Clone, Byte())
                     Dim sizecomp As Integer = ArData_cp.Length : ReDim ArData(0)
                     ファイル読込()
+                    ' A header-less .fds got a 16-byte header on load; the re-read file gets the same one.
+                    If sizecomp = ArData.Length + 16 Then Array.Copy(ArData, 0, ArData_cp, 16, ArData.Length) : ArData = DirectCast(ArData_cp.Clone, Byte())
                     If sizecomp <> ArData.Length Then
                         MsgBox("ファイルサイズが変更されました。" & vbCrLf & "ファイルから読み込むことができません。" & vbCrLf & "メモリから読込みます。" & vbCrLf & "また「読込み設定」も変更します。", MsgBoxStyle.Exclamation, "サイズ変更")
                         ReDim ArData(0) : ArData = DirectCast(ArData_cp.Clone, Byte())

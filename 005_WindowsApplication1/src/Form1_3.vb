@@ -453,6 +453,7 @@ Partial Public Class Form1
         MenuItem_保存.Enabled = True
         MenuItem_ヘッダ情報.Enabled = True
         MenuItem_ブロック3.Enabled = True
+        TMI_ファイル設定.Enabled = True
 
         クリア初期_FDSNES読込()
 

@@ -493,6 +493,7 @@ Partial Public Class デバッグ
             ComboBox_Y.SelectedIndex = レジ量
             Button_Y計算.PerformClick()
         ElseIf レジスタ名 = "S->X" Then
+            TextBox_X_reg.Text = ""
             TextBox_X_reg.Text = TextBox_STACK.Text
             ログ行数 = 1
             ROG_NEM2(0) = "S($" & TextBox_STACK.Text & ") -> X"

@@ -92,7 +92,7 @@ Public Class ヘッダ情報
                 Me.ListView_ヘッダ情報.Items.Add(New ListViewItem(ar_Add0))
 
                 'ゲームコード
-                Dim ar_Add7 As String() = {"0010-0013", "ゲームコード", Hex(Form1.ArData(Header_Start_Address + 32)).PadLeft(2, "0") + " " + Hex(Form1.ArData(Header_Start_Address + 33)).PadLeft(2, "0") + " " + Hex(Form1.ArData(Header_Start_Address + 34)).PadLeft(2, "0") + " " + Hex(Form1.ArData(Header_Start_Address + 35)).PadLeft(2, "0")}
+                Dim ar_Add7 As String() = {"0010-0013", "ゲームコード", Hex(Form1.ArData(Header_Start_Address + 32)).PadLeft(2, "0") + " " + Hex(Form1.ArData(Header_Start_Address + 33)).PadLeft(2, "0") + " " + Hex(Form1.ArData(Header_Start_Address + 34)).PadLeft(2, "0") + " " + Hex(Form1.ArData(Header_Start_Address + 35)).PadLeft(2, "0"), ""}
                 ' A first byte of $00 or $FF is taken to mean there is no game code, and the table
                 ' lookup is skipped.
                 If Form1.ArData(Header_Start_Address + 32) = 0 OrElse Form1.ArData(Header_Start_Address + 32) = 255 Then
@@ -349,7 +349,7 @@ Public Class ヘッダ情報
                 Me.ListView_ヘッダ情報.Items.Add(New ListViewItem(ar_Add0))
 
                 'ゲームコード
-                Dim ar_Add7 As String() = {"0001-0004", "ゲームコード", Hex(Form1.ArData(Header_Start_Address + 17)).PadLeft(2, "0") + " " + Hex(Form1.ArData(Header_Start_Address + 18)).PadLeft(2, "0") + " " + Hex(Form1.ArData(Header_Start_Address + 19)).PadLeft(2, "0") + " " + Hex(Form1.ArData(Header_Start_Address + 20)).PadLeft(2, "0")}
+                Dim ar_Add7 As String() = {"0001-0004", "ゲームコード", Hex(Form1.ArData(Header_Start_Address + 17)).PadLeft(2, "0") + " " + Hex(Form1.ArData(Header_Start_Address + 18)).PadLeft(2, "0") + " " + Hex(Form1.ArData(Header_Start_Address + 19)).PadLeft(2, "0") + " " + Hex(Form1.ArData(Header_Start_Address + 20)).PadLeft(2, "0"), ""}
                 ' This uses the same "no game code" rule as the FDS branch, for the first byte at
                 ' +17.
                 If Form1.ArData(Header_Start_Address + 17) = 0 OrElse Form1.ArData(Header_Start_Address + 17) = 255 Then
