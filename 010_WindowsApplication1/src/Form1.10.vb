@@ -230,7 +230,7 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' Like 逆アセ再表示, but only a span of 行数 rows is replaced, and the byte range comes from S_BADD_I
-    ''' and E_BADD_I. Only 1 to 3 DB bytes have a branch here.
+    ''' and E_BADD_I. The first `data` bytes (1 to 6) of the selected row become DB rows.
     ''' </summary>
     Sub 逆アセ再部分表示(data As Integer)
 
@@ -277,7 +277,18 @@ Partial Public Class Form1
             list.Items.RemoveAt(COUNT_)
         Next I
 
-        If data = 3 Then
+        If data >= 4 Then
+            Dim ad(4) As String
+            For I = 0 To data - 1
+                ad(0) = Hex(START_ADD + I).PadLeft(4, "0"c)
+                ad(1) = ST2.Substring(I * 3, 2)
+                ad(2) = "DB"
+                ad(3) = ""
+                ad(4) = ""
+                list.Items.Insert(COUNT_ + I, New ListViewItem(ad))
+            Next I
+
+        ElseIf data = 3 Then
             Dim Str(2) As String
             Dim ad(4) As String
             Str(0) = ST2.Substring(0, 2)

@@ -348,13 +348,13 @@ Partial Public Class Form1
 
         Next
 
-        ' Default selection puts banks 1 to 5 in lists 1 to 5 and bank 0 in list 6. Index 5 needs
-        ' at least six banks (49152 bytes).
-        CmbBox_リスト1_ROM範囲.SelectedIndex = 1
-        CmbBox_リスト2_ROM範囲.SelectedIndex = 2
-        CmbBox_リスト3_ROM範囲.SelectedIndex = 3
-        CmbBox_リスト4_ROM範囲.SelectedIndex = 4
-        CmbBox_リスト5_ROM範囲.SelectedIndex = 5
+        ' Default selection puts banks 1 to 5 in lists 1 to 5 and bank 0 in list 6. A smaller image
+        ' puts its last bank where a bank is missing; 2 banks give 1, 1, 1, 1, 1 and 0.
+        CmbBox_リスト1_ROM範囲.SelectedIndex = Math.Min(1, CmbBox_リスト1_ROM範囲.Items.Count - 1)
+        CmbBox_リスト2_ROM範囲.SelectedIndex = Math.Min(2, CmbBox_リスト2_ROM範囲.Items.Count - 1)
+        CmbBox_リスト3_ROM範囲.SelectedIndex = Math.Min(3, CmbBox_リスト3_ROM範囲.Items.Count - 1)
+        CmbBox_リスト4_ROM範囲.SelectedIndex = Math.Min(4, CmbBox_リスト4_ROM範囲.Items.Count - 1)
+        CmbBox_リスト5_ROM範囲.SelectedIndex = Math.Min(5, CmbBox_リスト5_ROM範囲.Items.Count - 1)
         CmbBox_リスト6_ROM範囲.SelectedIndex = 0
 
         ' After the loop ADDRESS is twice the bank count, i.e. the file size in 1000h units.

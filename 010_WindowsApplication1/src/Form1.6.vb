@@ -211,10 +211,10 @@ Partial Public Class Form1
                         OrElse ArDataPCE(cnt1) = &H6E OrElse ArDataPCE(cnt1) = &H79 OrElse ArDataPCE(cnt1) = &H7D OrElse ArDataPCE(cnt1) = &H7E _
                         OrElse ArDataPCE(cnt1) = &H8C OrElse ArDataPCE(cnt1) = &H8D OrElse ArDataPCE(cnt1) = &H8E OrElse ArDataPCE(cnt1) = &H99 _
                         OrElse ArDataPCE(cnt1) = &H9C OrElse ArDataPCE(cnt1) = &H9D OrElse ArDataPCE(cnt1) = &H9E OrElse ArDataPCE(cnt1) = &HAC _
-                        OrElse ArDataPCE(cnt1) = &HAD OrElse ArDataPCE(cnt1) = &HAE OrElse ArDataPCE(cnt1) = &HBC OrElse ArDataPCE(cnt1) = &HBD _
+                        OrElse ArDataPCE(cnt1) = &HAD OrElse ArDataPCE(cnt1) = &HAE OrElse ArDataPCE(cnt1) = &HB9 OrElse ArDataPCE(cnt1) = &HBC OrElse ArDataPCE(cnt1) = &HBD _
                         OrElse ArDataPCE(cnt1) = &HBE OrElse ArDataPCE(cnt1) = &HCC OrElse ArDataPCE(cnt1) = &HCD OrElse ArDataPCE(cnt1) = &HCE _
-                        OrElse ArDataPCE(cnt1) = &HDD OrElse ArDataPCE(cnt1) = &HDE OrElse ArDataPCE(cnt1) = &HEC OrElse ArDataPCE(cnt1) = &HED _
-                        OrElse ArDataPCE(cnt1) = &HEE OrElse ArDataPCE(cnt1) = &HFD OrElse ArDataPCE(cnt1) = &HFE _
+                        OrElse ArDataPCE(cnt1) = &HD9 OrElse ArDataPCE(cnt1) = &HDD OrElse ArDataPCE(cnt1) = &HDE OrElse ArDataPCE(cnt1) = &HEC OrElse ArDataPCE(cnt1) = &HED _
+                        OrElse ArDataPCE(cnt1) = &HEE OrElse ArDataPCE(cnt1) = &HF9 OrElse ArDataPCE(cnt1) = &HFD OrElse ArDataPCE(cnt1) = &HFE _
                         ) AndAlso (ArDataPCE(cnt1 + 1) = code1 AndAlso ArDataPCE(cnt1 + 2) = code2) OrElse (ArDataPCE(cnt1) = &H93 OrElse ArDataPCE(cnt1) = &HB3) AndAlso _
                         (ArDataPCE(cnt1 + 2) = code1 AndAlso ArDataPCE(cnt1 + 3) = code2) Then
                             fcod = True
@@ -257,10 +257,10 @@ Partial Public Class Form1
                         OrElse ArDataPCE(cnt1) = &H6E OrElse ArDataPCE(cnt1) = &H79 OrElse ArDataPCE(cnt1) = &H7D OrElse ArDataPCE(cnt1) = &H7E _
                         OrElse ArDataPCE(cnt1) = &H8C OrElse ArDataPCE(cnt1) = &H8D OrElse ArDataPCE(cnt1) = &H8E OrElse ArDataPCE(cnt1) = &H99 _
                         OrElse ArDataPCE(cnt1) = &H9C OrElse ArDataPCE(cnt1) = &H9D OrElse ArDataPCE(cnt1) = &H9E OrElse ArDataPCE(cnt1) = &HAC _
-                        OrElse ArDataPCE(cnt1) = &HAD OrElse ArDataPCE(cnt1) = &HAE OrElse ArDataPCE(cnt1) = &HBC OrElse ArDataPCE(cnt1) = &HBD _
+                        OrElse ArDataPCE(cnt1) = &HAD OrElse ArDataPCE(cnt1) = &HAE OrElse ArDataPCE(cnt1) = &HB9 OrElse ArDataPCE(cnt1) = &HBC OrElse ArDataPCE(cnt1) = &HBD _
                         OrElse ArDataPCE(cnt1) = &HBE OrElse ArDataPCE(cnt1) = &HCC OrElse ArDataPCE(cnt1) = &HCD OrElse ArDataPCE(cnt1) = &HCE _
-                        OrElse ArDataPCE(cnt1) = &HDD OrElse ArDataPCE(cnt1) = &HDE OrElse ArDataPCE(cnt1) = &HEC OrElse ArDataPCE(cnt1) = &HED _
-                        OrElse ArDataPCE(cnt1) = &HEE OrElse ArDataPCE(cnt1) = &HFD OrElse ArDataPCE(cnt1) = &HFE _
+                        OrElse ArDataPCE(cnt1) = &HD9 OrElse ArDataPCE(cnt1) = &HDD OrElse ArDataPCE(cnt1) = &HDE OrElse ArDataPCE(cnt1) = &HEC OrElse ArDataPCE(cnt1) = &HED _
+                        OrElse ArDataPCE(cnt1) = &HEE OrElse ArDataPCE(cnt1) = &HF9 OrElse ArDataPCE(cnt1) = &HFD OrElse ArDataPCE(cnt1) = &HFE _
                         ) AndAlso (ArDataPCE(cnt1 + 1) >= code1 AndAlso ArDataPCE(cnt1 + 1) <= code3 AndAlso ArDataPCE(cnt1 + 2) = code2) OrElse _
                         (ArDataPCE(cnt1) = &H93 OrElse ArDataPCE(cnt1) = &HB3) AndAlso _
                         (ArDataPCE(cnt1 + 2) >= code1 AndAlso ArDataPCE(cnt1 + 2) <= code3 AndAlso ArDataPCE(cnt1 + 3) = code2) Then

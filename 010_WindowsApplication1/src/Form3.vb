@@ -190,19 +190,20 @@ Public Class メモリマップ解析
             If Form1.ArDataPCE(i) = &H53 AndAlso Form1.ArDataPCE(i + 1) = &H1 Then
                 ' Three shapes are tried, shortest first. &HA9 nn directly before the hit counts
                 ' bank nn. &HA9 nn &H53 xx &H1A counts nn + 1. &HA9 nn &H53 xx &H1A &H53 xx &H1A
-                ' counts nn + 2. Once a shorter shape matches, the longer ones are not checked.
+                ' counts nn + 2. INC A wraps at 8 bits, so FF + 1 counts bank 00. Once a shorter shape
+                ' matches, the longer ones are not checked.
                 If Form1.ArDataPCE(i - 2) = &HA9 Then
                     Ar_回数_MPR0(Form1.ArDataPCE(i - 1)) += 1
                 ElseIf Form1.ArDataPCE(i - 5) = &HA9 AndAlso
                         Form1.ArDataPCE(i - 3) = &H53 AndAlso
                         Form1.ArDataPCE(i - 1) = &H1A Then
-                    Ar_回数_MPR0(Form1.ArDataPCE(i - 4) + 1) += 1
+                    Ar_回数_MPR0((Form1.ArDataPCE(i - 4) + 1) And &HFF) += 1
                 ElseIf Form1.ArDataPCE(i - 8) = &HA9 AndAlso
                         Form1.ArDataPCE(i - 6) = &H53 AndAlso
                         Form1.ArDataPCE(i - 4) = &H1A AndAlso
                         Form1.ArDataPCE(i - 3) = &H53 AndAlso
                         Form1.ArDataPCE(i - 1) = &H1A Then
-                    Ar_回数_MPR0(Form1.ArDataPCE(i - 7) + 2) += 1
+                    Ar_回数_MPR0((Form1.ArDataPCE(i - 7) + 2) And &HFF) += 1
                 End If
             ElseIf Form1.ArDataPCE(i) = &H53 AndAlso Form1.ArDataPCE(i + 1) = &H2 Then
                 If Form1.ArDataPCE(i - 2) = &HA9 Then
@@ -210,13 +211,13 @@ Public Class メモリマップ解析
                 ElseIf Form1.ArDataPCE(i - 5) = &HA9 AndAlso
                         Form1.ArDataPCE(i - 3) = &H53 AndAlso
                         Form1.ArDataPCE(i - 1) = &H1A Then
-                    Ar_回数_MPR1(Form1.ArDataPCE(i - 4) + 1) += 1
+                    Ar_回数_MPR1((Form1.ArDataPCE(i - 4) + 1) And &HFF) += 1
                 ElseIf Form1.ArDataPCE(i - 8) = &HA9 AndAlso
                         Form1.ArDataPCE(i - 6) = &H53 AndAlso
                         Form1.ArDataPCE(i - 4) = &H1A AndAlso
                         Form1.ArDataPCE(i - 3) = &H53 AndAlso
                         Form1.ArDataPCE(i - 1) = &H1A Then
-                    Ar_回数_MPR1(Form1.ArDataPCE(i - 7) + 2) += 1
+                    Ar_回数_MPR1((Form1.ArDataPCE(i - 7) + 2) And &HFF) += 1
                 End If
             ElseIf Form1.ArDataPCE(i) = &H53 AndAlso Form1.ArDataPCE(i + 1) = &H4 Then
                 If Form1.ArDataPCE(i - 2) = &HA9 Then
@@ -224,13 +225,13 @@ Public Class メモリマップ解析
                 ElseIf Form1.ArDataPCE(i - 5) = &HA9 AndAlso
                         Form1.ArDataPCE(i - 3) = &H53 AndAlso
                         Form1.ArDataPCE(i - 1) = &H1A Then
-                    Ar_回数_MPR2(Form1.ArDataPCE(i - 4) + 1) += 1
+                    Ar_回数_MPR2((Form1.ArDataPCE(i - 4) + 1) And &HFF) += 1
                 ElseIf Form1.ArDataPCE(i - 8) = &HA9 AndAlso
                         Form1.ArDataPCE(i - 6) = &H53 AndAlso
                         Form1.ArDataPCE(i - 4) = &H1A AndAlso
                         Form1.ArDataPCE(i - 3) = &H53 AndAlso
                         Form1.ArDataPCE(i - 1) = &H1A Then
-                    Ar_回数_MPR2(Form1.ArDataPCE(i - 7) + 2) += 1
+                    Ar_回数_MPR2((Form1.ArDataPCE(i - 7) + 2) And &HFF) += 1
                 End If
             ElseIf Form1.ArDataPCE(i) = &H53 AndAlso Form1.ArDataPCE(i + 1) = &H8 Then
                 If Form1.ArDataPCE(i - 2) = &HA9 Then
@@ -238,13 +239,13 @@ Public Class メモリマップ解析
                 ElseIf Form1.ArDataPCE(i - 5) = &HA9 AndAlso
                        Form1.ArDataPCE(i - 3) = &H53 AndAlso
                        Form1.ArDataPCE(i - 1) = &H1A Then
-                    Ar_回数_MPR3(Form1.ArDataPCE(i - 4) + 1) += 1
+                    Ar_回数_MPR3((Form1.ArDataPCE(i - 4) + 1) And &HFF) += 1
                 ElseIf Form1.ArDataPCE(i - 8) = &HA9 AndAlso
                         Form1.ArDataPCE(i - 6) = &H53 AndAlso
                         Form1.ArDataPCE(i - 4) = &H1A AndAlso
                         Form1.ArDataPCE(i - 3) = &H53 AndAlso
                         Form1.ArDataPCE(i - 1) = &H1A Then
-                    Ar_回数_MPR3(Form1.ArDataPCE(i - 7) + 2) += 1
+                    Ar_回数_MPR3((Form1.ArDataPCE(i - 7) + 2) And &HFF) += 1
                 End If
             ElseIf Form1.ArDataPCE(i) = &H53 AndAlso Form1.ArDataPCE(i + 1) = &H10 Then
                 If Form1.ArDataPCE(i - 2) = &HA9 Then
@@ -252,13 +253,13 @@ Public Class メモリマップ解析
                 ElseIf Form1.ArDataPCE(i - 5) = &HA9 AndAlso
                        Form1.ArDataPCE(i - 3) = &H53 AndAlso
                         Form1.ArDataPCE(i - 1) = &H1A Then
-                    Ar_回数_MPR4(Form1.ArDataPCE(i - 4) + 1) += 1
+                    Ar_回数_MPR4((Form1.ArDataPCE(i - 4) + 1) And &HFF) += 1
                 ElseIf Form1.ArDataPCE(i - 8) = &HA9 AndAlso
                         Form1.ArDataPCE(i - 6) = &H53 AndAlso
                         Form1.ArDataPCE(i - 4) = &H1A AndAlso
                         Form1.ArDataPCE(i - 3) = &H53 AndAlso
                         Form1.ArDataPCE(i - 1) = &H1A Then
-                    Ar_回数_MPR4(Form1.ArDataPCE(i - 7) + 2) += 1
+                    Ar_回数_MPR4((Form1.ArDataPCE(i - 7) + 2) And &HFF) += 1
                 End If
             ElseIf Form1.ArDataPCE(i) = &H53 AndAlso Form1.ArDataPCE(i + 1) = &H20 Then
                 If Form1.ArDataPCE(i - 2) = &HA9 Then
@@ -266,13 +267,13 @@ Public Class メモリマップ解析
                 ElseIf Form1.ArDataPCE(i - 5) = &HA9 AndAlso
                        Form1.ArDataPCE(i - 3) = &H53 AndAlso
                         Form1.ArDataPCE(i - 1) = &H1A Then
-                    Ar_回数_MPR5(Form1.ArDataPCE(i - 4) + 1) += 1
+                    Ar_回数_MPR5((Form1.ArDataPCE(i - 4) + 1) And &HFF) += 1
                 ElseIf Form1.ArDataPCE(i - 8) = &HA9 AndAlso
                         Form1.ArDataPCE(i - 6) = &H53 AndAlso
                         Form1.ArDataPCE(i - 4) = &H1A AndAlso
                         Form1.ArDataPCE(i - 3) = &H53 AndAlso
                         Form1.ArDataPCE(i - 1) = &H1A Then
-                    Ar_回数_MPR5(Form1.ArDataPCE(i - 7) + 2) += 1
+                    Ar_回数_MPR5((Form1.ArDataPCE(i - 7) + 2) And &HFF) += 1
                 End If
             ElseIf Form1.ArDataPCE(i) = &H53 AndAlso Form1.ArDataPCE(i + 1) = &H40 Then
                 If Form1.ArDataPCE(i - 2) = &HA9 Then
@@ -280,13 +281,13 @@ Public Class メモリマップ解析
                 ElseIf Form1.ArDataPCE(i - 5) = &HA9 AndAlso
                        Form1.ArDataPCE(i - 3) = &H53 AndAlso
                         Form1.ArDataPCE(i - 1) = &H1A Then
-                    Ar_回数_MPR6(Form1.ArDataPCE(i - 4) + 1) += 1
+                    Ar_回数_MPR6((Form1.ArDataPCE(i - 4) + 1) And &HFF) += 1
                 ElseIf Form1.ArDataPCE(i - 8) = &HA9 AndAlso
                         Form1.ArDataPCE(i - 6) = &H53 AndAlso
                         Form1.ArDataPCE(i - 4) = &H1A AndAlso
                         Form1.ArDataPCE(i - 3) = &H53 AndAlso
                         Form1.ArDataPCE(i - 1) = &H1A Then
-                    Ar_回数_MPR6(Form1.ArDataPCE(i - 7) + 2) += 1
+                    Ar_回数_MPR6((Form1.ArDataPCE(i - 7) + 2) And &HFF) += 1
                 End If
             ElseIf Form1.ArDataPCE(i) = &H53 AndAlso Form1.ArDataPCE(i + 1) = &H80 Then
                 If Form1.ArDataPCE(i - 2) = &HA9 Then
@@ -294,13 +295,13 @@ Public Class メモリマップ解析
                 ElseIf Form1.ArDataPCE(i - 5) = &HA9 AndAlso
                        Form1.ArDataPCE(i - 3) = &H53 AndAlso
                         Form1.ArDataPCE(i - 1) = &H1A Then
-                    Ar_回数_MPR7(Form1.ArDataPCE(i - 4) + 1) += 1
+                    Ar_回数_MPR7((Form1.ArDataPCE(i - 4) + 1) And &HFF) += 1
                 ElseIf Form1.ArDataPCE(i - 8) = &HA9 AndAlso
                         Form1.ArDataPCE(i - 6) = &H53 AndAlso
                         Form1.ArDataPCE(i - 4) = &H1A AndAlso
                         Form1.ArDataPCE(i - 3) = &H53 AndAlso
                         Form1.ArDataPCE(i - 1) = &H1A Then
-                    Ar_回数_MPR7(Form1.ArDataPCE(i - 7) + 2) += 1
+                    Ar_回数_MPR7((Form1.ArDataPCE(i - 7) + 2) And &HFF) += 1
                 End If
             End If
         Next

@@ -656,6 +656,10 @@ Public Class 行編集
                 itemNew(1) = TxtBox_OPC.Text.PadLeft(2, "0")
             ElseIf type = 2 Then
                 itemNew(1) = TxtBox_OPC.Text.PadLeft(2, "0") & " " & TxtBox_OPR1.Text.PadLeft(2, "0")
+            ElseIf type = 4 Then
+                itemNew(1) = TxtBox_OPC.Text.PadLeft(2, "0") & " " & TxtBox_OPR1.Text.PadLeft(2, "0") & " " & TxtBox_OPR2.Text.PadLeft(2, "0") & " " & TxtBox_OPR3.Text.PadLeft(2, "0")
+            ElseIf type = 7 Then
+                itemNew(1) = TxtBox_OPC.Text.PadLeft(2, "0") & " " & TxtBox_OPR1.Text.PadLeft(2, "0") & " " & TxtBox_OPR2.Text.PadLeft(2, "0") & " " & TxtBox_OPR3.Text.PadLeft(2, "0") & " " & TxtBox_OPR4.Text.PadLeft(2, "0") & " " & TxtBox_OPR5.Text.PadLeft(2, "0") & " " & TxtBox_OPR6.Text.PadLeft(2, "0")
             Else
                 itemNew(1) = TxtBox_OPC.Text.PadLeft(2, "0") & " " & TxtBox_OPR1.Text.PadLeft(2, "0") & " " & TxtBox_OPR2.Text.PadLeft(2, "0")
             End If
@@ -720,6 +724,10 @@ Public Class 行編集
                 itemNew(1) = TxtBox_OPC.Text.PadLeft(2, "0")
             ElseIf type = 2 Then
                 itemNew(1) = TxtBox_OPC.Text.PadLeft(2, "0") & " " & TxtBox_OPR1.Text.PadLeft(2, "0")
+            ElseIf type = 4 Then
+                itemNew(1) = TxtBox_OPC.Text.PadLeft(2, "0") & " " & TxtBox_OPR1.Text.PadLeft(2, "0") & " " & TxtBox_OPR2.Text.PadLeft(2, "0") & " " & TxtBox_OPR3.Text.PadLeft(2, "0")
+            ElseIf type = 7 Then
+                itemNew(1) = TxtBox_OPC.Text.PadLeft(2, "0") & " " & TxtBox_OPR1.Text.PadLeft(2, "0") & " " & TxtBox_OPR2.Text.PadLeft(2, "0") & " " & TxtBox_OPR3.Text.PadLeft(2, "0") & " " & TxtBox_OPR4.Text.PadLeft(2, "0") & " " & TxtBox_OPR5.Text.PadLeft(2, "0") & " " & TxtBox_OPR6.Text.PadLeft(2, "0")
             Else
                 itemNew(1) = TxtBox_OPC.Text.PadLeft(2, "0") & " " & TxtBox_OPR1.Text.PadLeft(2, "0") & " " & TxtBox_OPR2.Text.PadLeft(2, "0")
             End If
@@ -797,13 +805,13 @@ Public Class 行編集
         ElseIf Form1.opcode(data, 2) = "3" Then
             TxtBox_mne2.Text = "#$" & OPR1.PadLeft(2, "0") & ",$" & OPR2.PadLeft(2, "0")
         ElseIf Form1.opcode(data, 2) = "4" Then
-            ' Here OPR2 is printed before OPR3, which is the opposite order to the 16-bit modes
-            ' below.
-            TxtBox_mne2.Text = "#$" & OPR1.PadLeft(2, "0") & ",$" & OPR2.PadLeft(2, "0") & OPR3.PadLeft(2, "0")
+            ' The address is stored low byte first, so OPR3 is printed before OPR2, as in the 16-bit
+            ' modes below.
+            TxtBox_mne2.Text = "#$" & OPR1.PadLeft(2, "0") & ",$" & OPR3.PadLeft(2, "0") & OPR2.PadLeft(2, "0")
         ElseIf Form1.opcode(data, 2) = "5" Then
             TxtBox_mne2.Text = "#$" & OPR1.PadLeft(2, "0") & ",$" & OPR2.PadLeft(2, "0") & ",X"
         ElseIf Form1.opcode(data, 2) = "6" Then
-            TxtBox_mne2.Text = "#$" & OPR1.PadLeft(2, "0") & ",$" & OPR2.PadLeft(2, "0") & OPR3.PadLeft(2, "0") & ",X"
+            TxtBox_mne2.Text = "#$" & OPR1.PadLeft(2, "0") & ",$" & OPR3.PadLeft(2, "0") & OPR2.PadLeft(2, "0") & ",X"
         ElseIf Form1.opcode(data, 2) = "7" Then
             TxtBox_mne2.Text = "$" & OPR1.PadLeft(2, "0")
         ElseIf Form1.opcode(data, 2) = "8" Then
@@ -922,7 +930,8 @@ Public Class 行編集
         TxtBox_add.Text = item2.Text
 
         ' The byte column holds two-digit hex bytes joined by single spaces, so byte k starts at
-        ' 3*k and the length gives the count: 2 is one byte, 5 is two, 8 is three and 20 is seven.
+        ' 3*k and the length gives the count: 2 is one byte, 5 is two, 8 is three, 11 is four and
+        ' 20 is seven.
         ' Any other length leaves OPC and the operand boxes as they were.
         If item2.SubItems(1).Text.Length = 2 Then
             ' Setting OPC runs ニーモニック1表示 through its TextChanged handler, which empties every OPR
@@ -939,6 +948,12 @@ Public Class 行編集
             TxtBox_OPR1.Text = item2.SubItems(1).Text.Substring(3, 2)
             TxtBox_OPR2.Text = item2.SubItems(1).Text.Substring(6, 2)
             type = 3
+        ElseIf item2.SubItems(1).Text.Length = 11 Then
+            TxtBox_OPC.Text = item2.SubItems(1).Text.Substring(0, 2)
+            TxtBox_OPR1.Text = item2.SubItems(1).Text.Substring(3, 2)
+            TxtBox_OPR2.Text = item2.SubItems(1).Text.Substring(6, 2)
+            TxtBox_OPR3.Text = item2.SubItems(1).Text.Substring(9, 2)
+            type = 4
         ElseIf item2.SubItems(1).Text.Length = 20 Then
             TxtBox_OPC.Text = item2.SubItems(1).Text.Substring(0, 2)
             TxtBox_OPR1.Text = item2.SubItems(1).Text.Substring(3, 2)
@@ -947,7 +962,7 @@ Public Class 行編集
             TxtBox_OPR4.Text = item2.SubItems(1).Text.Substring(12, 2)
             TxtBox_OPR5.Text = item2.SubItems(1).Text.Substring(15, 2)
             TxtBox_OPR6.Text = item2.SubItems(1).Text.Substring(18, 2)
-            type = 4
+            type = 7
         End If
         ' These lines overwrite whatever the TextChanged handlers just derived. The dialog shows
         ' the row's stored mnemonic and operand text, not a recomputed one.
