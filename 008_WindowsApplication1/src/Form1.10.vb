@@ -606,7 +606,7 @@ Partial Public Class Form1
     ''' One handler for several clear buttons. ADDR_TEXT is indexed by TEXTBUTTON_No, which
     ''' テキストボタンNo取得 sets from the button's name just before.
     ''' </summary>
-    Private Sub Button_リスト_アドレス消去_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button_リスト2_アドレスクリア.Click, Button_リスト4_アドレスクリア.Click, Button_リスト3_アドレスクリア.Click
+    Private Sub Button_リスト_アドレス消去_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button_リスト1_アドレスクリア.Click, Button_リスト2_アドレスクリア.Click, Button_リスト4_アドレスクリア.Click, Button_リスト3_アドレスクリア.Click
         Dim btn As Button = CType(sender, Button)
         テキストボタンNo取得(btn.Name)
         ADDR_TEXT(TEXTBUTTON_No).Text = ""

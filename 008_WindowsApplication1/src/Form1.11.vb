@@ -42,7 +42,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub Button_TCL_BM_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
-    Handles Button_TCL_BM1.Click, Button_TCL_BM2.Click, Button_TCL_BM3.Click, Button_TCL_BM4.Click, Button_リスト1_アドレスクリア.Click
+    Handles Button_TCL_BM1.Click, Button_TCL_BM2.Click, Button_TCL_BM3.Click, Button_TCL_BM4.Click
 
         Dim CL_btn As Button = CType(sender, Button)
         テキストボタンNo取得(CL_btn.Name)
@@ -621,7 +621,7 @@ Partial Public Class Form1
                 ' low/high operand.
                 If ArDataPCE(i) = &HC2 OrElse ArDataPCE(i) = &HC3 OrElse ArDataPCE(i) = &HCA OrElse _
                    ArDataPCE(i) = &HD2 OrElse ArDataPCE(i) = &HDA OrElse ArDataPCE(i) = &HE2 OrElse _
-                   ArDataPCE(i) = &HF2 OrElse ArDataPCE(i) = &HFA Then
+                   ArDataPCE(i) = &HEA OrElse ArDataPCE(i) = &HF2 OrElse ArDataPCE(i) = &HFA Then
                     If ArDataPCE(i + 1) = 検索アドレスL AndAlso ArDataPCE(i + 2) = 検索アドレスH Then
                         結果発見 = True
                         Dim str() As String = {Conversion.Hex(i).PadLeft(6, "0"c), "JP:" + 検索アドレスJ}

@@ -229,7 +229,7 @@ Partial Public Class Form1
         If Button_検索表示非表示.Text = "検索 >>" Then Button_検索表示非表示.PerformClick()
     End Sub
 
-    Private Sub TextBox_任意データ_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TextBox_コードデータ_OP.KeyPress, TextBox_コードデータ_DATA.KeyPress, TextBox_リスト1_アドレスジャンプ.KeyPress, TextBox_リスト2_アドレスジャンプ.KeyPress, TextBox_リスト3_アドレスジャンプ.KeyPress, TextBox_リスト4_アドレスジャンプ.KeyPress, TextBox_コード3行_1行.KeyPress, TextBox_コード3行_2行.KeyPress, TextBox_コード3行_3行.KeyPress, TextBox_BM1.KeyPress, TextBox_BM2.KeyPress, TextBox_BM3.KeyPress
+    Private Sub TextBox_任意データ_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TextBox_コードデータ_OP.KeyPress, TextBox_コードデータ_DATA.KeyPress, TextBox_リスト1_アドレスジャンプ.KeyPress, TextBox_リスト2_アドレスジャンプ.KeyPress, TextBox_リスト3_アドレスジャンプ.KeyPress, TextBox_リスト4_アドレスジャンプ.KeyPress, TextBox_コード3行_1行.KeyPress, TextBox_コード3行_2行.KeyPress, TextBox_コード3行_3行.KeyPress, TextBox_BM1.KeyPress, TextBox_BM2.KeyPress, TextBox_BM3.KeyPress, TextBox_BM4.KeyPress
         ' Accepts only 0-9, A-F in either case, and backspace. Setting Handled suppresses every
         ' other key.
         If (e.KeyChar < "0"c Or "9"c < e.KeyChar) And _

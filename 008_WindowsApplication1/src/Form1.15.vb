@@ -326,7 +326,7 @@ Partial Public Class Form1
         opcode_ED(&HB2, 3) = "2"
         opcode_ED(&HB2, 4) = "3"
 
-        opcode_ED(&HB3, 0) = "OUTIR"
+        opcode_ED(&HB3, 0) = "OTIR"
         opcode_ED(&HB3, 1) = ""
         opcode_ED(&HB3, 2) = "0"
         opcode_ED(&HB3, 3) = "2"
@@ -350,7 +350,7 @@ Partial Public Class Form1
         opcode_ED(&HBA, 3) = "2"
         opcode_ED(&HBA, 4) = "3"
 
-        opcode_ED(&HBB, 0) = "OUTDR"
+        opcode_ED(&HBB, 0) = "OTDR"
         opcode_ED(&HBB, 1) = ""
         opcode_ED(&HBB, 2) = "0"
         opcode_ED(&HBB, 3) = "2"

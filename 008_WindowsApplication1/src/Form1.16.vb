@@ -211,8 +211,8 @@ Partial Public Class Form1
     ''' <summary>
     ''' BIOS is indexed by (low byte, high byte) of the CALL target, so &amp;H009F reads
     ''' BIOS(&amp;H9F, 0) and &amp;H015C reads BIOS(&amp;H5C, 1). Both &amp;H0008 and &amp;H0108
-    ''' have names, so any lookup must use the high byte as well. The array must already span 0 to
-    ''' &amp;HFF by 0 to 1 before this runs. Addresses with no entry stay Nothing.
+    ''' have names, so any lookup must use the high byte as well. The array spans 0 to &amp;HFF in
+    ''' both bytes, as C_BIOS判定 looks up every CALL/JP target. Addresses with no entry stay Nothing.
     ''' </summary>
     Public Sub C_BIOS_CODE()
         'BIOSのセットCALL AD

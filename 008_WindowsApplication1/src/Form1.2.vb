@@ -9,7 +9,7 @@ Partial Public Class Form1
     ''' The lists use indices 0 to 3 for lists 1 to 4. The bookmark and address-jump arrays below
     ''' use 1 to 4 and leave 0 unset, so list index n pairs with element n+1.
     ''' </summary>
-    Private リスト(3) As ListView
+    Public リスト(3) As ListView
 
     Private BM_TEXT(4) As TextBox
     Private BM_TEXT_DEL_BTN(4) As Button
@@ -25,10 +25,10 @@ Partial Public Class Form1
     ''' <summary>
     ''' These arrays are indexed 0 to 3, the same way as リスト.
     ''' </summary>
-    Private 開始アドレス_リスト別(3) As Integer
-    Private ROMアドレス_リスト別(3) As Integer
-    Private レングス_リスト別(3) As Integer
-    Private 大小文字(3) As Boolean
+    Public 開始アドレス_リスト別(3) As Integer
+    Public ROMアドレス_リスト別(3) As Integer
+    Public レングス_リスト別(3) As Integer
+    Public 大小文字(3) As Boolean
 
     Private タブ_開始アドレス As String = ""
     Private タブ_終了アドレス As String = ""
@@ -749,7 +749,7 @@ Partial Public Class Form1
                 Lbl_リスト3.Text = ""
                 Lbl_リスト4.Text = ""
             ElseIf CmbBox_開始.SelectedIndex = 2 Then
-                Lbl_リスト1.Text = "0000-4FFF"
+                Lbl_リスト1.Text = "0000-3FFF"
                 Lbl_リスト2.Text = ""
                 Lbl_リスト3.Text = ""
                 Lbl_リスト4.Text = ""

@@ -539,7 +539,7 @@ Partial Public Class Form1
                             Else
                                 ' This is the magnitude of a negative displacement. d = &HFE gives
                                 ' 256 - 254 = 2 and prints "(IX-02)".
-                                Dim offset As Integer = (256 - ArDataPCE(ROM_ADD + 2)) And &H7F
+                                Dim offset As Integer = 256 - ArDataPCE(ROM_ADD + 2)
                                 ST3 = "(IX-" & Hex(offset).PadLeft(2, "0") + ")"
                             End If
 
@@ -548,7 +548,7 @@ Partial Public Class Form1
                             If ArDataPCE(ROM_ADD + 2) < &H80 Then
                                 ST3 = oc_DDCB(ArDataPCE(ROM_ADD + 3), 1) + "IX+" & Hex(ArDataPCE(ROM_ADD + 2)).PadLeft(2, "0") + ")"
                             Else
-                                Dim offset As Integer = (256 - ArDataPCE(ROM_ADD + 2)) And &H7F
+                                Dim offset As Integer = 256 - ArDataPCE(ROM_ADD + 2)
                                 ST3 = oc_DDCB(ArDataPCE(ROM_ADD + 3), 1) + "IX-" & Hex(offset).PadLeft(2, "0") + ")"
                             End If
 
@@ -588,7 +588,7 @@ Partial Public Class Form1
 
                     Else
 
-                        Dim offset As Integer = (256 - ArDataPCE(ROM_ADD + 2)) And &H7F
+                        Dim offset As Integer = 256 - ArDataPCE(ROM_ADD + 2)
 
                         ST3 = opcode_DD(ArDataPCE(ROM_ADD + 1), 1) + "-" + Hex(offset).PadLeft(2, "0") + ")"
 
@@ -600,7 +600,7 @@ Partial Public Class Form1
                         ST3 = "(IX+" & Hex(ArDataPCE(ROM_ADD + 2)).PadLeft(2, "0") + opcode_DD(ArDataPCE(ROM_ADD + 1), 1)
                     Else
 
-                        Dim offset As Integer = (256 - ArDataPCE(ROM_ADD + 2)) And &H7F
+                        Dim offset As Integer = 256 - ArDataPCE(ROM_ADD + 2)
 
                         ST3 = "(IX-" & Hex(offset).PadLeft(2, "0") + opcode_DD(ArDataPCE(ROM_ADD + 1), 1)
 
@@ -630,7 +630,7 @@ Partial Public Class Form1
 
                     Else
 
-                        Dim offset As Integer = (256 - ArDataPCE(ROM_ADD + 2)) And &H7F
+                        Dim offset As Integer = 256 - ArDataPCE(ROM_ADD + 2)
                         ST3 = "(IX-" & Hex(offset).PadLeft(2, "0") + ")" & ",#$" & Hex(ArDataPCE(ROM_ADD + 3)).PadLeft(2, "0")
 
                     End If
@@ -776,7 +776,7 @@ Partial Public Class Form1
                             If ArDataPCE(ROM_ADD + 2) < &H80 Then
                                 ST3 = "(IY+" & Hex(ArDataPCE(ROM_ADD + 2)).PadLeft(2, "0") + ")"
                             Else
-                                Dim offset As Integer = (256 - ArDataPCE(ROM_ADD + 2)) And &H7F
+                                Dim offset As Integer = 256 - ArDataPCE(ROM_ADD + 2)
                                 ST3 = "(IY-" & Hex(offset).PadLeft(2, "0") + ")"
                             End If
                         ElseIf oc_DDCB(ArDataPCE(ROM_ADD + 3), 2) = "DDCB2" Then
@@ -784,7 +784,7 @@ Partial Public Class Form1
                                 ST3 = oc_DDCB(ArDataPCE(ROM_ADD + 3), 1) + "IY+" & Hex(ArDataPCE(ROM_ADD + 2)).PadLeft(2, "0") + ")"
 
                             Else
-                                Dim offset As Integer = (256 - ArDataPCE(ROM_ADD + 2)) And &H7F
+                                Dim offset As Integer = 256 - ArDataPCE(ROM_ADD + 2)
                                 ST3 = oc_DDCB(ArDataPCE(ROM_ADD + 3), 1) + "IY-" & Hex(offset).PadLeft(2, "0") + ")"
 
                             End If
@@ -823,7 +823,7 @@ Partial Public Class Form1
 
                     Else
 
-                        Dim offset As Integer = (256 - ArDataPCE(ROM_ADD + 2)) And &H7F
+                        Dim offset As Integer = 256 - ArDataPCE(ROM_ADD + 2)
                         ST3 = opcode_FD(ArDataPCE(ROM_ADD + 1), 1) + "-" + Hex(offset).PadLeft(2, "0") + ")"
 
                     End If
@@ -836,7 +836,7 @@ Partial Public Class Form1
 
                     Else
 
-                        Dim offset As Integer = (256 - ArDataPCE(ROM_ADD + 2)) And &H7F
+                        Dim offset As Integer = 256 - ArDataPCE(ROM_ADD + 2)
 
                         ST3 = "(IY-" & Hex(offset).PadLeft(2, "0") + opcode_FD(ArDataPCE(ROM_ADD + 1), 1)
 
@@ -862,7 +862,7 @@ Partial Public Class Form1
 
                     Else
 
-                        Dim offset As Integer = (256 - ArDataPCE(ROM_ADD + 2)) And &H7F
+                        Dim offset As Integer = 256 - ArDataPCE(ROM_ADD + 2)
                         ST3 = "(IY-" & Hex(offset).PadLeft(2, "0") + ")" & ",#$" & Hex(ArDataPCE(ROM_ADD + 3)).PadLeft(2, "0")
 
                     End If

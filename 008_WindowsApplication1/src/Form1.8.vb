@@ -99,8 +99,8 @@ Partial Public Class Form1
 
             .Add("OUTI")
             .Add("OUTD")
-            .Add("OUTIR")
-            .Add("OUTDR")
+            .Add("OTIR")
+            .Add("OTDR")
             .Add("OUTI-DR")
             .Add("INI")
             .Add("IND")
@@ -569,7 +569,7 @@ Partial Public Class Form1
             '"OUTI"
             cd = &HED
             ' Block I/O second bytes: bit 0 set means output, +8 means decrement, +&H10 means
-            ' repeat. So OUTI &HA3, OUTD &HAB, OUTIR &HB3, OUTDR &HBB, and the inputs are the same
+            ' repeat. So OUTI &HA3, OUTD &HAB, OTIR &HB3, OTDR &HBB, and the inputs are the same
             ' values minus 1.
             CD1 = &HA3
             CD2 = &HA3
@@ -583,18 +583,18 @@ Partial Public Class Form1
             code = "OUTD"
             mode = 1
         ElseIf ComboBox_INOUT.SelectedIndex = 81 Then
-            '"OUTIR"
+            '"OTIR"
             cd = &HED
             CD1 = &HB3
             CD2 = &HB3
-            code = "OUTIR"
+            code = "OTIR"
             mode = 1
         ElseIf ComboBox_INOUT.SelectedIndex = 82 Then
-            '"OUTDR"
+            '"OTDR"
             cd = &HED
             CD1 = &HBB
             CD2 = &HBB
-            code = "OUTDR"
+            code = "OTDR"
             mode = 1
         ElseIf ComboBox_INOUT.SelectedIndex = 83 Then
             '"OUTI-DR ALL"
@@ -771,7 +771,7 @@ Partial Public Class Form1
                 'ALL
                 If ArDataPCE(I) = &HED Then
 
-                    ' The block output bytes OUTI, OUTD, OUTIR, OUTDR, as in the single branches
+                    ' The block output bytes OUTI, OUTD, OTIR, OTDR, as in the single branches
                     ' 79 to 82.
                     If ArDataPCE(I + 1) = &HA3 Or
                         ArDataPCE(I + 1) = &HAB Or
@@ -850,7 +850,7 @@ Partial Public Class Form1
             .Add("ROM 4000 (6000-67FF)")
             .Add("ROM 6000 (6800-6FFF)")
             .Add("ROM 8000 (7000-7FFF)")
-            .Add("ROM A000 (7800-77FF)")
+            .Add("ROM A000 (7800-7FFF)")
             .Add("RAM (4000-5FFF 8000-BFFF)")
             .Add("")
             .Add("===== ASCII 16K =====")
@@ -866,7 +866,7 @@ Partial Public Class Form1
             .Add("=== KONAMI SCC 8K ===")
             .Add("ROM 4000 (5000-57FF)")
             .Add("ROM 6000 (7000-77FF)")
-            .Add("ROM 8000 (7800-7FFF)")
+            .Add("ROM 8000 (9000-97FF)")
             .Add("ROM A000 (B000-B7FF)")
             .Add("RAM      (9800-AFFF)")
             .Add("SCC      (8000-87FF)")

@@ -48,7 +48,7 @@ Partial Public Class Form1
             adrL = &H0
             bankH = &H7F
             adrH = &HFF
-            bankName = "B000"
+            bankName = "A000"
             SearchMode = 2
 
         ElseIf ComboBox_bank.SelectedIndex = 5 Then
@@ -136,7 +136,7 @@ Partial Public Class Form1
             adrL = &H0
             bankH = &HB7
             adrH = &HFF
-            bankName = "B000"
+            bankName = "A000"
             SearchMode = 2
 
         ElseIf ComboBox_bank.SelectedIndex = 22 Then

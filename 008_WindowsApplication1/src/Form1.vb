@@ -40,9 +40,9 @@ Partial Public Class Form1
 
     '===================== base.m 変換テーブル
 
-    Private BIOS(,) As String
+    Private BIOS(255, 255) As String
 
-    Private MSXIO() As String
+    Private MSXIO(255) As String
 
     ''' <summary>
     ''' These hold a single ListView and Label reference apart from the リスト() array. Pointing them
@@ -65,14 +65,14 @@ Partial Public Class Form1
     ''' dimension. Growing the first dimension needs a plain ReDim, which drops the contents, or a
     ''' manual copy.
     ''' </summary>
-    Private M_ADD11(,) As String
-    Private M_ADD12(,) As String
-    Private M_ADD21(,) As String
-    Private M_ADD22(,) As String
-    Private M_ADD31(,) As String
-    Private M_ADD32(,) As String
-    Private M_ADD41(,) As String
-    Private M_ADD42(,) As String
+    Private M_ADD11(99, 1) As String
+    Private M_ADD12(99, 1) As String
+    Private M_ADD21(99, 1) As String
+    Private M_ADD22(99, 1) As String
+    Private M_ADD31(99, 1) As String
+    Private M_ADD32(99, 1) As String
+    Private M_ADD41(99, 1) As String
+    Private M_ADD42(99, 1) As String
     ''' <summary>
     ''' These counters start at 0 until set.
     ''' </summary>
@@ -112,20 +112,20 @@ Partial Public Class Form1
 
     '============================================ [ CONV.VB ]
     ' オペコードの略号ｘレジスタ略号
-    Public opcode(,) As String
+    Public opcode(255, 4) As String
     ' オペコードの略号ｘレジスタ略号
-    Public opcode_CB(,) As String
+    Public opcode_CB(255, 4) As String
     ' オペコードの略号ｘレジスタ略号
-    Public opcode_ED(,) As String
+    Public opcode_ED(255, 4) As String
     ' オペコードの略号ｘレジスタ略号
-    Public opcode_DD(,) As String
+    Public opcode_DD(255, 4) As String
     ' オペコードの略号ｘレジスタ略号
-    Public opcode_FD(,) As String
+    Public opcode_FD(255, 4) As String
     ''' <summary>
     ''' Like the opcode tables above, this is two-dimensional, so ReDim Preserve can resize only its
     ''' last dimension.
     ''' </summary>
-    Public oc_DDCB(,) As String
+    Public oc_DDCB(255, 4) As String
 
     ''' <summary>
     ''' This is Nothing until assigned. Disposing the container also disposes every component added

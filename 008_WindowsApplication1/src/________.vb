@@ -479,7 +479,7 @@ Public Class メモリマップ解析
         End If
       Next j
 
-      For i = 5 To B - 1
+      For i = 0 To B - 1
         If ConAddr(i) <> 0 Then
           bolRet = True
           Z80addr = "4000-7FFF"
