@@ -39,7 +39,7 @@ Partial Public Class Form1
             For X = 0 To ArDataPCE.Length - 4
                 ' An address is reported once for each matching entry, so a code listed twice in
                 ' IO_検索コード gives duplicate rows.
-                For Y = 0 To 67
+                For Y = 0 To 68
                     ' Requires the opcode to match, the low operand byte to lie in [column 3,
                     ' column 4] and the high byte to equal column 2. The X + 3 test rejects $7E
                     ' and $7F for every opcode, including those with a two-byte operand, where X +
@@ -90,7 +90,7 @@ Partial Public Class Form1
         ElseIf MODE = 1 Then    '$2000-$3FFF
 
             For X = 0 To ArDataPCE.Length - 4
-                For Y = 0 To 67
+                For Y = 0 To 68
                     ' Mode 1 checks only the opcode and that the high operand byte lies in [column
                     ' 2, column 3]; the low byte is not compared.
                     If ArDataPCE(X) = IO_検索コード(Y) AndAlso ArDataPCE(X + 2) >= IO_検索1 AndAlso ArDataPCE(X + 2) <= IO_検索2 Then
@@ -215,7 +215,7 @@ Partial Public Class Form1
                 For C = 0 To 15
                     '8000-FFFF
                     For X = &H8000 To &HFFFC
-                        For Y = 0 To 67
+                        For Y = 0 To 68
                             If ArDataPCE(A + X) = IO_検索コード(Y) AndAlso ArDataPCE(A + X + 1) >= IO_検索2 AndAlso ArDataPCE(A + X + 1) <= IO_検索3 AndAlso ArDataPCE(A + X + 2) = IO_検索1 AndAlso ArDataPCE(A + X + 3) <> &H7E AndAlso ArDataPCE(A + X + 3) <> &H7F Then
                                 If ArDataPCE(A + X) = &HF _
                                     OrElse ArDataPCE(A + X) = &H1F _
@@ -267,7 +267,7 @@ Partial Public Class Form1
             For X = 0 To ArDataPCE.Length - 4
                 ' This whole-image pass matches the SDD1 routine. Offsets already found by the
                 ' block scan are found again here and listed with bank 0.
-                For Y = 0 To 67
+                For Y = 0 To 68
                     If ArDataPCE(X) = IO_検索コード(Y) AndAlso ArDataPCE(X + 1) >= IO_検索2 AndAlso ArDataPCE(X + 1) <= IO_検索3 AndAlso ArDataPCE(X + 2) = IO_検索1 AndAlso ArDataPCE(X + 3) <> &H7E AndAlso ArDataPCE(X + 3) <> &H7F Then
                         If ArDataPCE(X) = &HF _
                             OrElse ArDataPCE(X) = &H1F _
@@ -317,7 +317,7 @@ Partial Public Class Form1
                 For E = 0 To 15
                     '8000-FFFF
                     For X = &H8000 To &HFFFC
-                        For Y = 0 To 67
+                        For Y = 0 To 68
                             If ArDataPCE(B + X) = IO_検索コード(Y) AndAlso ArDataPCE(B + X + 2) >= IO_検索1 AndAlso ArDataPCE(B + X + 2) <= IO_検索2 Then
                                 Dim S3 As String
                                 f = True
@@ -362,7 +362,7 @@ Partial Public Class Form1
 
             '$2000-$3FFF
             For X = 0 To ArDataPCE.Length - 4
-                For Y = 0 To 67
+                For Y = 0 To 68
                     If ArDataPCE(X) = IO_検索コード(Y) AndAlso ArDataPCE(X + 2) >= IO_検索1 AndAlso ArDataPCE(X + 2) <= IO_検索2 Then
                         Dim S3 As String
                         f = True
@@ -517,7 +517,7 @@ Partial Public Class Form1
             ' Length / 2 is a Double, and converting the bound to the Integer X rounds half to
             ' even. For example, a length of &H80001 gives &H40000.5, which becomes &H40000.
             For X = 0 To ArDataPCE.Length / 2 - 4
-                For Y = 0 To 67
+                For Y = 0 To 68
                     If ArDataPCE(X) = IO_検索コード(Y) AndAlso ArDataPCE(X + 1) >= IO_検索2 AndAlso ArDataPCE(X + 1) <= IO_検索3 AndAlso ArDataPCE(X + 2) = IO_検索1 AndAlso ArDataPCE(X + 3) <> &H7E AndAlso ArDataPCE(X + 3) <> &H7F Then
                         If ArDataPCE(X) = &HF _
                             OrElse ArDataPCE(X) = &H1F _
@@ -558,7 +558,7 @@ Partial Public Class Form1
             ' The second half starts at the midpoint, rounded the same way, and its hits are
             ' passed with bank &H80.
             For X = ArDataPCE.Length / 2 To ArDataPCE.Length - 4
-                For Y = 0 To 67
+                For Y = 0 To 68
                     If ArDataPCE(X) = IO_検索コード(Y) AndAlso ArDataPCE(X + 1) >= IO_検索2 AndAlso ArDataPCE(X + 1) <= IO_検索3 AndAlso ArDataPCE(X + 2) = IO_検索1 AndAlso ArDataPCE(X + 3) <> &H7E AndAlso ArDataPCE(X + 3) <> &H7F Then
                         If ArDataPCE(X) = &HF _
                             OrElse ArDataPCE(X) = &H1F _
@@ -600,7 +600,7 @@ Partial Public Class Form1
         ElseIf MODE = 1 Then    '$2000-$3FFF
 
             For X = 0 To ArDataPCE.Length / 2 - 4
-                For Y = 0 To 67
+                For Y = 0 To 68
                     If ArDataPCE(X) = IO_検索コード(Y) AndAlso ArDataPCE(X + 2) >= IO_検索1 AndAlso ArDataPCE(X + 2) <= IO_検索2 Then
                         Dim S3 As String
                         f = True
@@ -638,7 +638,7 @@ Partial Public Class Form1
                 Next
             Next
             For X = ArDataPCE.Length / 2 To ArDataPCE.Length - 4
-                For Y = 0 To 67
+                For Y = 0 To 68
                     If ArDataPCE(X) = IO_検索コード(Y) AndAlso ArDataPCE(X + 2) >= IO_検索1 AndAlso ArDataPCE(X + 2) <= IO_検索2 Then
                         Dim S3 As String
                         f = True

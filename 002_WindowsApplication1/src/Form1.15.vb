@@ -670,7 +670,7 @@ Partial Public Class Form1
     Public Sub メモリ保存クリア(ByVal DATA1 As Integer, ByVal DATA2 As Integer, ByVal DATA10 As Integer)
         M_C(DATA10) = M_C(DATA10) + 1
         If M_C(DATA10) = 100 Then
-            MsgBox("「リスト" & DATA1 & "8」の「メモリー(M" & DATA2 & ")」が100になりましたのでクリアします。", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "クリア")
+            MsgBox("「リスト" & DATA1 & "」の「メモリー(M" & DATA2 & ")」が100になりましたのでクリアします。", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "クリア")
             M_ADD(DATA10, 0, 0) = マーキングテキスト(DATA1, DATA2).Text
             M_C(DATA10) = 1
         End If

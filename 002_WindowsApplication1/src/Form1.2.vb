@@ -6,6 +6,11 @@ Partial Public Class Form1
     ''' </summary>
     Public リストビュー(8) As ListView
     ''' <summary>
+    ''' The names the shared dialogs (コピー行数指定, ニーモニック詳細) read for the lists and their tabs.
+    ''' </summary>
+    Public リスト() As ListView = リストビュー
+    Public TabControl1 As TabControl
+    ''' <summary>
     ''' (9, 2) gives ten rows by three columns, thirty controls per array.
     ''' </summary>
     Dim マーキングラジオボタン(9, 2) As RadioButton
@@ -43,12 +48,13 @@ Partial Public Class Form1
     Dim ST4備考(255, 255) As String
     Dim ST4備考2(255, 255, 255) As String
     Dim IO検索(466, 5) As String
-    Dim IO_検索コード(67) As Integer
+    Dim IO_検索コード(68) As Integer
 
     Dim ROM検索_JUMP(58, 255, 3) As Object
 
     Public Sub New()
         InitializeComponent()
+        TabControl1 = タブリスト
     End Sub
 
     <System.Diagnostics.DebuggerNonUserCode()>

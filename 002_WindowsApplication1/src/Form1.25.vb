@@ -7,7 +7,7 @@ Partial Public Class Form1
     'ROM解析用
 
     ''' <summary>
-    ''' IO_検索コード must hold at least 68 elements. The codes are written in ascending order.
+    ''' IO_検索コード must hold at least 69 elements.
     ''' </summary>
     Public Sub ROM検索_IO_code()
         IO_検索コード(0) = 12
@@ -50,7 +50,7 @@ Partial Public Class Form1
         IO_検索コード(30) = 125
         IO_検索コード(31) = 126
         IO_検索コード(32) = 127
-        IO_検索コード(33) = 130
+        IO_検索コード(33) = 140
 
         IO_検索コード(34) = 141
         IO_検索コード(35) = 142
@@ -78,7 +78,7 @@ Partial Public Class Form1
         IO_検索コード(53) = 207
 
         IO_検索コード(54) = 217
-        IO_検索コード(55) = 220
+        IO_検索コード(55) = 221
         IO_検索コード(56) = 222
         IO_検索コード(57) = 223
 
@@ -94,6 +94,7 @@ Partial Public Class Form1
 
         IO_検索コード(66) = 254
         IO_検索コード(67) = 255
+        IO_検索コード(68) = 185
 
     End Sub
 

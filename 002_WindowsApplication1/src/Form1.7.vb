@@ -93,7 +93,7 @@ Partial Public Class Form1
                     先頭バンクNo変換(コンボ0_MODE_CNT, 0, コンボ3_BANK)
                     開始バンク計算(コンボ0_MODE_CNT, 4, コンボ1_ADRESS)
                     開始アドレス計算(コンボ0_MODE_CNT, 4, コンボ1_ADRESS)
-                    ROMアドレス計算(コンボ0_MODE_CNT, 2, コンボ3_BANK, 5, コンボ1_ADRESS)
+                    ROMアドレス計算(コンボ0_MODE_CNT, 2, コンボ3_BANK, 41, コンボ1_ADRESS)
                     レングス計算(コンボ0_MODE_CNT, 6, コンボ4_SIZE)
                     リスト別_レングス保存(コンボ3_BANK, レングス)
                     逆アセ初期設定(コンボ3_BANK)
@@ -329,15 +329,19 @@ Partial Public Class Form1
                 リスト別_レングス保存(コンボ3_BANK, レングス)
                 逆アセ初期設定(コンボ3_BANK)
                 スキップカウントラベル初期1(バンクNo)
+                list.BeginUpdate()
                 逆アセ開始(レングス - 1, ROMアドレス + レングス - 1)
+                list.EndUpdate()
                 逆アセ最終設定(コンボ3_BANK)
             Else
+                先頭バンクNo変換(コンボ0_MODE_CNT, 0, コンボ3_BANK)
                 バンクNo = 先頭バンクNo
                 開始アドレス = &H0I
                 ROMアドレス = CRAT_INFO(コンボ0_MODE_CNT, 2, コンボ3_BANK) * &H10000
                 レングス = &H10000
                 リスト別_レングス保存(コンボ3_BANK, &H100000)
                 逆アセ初期設定(コンボ3_BANK)
+                list.BeginUpdate()
                 For cnt = 1 To 16 Step 1
                     スキップカウントラベル初期2(CRAT_INFO(コンボ0_MODE_CNT, 0, コンボ3_BANK), cnt - 1)
                     逆アセ開始(レングス - 1, ROMアドレス + レングス - 1)
@@ -349,6 +353,7 @@ Partial Public Class Form1
                     A_Reg = True
                     XY_Reg = True
                 Next
+                list.EndUpdate()
                 逆アセ最終設定(コンボ3_BANK)
             End If
             Button_アセンブラ表示_特殊.Enabled = True

@@ -358,9 +358,9 @@ Partial Public Class Form1
 
             'ORAからCMPLまで  なるべく短くすると良い
             For ROM_i = 0 To ArDataPCE.Length - 5
-                ' IO_検索コード must hold at least 68 entries. A duplicate entry reports the same
+                ' IO_検索コード must hold at least 69 entries. A duplicate entry reports the same
                 ' address twice.
-                For ROM_ii = 0 To 67
+                For ROM_ii = 0 To 68
                     If ArDataPCE(ROM_i) = IO_検索コード(ROM_ii) Then
 
                         ' Mode 2 takes a low byte from data2 to data3 with the high byte equal to
@@ -399,7 +399,7 @@ Partial Public Class Form1
 
             'ORAからCMPLまで  なるべく短くすると良い
             For ROM_i = 0 To ArDataPCE.Length - 5
-                For ROM_ii = 0 To 67
+                For ROM_ii = 0 To 68
                     If ArDataPCE(ROM_i) = IO_検索コード(ROM_ii) Then
                         ' Mode 1 matches on the high byte alone, from data1 to data2, with any low
                         ' byte.

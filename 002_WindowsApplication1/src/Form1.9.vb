@@ -57,7 +57,7 @@ Partial Public Class Form1
                 For i = 32768 To 65532
                     ' A byte equal to several entries of IO_検索コード is reported once per matching
                     ' entry.
-                    For j = 0 To 67
+                    For j = 0 To 68
                         ' The 7E/7F test applies to every listed opcode, including those where
                         ' byte i+3 is the next instruction rather than an operand byte.
                         If ArDataPCE(FAST_1 + i) = IO_検索コード(j) AndAlso ArDataPCE(FAST_1 + i + 1) >= READ_IO_L AndAlso ArDataPCE(FAST_1 + i + 1) <= READ_IO_H AndAlso ArDataPCE(FAST_1 + i + 2) = READ_IO_bank AndAlso ArDataPCE(FAST_1 + i + 3) <> &H7E AndAlso ArDataPCE(FAST_1 + i + 3) <> &H7F Then
@@ -91,7 +91,7 @@ Partial Public Class Form1
             ' This second pass covers every offset of the image. Length - 4 keeps byte i+3 inside
             ' the array, and an image shorter than four bytes gives no iterations.
             For i = 0 To ArDataPCE.Length - 4
-                For j = 0 To 67
+                For j = 0 To 68
                     If ArDataPCE(i) = IO_検索コード(j) AndAlso ArDataPCE(i + 1) >= READ_IO_L AndAlso ArDataPCE(i + 1) <= READ_IO_H AndAlso ArDataPCE(i + 2) = READ_IO_bank AndAlso ArDataPCE(i + 3) <> &H7E AndAlso ArDataPCE(i + 3) <> &H7F Then
                         If ArDataPCE(i) = &HF OrElse ArDataPCE(i) = &H1F OrElse ArDataPCE(i) = &H2F OrElse ArDataPCE(i) = &H3F OrElse ArDataPCE(i) = &H4F OrElse ArDataPCE(i) = &H5F OrElse ArDataPCE(i) = &H6F OrElse ArDataPCE(i) = &H7F OrElse ArDataPCE(i) = &H8F OrElse ArDataPCE(i) = &H9F OrElse ArDataPCE(i) = &HAF OrElse ArDataPCE(i) = &HBF OrElse ArDataPCE(i) = &HCF OrElse ArDataPCE(i) = &HDF OrElse ArDataPCE(i) = &HEF OrElse ArDataPCE(i) = &HFF Then
                             flag = True
@@ -115,7 +115,7 @@ Partial Public Class Form1
             For FAST_2 = 0 To ArDataPCE.Length / (65536) - 1
 
                 For i = 32768 To 65532
-                    For j = 0 To 67
+                    For j = 0 To 68
                         ' Method 1 tests only the opcode and byte i+2, which must lie from
                         ' READ_IO_bank to READ_IO_L. Bytes i+1 and i+3 are not checked.
                         If ArDataPCE(FAST_1 + i) = IO_検索コード(j) AndAlso ArDataPCE(FAST_1 + i + 2) >= READ_IO_bank AndAlso ArDataPCE(FAST_1 + i + 2) <= READ_IO_L Then
@@ -138,7 +138,7 @@ Partial Public Class Form1
             Next
 
             For i = 0 To ArDataPCE.Length - 4
-                For j = 0 To 67
+                For j = 0 To 68
                     If ArDataPCE(i) = IO_検索コード(j) AndAlso ArDataPCE(i + 2) >= READ_IO_bank AndAlso ArDataPCE(i + 2) <= READ_IO_L Then
                         flag = True
                         If ArDataPCE(i) = &HF OrElse ArDataPCE(i) = &H1F OrElse ArDataPCE(i) = &H2F OrElse ArDataPCE(i) = &H3F OrElse ArDataPCE(i) = &H4F OrElse ArDataPCE(i) = &H5F OrElse ArDataPCE(i) = &H6F OrElse ArDataPCE(i) = &H7F OrElse ArDataPCE(i) = &H8F OrElse ArDataPCE(i) = &H9F OrElse ArDataPCE(i) = &HAF OrElse ArDataPCE(i) = &HBF OrElse ArDataPCE(i) = &HCF OrElse ArDataPCE(i) = &HDF OrElse ArDataPCE(i) = &HEF OrElse ArDataPCE(i) = &HFF Then
@@ -243,7 +243,7 @@ Partial Public Class Form1
             ' point. For a 2 MiB image the lower pass ends at 1048572 and the upper pass starts at
             ' 1048576.
             For i = 0 To ArDataPCE.Length / 2 - 4
-                For j = 0 To 67
+                For j = 0 To 68
                     If ArDataPCE(i) = IO_検索コード(j) AndAlso ArDataPCE(i + 1) >= READ_IO_L AndAlso ArDataPCE(i + 1) <= READ_IO_H AndAlso ArDataPCE(i + 2) = READ_IO_bank AndAlso ArDataPCE(i + 3) <> &H7E AndAlso ArDataPCE(i + 3) <> &H7F Then
                         If ArDataPCE(i) = &HF OrElse ArDataPCE(i) = &H1F OrElse ArDataPCE(i) = &H2F OrElse ArDataPCE(i) = &H3F OrElse ArDataPCE(i) = &H4F OrElse ArDataPCE(i) = &H5F OrElse ArDataPCE(i) = &H6F OrElse ArDataPCE(i) = &H7F OrElse ArDataPCE(i) = &H8F OrElse ArDataPCE(i) = &H9F OrElse ArDataPCE(i) = &HAF OrElse ArDataPCE(i) = &HBF OrElse ArDataPCE(i) = &HCF OrElse ArDataPCE(i) = &HDF OrElse ArDataPCE(i) = &HEF OrElse ArDataPCE(i) = &HFF Then
                             flag = True
@@ -262,7 +262,7 @@ Partial Public Class Form1
 
             ' Integer i starts at the rounded Double Length/2.
             For i = ArDataPCE.Length / 2 To ArDataPCE.Length - 4
-                For j = 0 To 67
+                For j = 0 To 68
                     If ArDataPCE(i) = IO_検索コード(j) AndAlso ArDataPCE(i + 1) >= READ_IO_L AndAlso ArDataPCE(i + 1) <= READ_IO_H AndAlso ArDataPCE(i + 2) = READ_IO_bank AndAlso ArDataPCE(i + 3) <> &H7E AndAlso ArDataPCE(i + 3) <> &H7F Then
                         If ArDataPCE(i) = &HF OrElse ArDataPCE(i) = &H1F OrElse ArDataPCE(i) = &H2F OrElse ArDataPCE(i) = &H3F OrElse ArDataPCE(i) = &H4F OrElse ArDataPCE(i) = &H5F OrElse ArDataPCE(i) = &H6F OrElse ArDataPCE(i) = &H7F OrElse ArDataPCE(i) = &H8F OrElse ArDataPCE(i) = &H9F OrElse ArDataPCE(i) = &HAF OrElse ArDataPCE(i) = &HBF OrElse ArDataPCE(i) = &HCF OrElse ArDataPCE(i) = &HDF OrElse ArDataPCE(i) = &HEF OrElse ArDataPCE(i) = &HFF Then
                             flag = True
@@ -282,7 +282,7 @@ Partial Public Class Form1
 
         ElseIf 検索方法 = 1 Then
             For i = 0 To ArDataPCE.Length / 2 - 4
-                For j = 0 To 67
+                For j = 0 To 68
                     If ArDataPCE(i) = IO_検索コード(j) AndAlso ArDataPCE(i + 2) >= READ_IO_bank AndAlso ArDataPCE(i + 2) <= READ_IO_L Then
                         flag = True
                         If ArDataPCE(i) = &HF OrElse ArDataPCE(i) = &H1F OrElse ArDataPCE(i) = &H2F OrElse ArDataPCE(i) = &H3F OrElse ArDataPCE(i) = &H4F OrElse ArDataPCE(i) = &H5F OrElse ArDataPCE(i) = &H6F OrElse ArDataPCE(i) = &H7F OrElse ArDataPCE(i) = &H8F OrElse ArDataPCE(i) = &H9F OrElse ArDataPCE(i) = &HAF OrElse ArDataPCE(i) = &HBF OrElse ArDataPCE(i) = &HCF OrElse ArDataPCE(i) = &HDF OrElse ArDataPCE(i) = &HEF OrElse ArDataPCE(i) = &HFF Then
@@ -297,7 +297,7 @@ Partial Public Class Form1
             Next
 
             For i = ArDataPCE.Length / 2 To ArDataPCE.Length - 4
-                For j = 0 To 67
+                For j = 0 To 68
                     If ArDataPCE(i) = IO_検索コード(j) AndAlso ArDataPCE(i + 2) >= READ_IO_bank AndAlso ArDataPCE(i + 2) <= READ_IO_L Then
                         flag = True
                         If ArDataPCE(i) = &HF OrElse ArDataPCE(i) = &H1F OrElse ArDataPCE(i) = &H2F OrElse ArDataPCE(i) = &H3F OrElse ArDataPCE(i) = &H4F OrElse ArDataPCE(i) = &H5F OrElse ArDataPCE(i) = &H6F OrElse ArDataPCE(i) = &H7F OrElse ArDataPCE(i) = &H8F OrElse ArDataPCE(i) = &H9F OrElse ArDataPCE(i) = &HAF OrElse ArDataPCE(i) = &HBF OrElse ArDataPCE(i) = &HCF OrElse ArDataPCE(i) = &HDF OrElse ArDataPCE(i) = &HEF OrElse ArDataPCE(i) = &HFF Then
@@ -390,7 +390,7 @@ Partial Public Class Form1
             ' i stops at Length - 4 so byte i+3 always exists, and an image shorter than four
             ' bytes yields only the "なし" row.
             For i = 0 To ArDataPCE.Length - 4
-                For j = 0 To 67
+                For j = 0 To 68
                     If ArDataPCE(i) = IO_検索コード(j) AndAlso ArDataPCE(i + 1) >= READ_IO_L AndAlso ArDataPCE(i + 1) <= READ_IO_H AndAlso ArDataPCE(i + 2) = READ_IO_bank AndAlso ArDataPCE(i + 3) <> &H7E AndAlso ArDataPCE(i + 3) <> &H7F Then
                         If ArDataPCE(i) = &HF OrElse ArDataPCE(i) = &H1F OrElse ArDataPCE(i) = &H2F OrElse ArDataPCE(i) = &H3F OrElse ArDataPCE(i) = &H4F OrElse ArDataPCE(i) = &H5F OrElse ArDataPCE(i) = &H6F OrElse ArDataPCE(i) = &H7F OrElse ArDataPCE(i) = &H8F OrElse ArDataPCE(i) = &H9F OrElse ArDataPCE(i) = &HAF OrElse ArDataPCE(i) = &HBF OrElse ArDataPCE(i) = &HCF OrElse ArDataPCE(i) = &HDF OrElse ArDataPCE(i) = &HEF OrElse ArDataPCE(i) = &HFF Then
                             flag = True
@@ -410,7 +410,7 @@ Partial Public Class Form1
         ElseIf 検索方法 = 1 Then
 
             For i = 0 To ArDataPCE.Length - 4
-                For j = 0 To 67
+                For j = 0 To 68
                     If ArDataPCE(i) = IO_検索コード(j) AndAlso ArDataPCE(i + 2) >= READ_IO_bank AndAlso ArDataPCE(i + 2) <= READ_IO_L Then
                         If ArDataPCE(i) = &HF OrElse ArDataPCE(i) = &H1F OrElse ArDataPCE(i) = &H2F OrElse ArDataPCE(i) = &H3F OrElse ArDataPCE(i) = &H4F OrElse ArDataPCE(i) = &H5F OrElse ArDataPCE(i) = &H6F OrElse ArDataPCE(i) = &H7F OrElse ArDataPCE(i) = &H8F OrElse ArDataPCE(i) = &H9F OrElse ArDataPCE(i) = &HAF OrElse ArDataPCE(i) = &HBF OrElse ArDataPCE(i) = &HCF OrElse ArDataPCE(i) = &HDF OrElse ArDataPCE(i) = &HEF OrElse ArDataPCE(i) = &HFF Then
                             wrk1 = "$" & Hex(ArDataPCE(i + 3)).PadLeft(2, CChar("0")) & ":" & ワード(i + 2, i + 1)

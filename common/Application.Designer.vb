@@ -11,7 +11,8 @@ Namespace My
 
         <Global.System.Diagnostics.DebuggerStepThroughAttribute()> _
         Protected Overrides Sub OnCreateMainForm()
-            Me.MainForm = Global.ファミコン音楽V2.Form1
+            ' Form1 of the part that builds this file (its root namespace).
+            Me.MainForm = Form1
         End Sub
     End Class
 End Namespace
