@@ -68,6 +68,28 @@ Public Module UI
         ok.PerformClick()
     End Sub
 
+    ''' <summary>True in the child runner that EndsInChild starts.</summary>
+    Public ReadOnly Property InChild As Boolean
+        Get
+            Return Environment.GetEnvironmentVariable("UI_CHILD") = "1"
+        End Get
+    End Property
+
+    ''' <summary>For a click that ends the whole process (End): runs the test again in a child test
+    ''' runner, where InChild is True and the test clicks. True when that runner started the test and
+    ''' ended with code 0 before it could finish its run.</summary>
+    Public Function EndsInChild(testClass As Type, method As String) As Boolean
+        Dim start As New Diagnostics.ProcessStartInfo("mono", String.Format("""{0}"" ""{1}"" -method {2}.{3}",
+            Environment.GetCommandLineArgs()(0), New Uri(testClass.Assembly.CodeBase).LocalPath, testClass.FullName, method)) With {
+            .UseShellExecute = False, .RedirectStandardOutput = True}
+        start.EnvironmentVariables("UI_CHILD") = "1"
+        Using child = Diagnostics.Process.Start(start)
+            Dim output = child.StandardOutput.ReadToEnd()
+            Return child.WaitForExit(120000) AndAlso child.ExitCode = 0 AndAlso
+                output.Contains("Starting:") AndAlso Not output.Contains("Finished:")
+        End Using
+    End Function
+
     Private Function Controls(c As Control) As List(Of Control)
         Dim all As New List(Of Control)
         For Each child As Control In c.Controls

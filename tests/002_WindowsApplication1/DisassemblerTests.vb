@@ -579,20 +579,11 @@ Public Class DisassemblerTests
     ''' <summary>終了 ends the whole process, so a second runner process takes the click.</summary>
     <Fact>
     Public Sub ExitEndsTheProgram()
-        If Environment.GetEnvironmentVariable("PART002_EXIT") = "1" Then
+        If UI.InChild Then
             Main.MenuItem_終了.PerformClick()
             Return
         End If
-        Dim start As New Diagnostics.ProcessStartInfo("mono", String.Format("""{0}"" ""{1}"" -method {2}.ExitEndsTheProgram",
-                                                                     Environment.GetCommandLineArgs()(0), New Uri(GetType(DisassemblerTests).Assembly.CodeBase).LocalPath, GetType(DisassemblerTests).FullName)) With {
-            .UseShellExecute = False, .RedirectStandardOutput = True}
-        start.EnvironmentVariables("PART002_EXIT") = "1"
-        Using child = Diagnostics.Process.Start(start)
-            Dim output = child.StandardOutput.ReadToEnd()
-            Assert.True(child.WaitForExit(60000))
-            ' The child ran the test and ended in the click, before its runner could finish.
-            Assert.True(child.ExitCode = 0 AndAlso output.Contains("Starting:") AndAlso Not output.Contains("Finished:"), output)
-        End Using
+        Assert.True(UI.EndsInChild(GetType(DisassemblerTests), NameOf(ExitEndsTheProgram)))
     End Sub
 
 End Class

@@ -56,21 +56,11 @@ Public Class WindowTests
 
     <Fact>
     Public Sub EndMenuEndsTheProgram()
-        If Environment.GetEnvironmentVariable("PART003_END") = "1" Then
-            ' Run in a child runner (below): the click ends that whole process.
+        If UI.InChild Then
             Main().MenuItem_終了.PerformClick()
             Return
         End If
-        Dim start As New ProcessStartInfo("mono", """" & Environment.GetCommandLineArgs()(0) & """ """ & New Uri(GetType(WindowTests).Assembly.CodeBase).LocalPath &
-                                          """ -method " & GetType(WindowTests).FullName & ".EndMenuEndsTheProgram") With {
-            .UseShellExecute = False, .RedirectStandardOutput = True}
-        start.EnvironmentVariables("PART003_END") = "1"
-        Dim p = Process.Start(start)
-        Dim output = p.StandardOutput.ReadToEnd()
-        Assert.True(p.WaitForExit(120000))
-        Assert.Equal(0, p.ExitCode)
-        Assert.Contains("Starting:    Part003.Tests", output)
-        Assert.DoesNotContain("Finished:", output)
+        Assert.True(UI.EndsInChild(GetType(WindowTests), NameOf(EndMenuEndsTheProgram)))
     End Sub
 
 End Class

@@ -152,19 +152,11 @@ Public Class FormTests
 
     <Fact>
     Public Sub EndMenuEndsTheProgram()
-        If Environment.GetEnvironmentVariable("PART009_END") = "1" Then
+        If UI.InChild Then
             Main().MenuItem_終了.PerformClick()
             Return
         End If
-        Dim run As New Diagnostics.ProcessStartInfo("mono", """" & Environment.GetCommandLineArgs()(0) & """ """ & New Uri(GetType(FormTests).Assembly.CodeBase).LocalPath & """ -method *EndMenuEndsTheProgram") With {
-            .UseShellExecute = False, .RedirectStandardOutput = True}
-        run.EnvironmentVariables("PART009_END") = "1"
-        Using p = Diagnostics.Process.Start(run)
-            Dim output = p.StandardOutput.ReadToEnd()
-            p.WaitForExit()
-            Assert.Equal(0, p.ExitCode)
-            Assert.DoesNotContain("Total:", output)
-        End Using
+        Assert.True(UI.EndsInChild(GetType(FormTests), NameOf(EndMenuEndsTheProgram)))
     End Sub
 
 End Class

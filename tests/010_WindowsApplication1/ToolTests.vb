@@ -116,23 +116,12 @@ Public Class ToolTests
 
     <Fact>
     Public Sub EndClosesTheProgram()
-        If Environment.GetEnvironmentVariable("PART010_END") = "1" Then
+        If UI.InChild Then
             Main.Show()
             Main.MenuItem_終了.PerformClick()
-            Environment.Exit(3)
+            Return
         End If
-        ' 終了 ends the whole process, so it runs in a runner of its own.
-        Dim dll = New Uri(GetType(ToolTests).Assembly.CodeBase).LocalPath
-        Dim info As New ProcessStartInfo("mono", """" & Environment.GetCommandLineArgs()(0) & """ """ & dll & """ -method Part010.Tests.ToolTests.EndClosesTheProgram") With
-            {.UseShellExecute = False, .RedirectStandardOutput = True}
-        info.EnvironmentVariables("PART010_END") = "1"
-        Using child = Process.Start(info)
-            Dim output = child.StandardOutput.ReadToEnd()
-            child.WaitForExit()
-            Assert.Equal(0, child.ExitCode)
-            Assert.Contains("Starting:", output)
-            Assert.DoesNotContain("Total:", output)
-        End Using
+        Assert.True(UI.EndsInChild(GetType(ToolTests), NameOf(EndClosesTheProgram)))
     End Sub
 
 End Class
