@@ -43,17 +43,5 @@ Namespace My.Resources
                 Return ResourceManager.GetString("f5_Z80FDop_csv形式")
             End Get
         End Property
-
-        Friend ReadOnly Property sms_reg() As String
-            Get
-                Return ResourceManager.GetString("sms_reg")
-            End Get
-        End Property
-
-        Friend ReadOnly Property sms_psg() As String
-            Get
-                Return ResourceManager.GetString("sms_psg")
-            End Get
-        End Property
     End Module
 End Namespace
