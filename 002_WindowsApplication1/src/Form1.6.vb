@@ -324,11 +324,11 @@ Partial Public Class Form1
         TextBox_コード3行_2行.Text = ""
         TextBox_コード3行_3行.Text = ""
         CheckBox_JSRバンク単位_5.Checked = True
-        ComboBox_JSRバンク単位_2.SelectedIndex = 0
+        ComboBox_JSRバンク単位_2.SelectedIndex = If(ComboBox_JSRバンク単位_2.Items.Count > 0, 0, -1)
         ComboBox_JSRバンク単位_4.SelectedIndex = 0
         CheckBox_ALL_OPCR_1.Checked = True
         CheckBox_バンク_OPCR_2.Checked = False
-        ComboBox_OPCR_4.SelectedIndex = 0
+        ComboBox_OPCR_4.SelectedIndex = If(ComboBox_OPCR_4.Items.Count > 0, 0, -1)
         ComboBox_OPOR_ROM検索.SelectedIndex = 0
         TextBox_RAND_OPCR_9.Text = ""
         ' Off by default, so results build up across searches until cleared.

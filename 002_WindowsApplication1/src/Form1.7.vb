@@ -392,9 +392,9 @@ Partial Public Class Form1
         バンクNo = 0
         開始アドレス = &H8000I
         レングス = &H8000I
-        ' ROM_MODE 51 and 48 read bank 00 from ROM offset 0, and every other mode reads it from
+        ' ROM_MODE 51, 50 and 48 read bank 00 from ROM offset 0, and every other mode reads it from
         ' &H8000. In every mode, &H8000 bytes are listed as bank 0 starting at &H8000.
-        If ROM_MODE = 51 OrElse ROM_MODE = 48 Then
+        If ROM_MODE = 51 OrElse ROM_MODE = 50 OrElse ROM_MODE = 48 Then
             ROMアドレス = 0
         Else
             ROMアドレス = &H8000I

@@ -99,9 +99,7 @@ Public Class DisassemblerTests
 
     <Fact>
     Public Sub OtherFilesAreRefusedAndA40MbitHeaderIsFound()
-        ' A good image first: refusing a file resets the bank lists to their first entry, which
-        ' throws while no image has filled them.
-        Open("lorom.sfc", Images.Image(&H40000, &H7FC0, &H20))
+        ' Refused before any image has filled the bank lists.
         Assert.Equal({"未対応:8000Hで割り切れるファイルサイズでないため対応していません。"}, Messages(Sub() Open("odd.sfc", New Byte(&H8100 - 1) {})))
         Assert.False(Main.GroupBox_アセンブラ.Enabled)
         ' Only .smc and .sfc load; anything else is ignored.
@@ -157,6 +155,11 @@ Public Class DisassemblerTests
         Main.Button_B00_逆アセ_LOROM.PerformClick()
         Assert.Equal(8, Main.タブリスト.SelectedIndex)
         Assert.Equal({"00:8000|78|SEI||", "00:8001|C2 30|REP|#$30|AXY:16"}, Rows(Main.リストビュー(8), 2))
+        ' S-DD1 reads bank 00 from offset 0 as well.
+        Open("sdd1.sfc", Images.Image(&H40000, &H7FC0, &H32))
+        Main.Button_アセンブラ表示_SDD1.PerformClick()
+        Main.Button_B00_逆アセ_SDD1.PerformClick()
+        Assert.Equal("00:8000|78|SEI||", Row(Main.リストビュー(8).Items(0)))
     End Sub
 
     <Fact>
