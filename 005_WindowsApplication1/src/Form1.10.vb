@@ -665,8 +665,9 @@ Partial Public Class Form1
         ' A row reading "なし" carries no address and is ignored.
         If ary.Text = "なし" Then Exit Sub
 
-        ' list_JP is the shared target read by リストオール検索 and リストジャンプ.
-        list_JP = ary.Text '結果を代入
+        ' list_JP is the shared target read by リストオール検索 and リストジャンプ. リスト内検索 writes
+        ' 6-digit ROM offsets; their last four digits are the listing address.
+        list_JP = Strings.Right(ary.Text, 4) '結果を代入
 
         Call リストオール検索()
     End Sub

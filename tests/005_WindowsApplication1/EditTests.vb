@@ -84,6 +84,10 @@ Public Class EditTests
         search.RB_MNEM1.Checked = True
         search.Button_検索.PerformClick()
         Assert.Equal({"006002|LDA", "006020|LDA"}, Rows(f.ListView_ROMアドレス検索))
+        ' A hit's ROM offset ends in its listing address.
+        f.ListView_ROMアドレス検索.Items(0).Selected = True
+        UI.Raise(f.ListView_ROMアドレス検索, "DoubleClick", EventArgs.Empty)
+        Assert.Equal("6002", Selected(f.ListView_リスト2_アセンブラ表示))
 
         f.Button_ROM検索_クリア.PerformClick()
         search.RB_MNEM2.Checked = True
