@@ -374,8 +374,8 @@ Public Class メモリマップ解析
         If Form1.SRAM_size = 0 Then
             SRAM_bank_size = 0
         Else
-            ' For example, SRAM_size 32 gives 4 banks of 8K.
-            SRAM_bank_size = (Form1.SRAM_size / 8) '8kのbank数の計算
+            ' For example, SRAM_size 32 gives 4 banks of 8K; 2K still takes one bank.
+            SRAM_bank_size = Math.Ceiling(Form1.SRAM_size / 8) '8kのbank数の計算
         End If
 
         '結果格納

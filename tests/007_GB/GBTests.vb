@@ -339,6 +339,11 @@ Public Class GBTests
         Poke(mbc3, &H200, &H3E, 3, &HEA, 0, &H20)
         Poke(mbc3, &H210, &H3E, 0, &HEA, 0, &H40)
         Assert.Equal({"ROM  4000-7FFF|[03] 0C000-0FFFF|1", "RAM  A000-BFFF|[00] 00000-01FFF|1"}, MemoryMap(mbc3))
+        ' A 2 KB RAM is one bank.
+        Dim ram2k = Rom(8, &H19, &H1)
+        Poke(ram2k, &H200, &H3E, 3, &HEA, 0, &H20)
+        Poke(ram2k, &H210, &HAF, &HEA, 0, &H40)
+        Assert.Equal({"ROM  4000-7FFF(1)|[03] |1", "RAM  A000-BFFF|[00] 00000-01FFF|1"}, MemoryMap(ram2k))
         ' Four banks are too few to analyse.
         Assert.Equal({"なし"}, MemoryMap(Rom(4, &H1, 0)))
     End Sub
