@@ -68,6 +68,27 @@ Public Module UI
         ok.PerformClick()
     End Sub
 
+    ''' <summary>A list row as its columns joined by "|".</summary>
+    Public Function Cells(item As ListViewItem) As String
+        Return String.Join("|", item.SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(s) s.Text))
+    End Function
+
+    ''' <summary>Every row of a list, as Cells gives it.</summary>
+    Public Function Rows(list As ListView) As List(Of String)
+        Return list.Items.Cast(Of ListViewItem).Select(AddressOf Cells).ToList()
+    End Function
+
+    ''' <summary>The row whose first column is address, as Cells gives it, or Nothing.</summary>
+    Public Function Row(list As ListView, address As String) As String
+        Dim item = list.FindItemWithText(address, False, 0, False)
+        Return If(item Is Nothing, Nothing, Cells(item))
+    End Function
+
+    ''' <summary>The first column of the first selected row, or Nothing.</summary>
+    Public Function Selected(list As ListView) As String
+        Return If(list.SelectedItems.Count = 0, Nothing, list.SelectedItems(0).Text)
+    End Function
+
     ''' <summary>True in the child runner that EndsInChild starts.</summary>
     Public ReadOnly Property InChild As Boolean
         Get

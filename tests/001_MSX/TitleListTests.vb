@@ -2,10 +2,6 @@ Imports Xunit
 
 Public Class TitleListTests
 
-    Private Shared Function Rows(list As ListView) As List(Of String)
-        Return list.Items.Cast(Of ListViewItem).Select(Function(i) String.Join("|", i.SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(s) s.Text))).ToList()
-    End Function
-
     <Fact>
     Public Sub WindowListsMarkedRowsAndSortsByColumn()
         Dim form = Global.MSX音楽.My.MyProject.Forms.対応タイトル

@@ -23,14 +23,6 @@ Public Class DisassemblerTests
         Next
     End Sub
 
-    Private Shared Function Row(item As ListViewItem) As String
-        Return String.Join("|", item.SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(s) s.Text))
-    End Function
-
-    Private Shared Function Rows(list As ListView, Optional count As Integer = Integer.MaxValue) As String()
-        Return list.Items.Cast(Of ListViewItem).Take(count).Select(AddressOf Row).ToArray()
-    End Function
-
     ''' <summary>Runs act and returns "caption:message" of each message box it opened, answering Yes/OK.</summary>
     Private Shared Function Messages(act As Action) As String()
         Return Modal(act, Sub(f) UI.Answer(f, If(f.Controls.OfType(Of Button).Any(Function(b) b.Text.Contains("Yes")), DialogResult.Yes, DialogResult.OK))) _
@@ -78,7 +70,7 @@ Public Class DisassemblerTests
         Return item
     End Function
 
-    Private Function Results() As String()
+    Private Function Results() As List(Of String)
         Return Rows(Main.ListView_ROMアドレス検索)
     End Function
 
@@ -121,7 +113,7 @@ Public Class DisassemblerTests
         Assert.True(Main.Button_B00_逆アセ_LOROM.Enabled)
         Assert.Empty(list.Items)
         Main.Button_アセンブラ表示_LOROM.PerformClick()
-        Assert.Equal("80:8000|78|SEI||", Row(list.Items(0)))
+        Assert.Equal("80:8000|78|SEI||", Cells(list.Items(0)))
 
         Open("sa1.sfc", Images.Image(&H40000, &H7FC0, &H23))
         Main.RB_SA1_FAST.Checked = True
@@ -142,9 +134,9 @@ Public Class DisassemblerTests
             c.Item3.PerformClick()
             Dim list = Main.リストビュー(c.Item4)
             Assert.Equal(c.Item4, Main.タブリスト.SelectedIndex)
-            Assert.Equal(c.Item5 & "|78|SEI||", Row(list.Items(0)))
+            Assert.Equal(c.Item5 & "|78|SEI||", Cells(list.Items(0)))
             ' A, X and Y are 16-bit after REP #$30 and A is 8-bit again after SEP #$20.
-            Assert.Equal(Decoded, list.Items.Cast(Of ListViewItem).Take(9).Select(Function(i) Row(i).Substring(8)))
+            Assert.Equal(Decoded, list.Items.Cast(Of ListViewItem).Take(9).Select(Function(i) Cells(i).Substring(8)))
             Assert.True(Main.MenuItem_保存.Enabled)
         Next
     End Sub
@@ -154,12 +146,12 @@ Public Class DisassemblerTests
         Open("fast.sfc", Images.Image(&H40000, &H7FC0, &H30))
         Main.Button_B00_逆アセ_LOROM.PerformClick()
         Assert.Equal(8, Main.タブリスト.SelectedIndex)
-        Assert.Equal({"00:8000|78|SEI||", "00:8001|C2 30|REP|#$30|AXY:16"}, Rows(Main.リストビュー(8), 2))
+        Assert.Equal({"00:8000|78|SEI||", "00:8001|C2 30|REP|#$30|AXY:16"}, Rows(Main.リストビュー(8)).Take(2))
         ' S-DD1 reads bank 00 from offset 0 as well.
         Open("sdd1.sfc", Images.Image(&H40000, &H7FC0, &H32))
         Main.Button_アセンブラ表示_SDD1.PerformClick()
         Main.Button_B00_逆アセ_SDD1.PerformClick()
-        Assert.Equal("00:8000|78|SEI||", Row(Main.リストビュー(8).Items(0)))
+        Assert.Equal("00:8000|78|SEI||", Cells(Main.リストビュー(8).Items(0)))
     End Sub
 
     <Fact>
@@ -167,10 +159,10 @@ Public Class DisassemblerTests
         Dim list = Listed()
         Main.RadioButton_8bit.Checked = True
         Main.Button_アセンブラ表示_LOROM.PerformClick()
-        Assert.Equal({"00:8003|A9 34|LDA|#$34|", "00:8005|12 A2|ORA|($A2)|"}, Rows(list, 4).Skip(2))
+        Assert.Equal({"00:8003|A9 34|LDA|#$34|", "00:8005|12 A2|ORA|($A2)|"}, Rows(list).Take(4).Skip(2))
         Main.RadioButton_16bit.Checked = True
         Main.Button_アセンブラ表示_LOROM.PerformClick()
-        Assert.Equal("00:800B|A9 12 8D|LDA|#$8D12|", Row(list.Items(5)))
+        Assert.Equal("00:800B|A9 12 8D|LDA|#$8D12|", Cells(list.Items(5)))
     End Sub
 
     <Fact>
@@ -200,7 +192,7 @@ Public Class DisassemblerTests
         Main.CmbBox_アドレス設定_SA1.SelectedIndex = 1
         Main.Button_アセンブラ表示_SA1.PerformClick()
         ' C1:0000 is image offset $10000 (filler), not the code at offset 0.
-        Assert.Equal("C1:0000|5C 5C 5C 5C|JML|$5C:5C5C|", Row(Main.リストビュー(0).Items(0)))
+        Assert.Equal("C1:0000|5C 5C 5C 5C|JML|$5C:5C5C|", Cells(Main.リストビュー(0).Items(0)))
     End Sub
 
     <Fact>
@@ -330,7 +322,7 @@ Public Class DisassemblerTests
         Main.Button_ROM検索.PerformClick()
         ' STA, STY, LDA abs,Y and CMP abs,X of $2100, in each of the 16 mirrors of the 2 Mbit image.
         Assert.Equal({"00:800D|$2100", "00:8018|$2100", "00:801B|$2100", "00:801E|$2100", "08:800D|$2100"}, Results().Take(5))
-        Assert.Equal(64, Results().Length)
+        Assert.Equal(64, Results().Count)
         Main.ComboBox_io.SelectedIndex = 0
         Assert.Equal({"選択エラー:I/Oレジスタを選択してください。"}, Messages(Sub() Main.Button_ROM検索.PerformClick()))
     End Sub
@@ -370,7 +362,7 @@ Public Class DisassemblerTests
         Main.TextBox_RAND_OPCR_9.Text = "8018"
         Main.Button_ROM検索.PerformClick()
         Assert.Equal({"00:8010|8018", "08:8010|8018"}, Results().Take(2))
-        Assert.Equal(16, Results().Length)
+        Assert.Equal(16, Results().Count)
     End Sub
 
     <Fact>
@@ -434,11 +426,11 @@ Public Class DisassemblerTests
                   dialog.Button1.PerformClick()
               End Sub)
         Assert.Equal({"00:8001|C2 30|REP|#$30|AXY:16", "00:8003|A9 34|LDA|#$34|", "00:8005|12 A2|ORA|($A2)|",
-                      "00:8007|00 01|BRK|#$01|", "00:8009|E2 20|SEP|#$20|A:8"}, Rows(list, 6).Skip(1))
+                      "00:8007|00 01|BRK|#$01|", "00:8009|E2 20|SEP|#$20|A:8"}, Rows(list).Take(6).Skip(1))
         ' Skipping a byte (+1) lists it as DATA first.
         Pick(list, "00:8009")
         Modal(Sub() Main.TSMenu_部分_1.PerformClick(), Sub(f) DirectCast(f, 部分再逆アセ).Button1.PerformClick())
-        Assert.Equal({"00:8009|E2|DATA||", "00:800A|20 A9 12|JSR|$12A9|", "00:800D|8D 00 21|STA|$2100|PPU INIDISP"}, Rows(list, 8).Skip(5))
+        Assert.Equal({"00:8009|E2|DATA||", "00:800A|20 A9 12|JSR|$12A9|", "00:800D|8D 00 21|STA|$2100|PPU INIDISP"}, Rows(list).Take(8).Skip(5))
     End Sub
 
     <Fact>
@@ -474,7 +466,7 @@ Public Class DisassemblerTests
               End Sub)
         ' The row is read into the boxes; moving down and up reads the next and the previous row.
         Assert.Equal({"00:8000|78|SEI", "00:8001", "00:8000"}, seen)
-        Assert.Equal({"00:8000|A9 07|LDA|#$07|メモ", "00:8001|C2 30|REP|#$30|AXY:16"}, Rows(list, 2))
+        Assert.Equal({"00:8000|A9 07|LDA|#$07|メモ", "00:8001|C2 30|REP|#$30|AXY:16"}, Rows(list).Take(2))
         Pick(list, "00:8000")
         Modal(Sub() Main.行削除ToolStripMenuItem.PerformClick(), Sub(m) UI.Answer(m, DialogResult.Yes))
         Assert.Equal("00:8001", list.Items(0).Text)
@@ -567,7 +559,7 @@ Public Class DisassemblerTests
             Main.ToolStripMenuItem_小文字.PerformClick()
             Assert.False(Global.WindowsApplication1.My.MySettings.Default.文字_大小)
             Main.Button_アセンブラ表示_LOROM.PerformClick()
-            Assert.Equal("00:8000|78|sei||", Row(list.Items(0)))
+            Assert.Equal("00:8000|78|sei||", Cells(list.Items(0)))
             Main.Close()
             Dim again = Global.WindowsApplication1.My.MyProject.Forms.Form1
             again.Show()

@@ -59,16 +59,6 @@ Public Module Spc
         Return f
     End Function
 
-    Public Function Row(list As ListView, address As String) As String
-        Dim i = list.FindItemWithText(address, False, 0, False)
-        If i Is Nothing Then Return Nothing
-        Return String.Join("|", i.SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(s) s.Text))
-    End Function
-
-    Public Function Rows(list As ListView) As List(Of String)
-        Return list.Items.Cast(Of ListViewItem).Select(Function(i) String.Join("|", i.SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(s) s.Text))).ToList()
-    End Function
-
     ''' <summary>Selects a row of the list 1 and raises its Click, which enables the context items.</summary>
     Public Function Pick(f As Global.WindowsApplication1.Form1, address As String) As ListViewItem
         Dim i = f.ListView_リスト1_アセンブラ表示.FindItemWithText(address, False, 0, False)

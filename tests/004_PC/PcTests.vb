@@ -17,10 +17,6 @@ Public Class PcTests
         Return path
     End Function
 
-    Private Shared Function Rows(list As ListView) As String()
-        Return list.Items.Cast(Of ListViewItem).Select(Function(i) String.Join("|", i.SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(s) s.Text))).ToArray()
-    End Function
-
     Private Shared Function Main() As Form1
         Dim f = Forms.Form1
         f.Show()

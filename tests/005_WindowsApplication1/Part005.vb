@@ -22,30 +22,12 @@ Public Module Part005
         Return f
     End Function
 
-    Public Function Cells(item As ListViewItem) As String
-        Return String.Join("|", item.SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(s) s.Text))
-    End Function
-
-    ''' <summary>The row whose address is the given one, as "address|bytes|mnemonic|operand|note".</summary>
-    Public Function Row(list As ListView, address As String) As String
-        Dim item = list.FindItemWithText(address, False, 0, False)
-        Return If(item Is Nothing, Nothing, Cells(item))
-    End Function
-
-    Public Function Rows(list As ListView) As List(Of String)
-        Return list.Items.Cast(Of ListViewItem).Select(Function(i) Cells(i)).ToList()
-    End Function
-
     ''' <summary>Selects the row of an address on the shown tab's list, as a click does.</summary>
     Public Function Pick(f As Global.WindowsApplication1.Form1, address As String) As ListView
         Dim list = f.リスト(f.TabControl1.SelectedIndex)
         list.FindItemWithText(address, False, 0, False).Selected = True
         UI.Raise(list, "Click", EventArgs.Empty)
         Return list
-    End Function
-
-    Public Function Selected(list As ListView) As String
-        Return If(list.SelectedItems.Count = 0, Nothing, list.SelectedItems(0).Text)
     End Function
 
     ''' <summary>Answers every window with OK (or Yes where asked).</summary>

@@ -27,14 +27,6 @@ Public Class GBTests
         Next
     End Sub
 
-    Private Shared Function Row(item As ListViewItem) As String
-        Return String.Join("|", item.SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(s) s.Text))
-    End Function
-
-    Private Shared Function Rows(list As ListView) As String()
-        Return list.Items.Cast(Of ListViewItem).Select(Function(i) Row(i)).ToArray()
-    End Function
-
     ''' <summary>Bank 0 holds one instruction of each operand form; bank 2 CB codes and a JR back.</summary>
     Private Shared Function SampleRom() As Byte()
         Dim data = Rom(4, &H1, &H2)
@@ -114,7 +106,7 @@ Public Class GBTests
             Dim item = byAddress(Hex(&H4400 + op * 2))
             Dim name = If(op < &H40, shifts(op >> 3), groups(op >> 6))
             Dim operand = If(op < &H40, "", ((op >> 3) And 7) & ",") & regs(op And 7)
-            Assert.Equal("CB " & Hex(op).PadLeft(2, "0"c) & "|" & name & "|" & operand, Row(item).Substring(5, Row(item).Length - 6))
+            Assert.Equal("CB " & Hex(op).PadLeft(2, "0"c) & "|" & name & "|" & operand, Cells(item).Substring(5, Cells(item).Length - 6))
         Next
         Forms.Form1.Close()
     End Sub
@@ -202,9 +194,9 @@ Public Class GBTests
         Dim reference = Forms.参考資料
         reference.Show()
         Assert.Equal(256, reference.LV_00_FF.Items.Count)
-        Assert.Equal("E0|xx|||LDH|($FFxx)，A|(FFxx) ← A|-|-|-|-|-|-|-|-", Row(reference.LV_00_FF.Items(&HE0)))
-        Assert.Equal("CB|37|||SWAP|A|Aの上位4bitと下位4bitを交換|-|*|-|0|-|-|0|0", Row(reference.LV_CB_ED.Items(&H37)))
-        Assert.Equal("FF44|LY|LCD Y座標 (読出し専用)", Row(reference.LV_IOレジスタ.Items.Cast(Of ListViewItem).First(Function(i) i.Text = "FF44")))
+        Assert.Equal("E0|xx|||LDH|($FFxx)，A|(FFxx) ← A|-|-|-|-|-|-|-|-", Cells(reference.LV_00_FF.Items(&HE0)))
+        Assert.Equal("CB|37|||SWAP|A|Aの上位4bitと下位4bitを交換|-|*|-|0|-|-|0|0", Cells(reference.LV_CB_ED.Items(&H37)))
+        Assert.Equal("FF44|LY|LCD Y座標 (読出し専用)", Cells(reference.LV_IOレジスタ.Items.Cast(Of ListViewItem).First(Function(i) i.Text = "FF44")))
         Assert.Equal({"FF00", "FFFF"}, {reference.LV_IOレジスタ.Items(0).Text, reference.LV_IOレジスタ.Items(reference.LV_IOレジスタ.Items.Count - 1).Text})
         UI.Raise(reference.LV_00_FF, "ColumnClick", New ColumnClickEventArgs(4))
         Assert.Equal({"ADC", "XOR"}, {reference.LV_00_FF.Items(0).SubItems(4).Text, reference.LV_00_FF.Items(255).SubItems(4).Text})
@@ -309,7 +301,7 @@ Public Class GBTests
         main.Close()
     End Sub
 
-    Private Shared Function MemoryMap(data As Byte()) As String()
+    Private Shared Function MemoryMap(data As Byte()) As List(Of String)
         Dim main = Forms.Form1
         main.Show()
         UI.Drop(main, TempFile("map.gb", data))

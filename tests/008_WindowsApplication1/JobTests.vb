@@ -52,25 +52,13 @@ Public Class JobTests
         Return f
     End Function
 
-    Friend Shared Function Text(item As ListViewItem) As String
-        Return String.Join("|", item.SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(s) s.Text))
-    End Function
-
-    Friend Shared Function Row(list As ListView, address As String) As String
-        Return Text(list.FindItemWithText(address, False, 0, False))
-    End Function
-
     Friend Shared Sub Pick(f As Form1, tab As Integer, address As String)
         f.TabControl1.SelectedIndex = tab
         f.リスト(tab).FindItemWithText(address, False, 0, False).Selected = True
     End Sub
 
-    Friend Shared Function Selected(list As ListView) As String
-        Return list.SelectedItems(0).Text
-    End Function
-
     Friend Shared Function Results(f As Form1) As String()
-        Return f.ListView_ROMアドレス検索.Items.Cast(Of ListViewItem).Select(Function(i) Text(i)).ToArray()
+        Return f.ListView_ROMアドレス検索.Items.Cast(Of ListViewItem).Select(Function(i) Cells(i)).ToArray()
     End Function
 
     <Fact>
@@ -114,7 +102,7 @@ Public Class JobTests
         f.CmbBox_開始.SelectedIndex = 2
         Assert.Equal("0000-3FFF", f.Lbl_リスト1.Text)
         f.Button_アセンブラ表示.PerformClick()
-        Assert.Equal("0000|C3 00 00|JP|$0000|BIOS_CHKRAM", Text(f.ListView_リスト1_アセンブラ表示.Items(0)))
+        Assert.Equal("0000|C3 00 00|JP|$0000|BIOS_CHKRAM", Cells(f.ListView_リスト1_アセンブラ表示.Items(0)))
         Assert.Equal("3FFF", f.ListView_リスト1_アセンブラ表示.Items.Cast(Of ListViewItem).Last().Text)
     End Sub
 
@@ -131,7 +119,7 @@ Public Class JobTests
         Assert.Equal(Color.Blue, list.FindItemWithText("4028").ForeColor)
         Assert.Equal({" MAP:4000-5FFF ", " MAP:6000-7FFF ", " MAP:8000-9FFF ", " MAP:A000-BFFF "},
                      {f.TabPage_リスト1.Text, f.TabPage_リスト2.Text, f.TabPage_リスト3.Text, f.TabPage_リスト4.Text})
-        Assert.Equal("6000|C9|RET||", Text(f.ListView_リスト2_アセンブラ表示.Items(0)))
+        Assert.Equal("6000|C9|RET||", Cells(f.ListView_リスト2_アセンブラ表示.Items(0)))
         Assert.Equal("B:03 ROM:06000", f.Label_リスト4_B_ROM.Text)
         Assert.True(f.MenuItem_保存.Enabled)
     End Sub
@@ -320,7 +308,7 @@ Public Class JobTests
         Dim list = f.ListView_リスト1_アセンブラ表示
         Dim at = list.FindItemWithText("4012").Index
         Assert.Equal({"4012|CD|DB||", "4013|93|SUB|E|", "4014|00|NOP||", "4015|D3 98|OUT|(#$98),A|VDP_V", "4017|32 00 70|LD|($7000),A|BANK"},
-                     Enumerable.Range(at, 5).Select(Function(i) Text(list.Items(i))))
+                     Enumerable.Range(at, 5).Select(Function(i) Cells(list.Items(i))))
     End Sub
 
     <Fact>
@@ -452,10 +440,10 @@ Public Class JobTests
         f.MenuItem_オペコード表.PerformClick()
         Dim reference = Global.WindowsApplication1.My.MyProject.Forms.参考資料
         Assert.Equal(256, reference.LV_00_FF.Items.Count)
-        Assert.StartsWith("D3|xx|||OUT|(#$xx)，A|", Text(reference.LV_00_FF.Items(&HD3)))
+        Assert.StartsWith("D3|xx|||OUT|(#$xx)，A|", Cells(reference.LV_00_FF.Items(&HD3)))
         Assert.Equal("MSX|WRTPSG|0093|PSGレジスタ書込み",
-                     Text(reference.ListView_MSX_BIOS.Items.Cast(Of ListViewItem).First(Function(i) i.SubItems(2).Text = "0093")))
-        Assert.Contains("98|VDP_V|VDP VRAMデータ", reference.ListView_IO.Items.Cast(Of ListViewItem).Select(Function(i) Text(i)))
+                     Cells(reference.ListView_MSX_BIOS.Items.Cast(Of ListViewItem).First(Function(i) i.SubItems(2).Text = "0093")))
+        Assert.Contains("98|VDP_V|VDP VRAMデータ", reference.ListView_IO.Items.Cast(Of ListViewItem).Select(Function(i) Cells(i)))
         Assert.StartsWith("PSG (AY-3-8910)", reference.RTxtBox_MSX_PSG.Text)
         reference.TextBox_タイトル入力.Text = "サンプル4"
         Assert.Equal("サンプル4 (sample row)", reference.LV_タイトルマッパー.TopItem.SubItems(1).Text)
@@ -489,7 +477,7 @@ Public Class JobTests
         Dim rows = Function(choice As RadioButton)
                        choice.Checked = True
                        map.Button1.PerformClick()
-                       Return map.ListView_メモリマップ.Items.Cast(Of ListViewItem).Select(Function(i) Text(i)).ToArray()
+                       Return map.ListView_メモリマップ.Items.Cast(Of ListViewItem).Select(Function(i) Cells(i)).ToArray()
                    End Function
         Assert.Equal({"4000-7FFF|[02] $08000-0BFFF|1", "8000-BFFF|[03] $0C000-0FFFF|1"}, rows(map.RB_ASC_16K))
         Assert.Contains("8000-9FFF|[03] $06000-07FFF|1", rows(map.RB_ASC_8K))

@@ -7,7 +7,7 @@ Public Class RuleTests
 
     Private Shared Function Listing(image As Byte()) As String()
         Dim f = JobTests.Disassembled(image)
-        Return f.ListView_リスト1_アセンブラ表示.Items.Cast(Of ListViewItem).Select(Function(i) JobTests.Text(i)).ToArray()
+        Return f.ListView_リスト1_アセンブラ表示.Items.Cast(Of ListViewItem).Select(Function(i) Cells(i)).ToArray()
     End Function
 
     <Fact>

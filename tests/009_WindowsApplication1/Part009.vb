@@ -84,16 +84,6 @@ Public Module Part009
         Next
     End Sub
 
-    Public Function Cells(item As ListViewItem) As String
-        Return String.Join("|", item.SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(s) s.Text))
-    End Function
-
-    ''' <summary>The row of an address, as "address|bytes|mnemonic|operand|note".</summary>
-    Public Function Row(list As ListView, address As String) As String
-        Dim item = list.FindItemWithText(address, False, 0, False)
-        Return If(item Is Nothing, Nothing, Cells(item))
-    End Function
-
     ''' <summary>Shows a list's tab and selects the row of an address, as a click does.</summary>
     Public Function Pick(f As Global.WindowsApplication1.Form1, tab As Integer, address As String) As ListView
         f.TabControl1.SelectedIndex = tab
@@ -101,10 +91,6 @@ Public Module Part009
         list.FindItemWithText(address, False, 0, False).Selected = True
         UI.Raise(list, "Click", EventArgs.Empty)
         Return list
-    End Function
-
-    Public Function Selected(list As ListView) As String
-        Return If(list.SelectedItems.Count = 0, Nothing, list.SelectedItems(0).Text)
     End Function
 
     ''' <summary>Like UI.WithModal, but hands answer the newest modal window, so a dialog opened

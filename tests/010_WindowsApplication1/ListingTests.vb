@@ -8,7 +8,7 @@ Public Class ListingTests
         Dim f = Listed(all:=True)
         Assert.All(f.リスト, Sub(l) Assert.NotEmpty(l.Items))
         Assert.Equal({"4000|EA|NOP||", "6000|EA|NOP||", "8000|EA|NOP||", "A000|EA|NOP||", "C000|EA|NOP||", "E000|78|SEI||"},
-                     f.リスト.Select(Function(l) Row(l.Items(0))))
+                     f.リスト.Select(Function(l) Cells(l.Items(0))))
         Dim list6 = f.ListView_リスト6_アセンブラ表示
         Assert.Equal({"E001|A9 FF|LDA|#$FF|",
                       "E003|53 01|TAM|#$01|MPR0_$0000_W",
@@ -17,8 +17,8 @@ Public Class ListingTests
                       "E00E|8D 02 04|STA|$0402|VCE_PTA_LSB",
                       "E011|8F 10 03|BBS0|$2010,$E017|",
                       "E014|20 20 E0|JSR|$E020|",
-                      "E017|4C 00 E0|JMP|$E000|"}, Rows(list6, "E001", 8))
-        Assert.Equal({"E020|93 0F 00 08|TST|#$0F,$0800|PSG_CHANNEL", "E024|B9 00 10|LDA|$1000,Y|JOYPAD", "E027|60|RTS||"}, Rows(list6, "E020", 3))
+                      "E017|4C 00 E0|JMP|$E000|"}, RowsFrom(list6, "E001", 8))
+        Assert.Equal({"E020|93 0F 00 08|TST|#$0F,$0800|PSG_CHANNEL", "E024|B9 00 10|LDA|$1000,Y|JOYPAD", "E027|60|RTS||"}, RowsFrom(list6, "E020", 3))
         Assert.Equal(Color.Blue, list6.FindItemWithText("E027").ForeColor)
         Assert.Equal(0, f.TabControl1.SelectedIndex)
         Assert.True(f.MenuItem_保存.Enabled)
@@ -51,9 +51,9 @@ Public Class ListingTests
                       "4039|80 04|BRA|$403F|",
                       "403B|13 00|ST1|#$00|VDC_DATA_LSB",
                       "403D|23 01|ST2|#$01|VDC_DATA_MSB",
-                      "403F|43 80|TMA|#$80|MPR7_$E000_R"}, Rows(f.ListView_リスト1_アセンブラ表示, "4000", 25))
+                      "403F|43 80|TMA|#$80|MPR7_$E000_R"}, RowsFrom(f.ListView_リスト1_アセンブラ表示, "4000", 25))
         ' An instruction that would run past the window's end is one DB byte.
-        Assert.Equal("5FFF|A9|DB||", Row(f.ListView_リスト1_アセンブラ表示.Items.Cast(Of ListViewItem).Last()))
+        Assert.Equal("5FFF|A9|DB||", Cells(f.ListView_リスト1_アセンブラ表示.Items.Cast(Of ListViewItem).Last()))
     End Sub
 
     <Fact>
@@ -161,7 +161,7 @@ Public Class ListingTests
             f.ToolStripMenuItem_小文字.PerformClick()
             Assert.False(Global.WindowsApplication1.My.MySettings.Default.文字_大小)
             Listed()
-            Assert.Equal("E001|A9 FF|lda|#$FF|", Rows(f.ListView_リスト6_アセンブラ表示, "E001", 1).Single())
+            Assert.Equal("E001|A9 FF|lda|#$FF|", RowsFrom(f.ListView_リスト6_アセンブラ表示, "E001", 1).Single())
         Finally
             f.ToolStripMenuItem_大文字.PerformClick()
         End Try
@@ -193,7 +193,7 @@ Public Class ListingTests
                End Sub,
                Sub(d) UI.Answer(d, DialogResult.Yes))
         Assert.Equal("93 0F 00 08", loaded)
-        Assert.Equal("E020|93 0F 02 04|TST|#$0F,$0402|PSG_CHANNEL", Row(list.SelectedItems(0)))
+        Assert.Equal("E020|93 0F 02 04|TST|#$0F,$0402|PSG_CHANNEL", Cells(list.SelectedItems(0)))
     End Sub
 
     <Fact>
@@ -203,7 +203,7 @@ Public Class ListingTests
         Nested(Sub() f.ToolStripMenuItem_行挿入.PerformClick(),
                Sub(d) CType(d, 行編集).Btn_OK.PerformClick(),
                Sub(d) UI.Answer(d, DialogResult.Yes))
-        Assert.Equal({"E005|73 00 20 10 20 10 00|TII|$2000,$2010,$0010|", "E005|73 00 20 10 20 10 00|TII|$2000,$2010,$0010|"}, Rows(list, "E005", 2))
+        Assert.Equal({"E005|73 00 20 10 20 10 00|TII|$2000,$2010,$0010|", "E005|73 00 20 10 20 10 00|TII|$2000,$2010,$0010|"}, RowsFrom(list, "E005", 2))
     End Sub
 
     <Fact>
@@ -213,7 +213,7 @@ Public Class ListingTests
         Assert.True(f.ToolStripMenuItem_再逆アセ6.Enabled)
         Modal(Sub() f.ToolStripMenuItem_再逆アセ6.PerformClick(), Sub(d) CType(d, 再逆アセ).Button1.PerformClick())
         Assert.Equal({"E005|73|DB||", "E006|00|DB||", "E007|20|DB||", "E008|10|DB||", "E009|20|DB||", "E00A|10|DB||",
-                      "E00B|00|BRK||", "E00C|03 05|ST0|#$05|VDC_CONTROL", "E00E|8D 02 04|STA|$0402|VCE_PTA_LSB"}, Rows(list, "E005", 9))
+                      "E00B|00|BRK||", "E00C|03 05|ST0|#$05|VDC_CONTROL", "E00E|8D 02 04|STA|$0402|VCE_PTA_LSB"}, RowsFrom(list, "E005", 9))
     End Sub
 
     <Fact>
@@ -222,7 +222,7 @@ Public Class ListingTests
         Dim list = Pick("E003")
         Modal(Sub() f.ToolStripMenuItem_再逆アセ1.PerformClick(), Sub(d) CType(d, 再逆アセ).Button1.PerformClick())
         Assert.Equal({"E003|53|DB||", "E004|01 73|ORA|($2073,X)|", "E006|00|BRK||", "E007|20 10 20|JSR|$2010|",
-                      "E00A|10 00|BPL|$E00C|", "E00C|03 05|ST0|#$05|VDC_CONTROL"}, Rows(list, "E003", 6))
+                      "E00A|10 00|BPL|$E00C|", "E00C|03 05|ST0|#$05|VDC_CONTROL"}, RowsFrom(list, "E003", 6))
     End Sub
 
 End Class

@@ -68,16 +68,8 @@ Friend Module Pce
         Return Main
     End Function
 
-    Friend Function Row(item As ListViewItem) As String
-        Return String.Join("|", item.SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(s) s.Text))
-    End Function
-
-    Friend Function Rows(list As ListView) As List(Of String)
-        Return list.Items.Cast(Of ListViewItem).Select(Function(i) Row(i)).ToList()
-    End Function
-
     ''' <summary>Rows from the one at address on, as many as count.</summary>
-    Friend Function Rows(list As ListView, address As String, count As Integer) As List(Of String)
+    Friend Function RowsFrom(list As ListView, address As String, count As Integer) As List(Of String)
         Return Rows(list).SkipWhile(Function(r) Not r.StartsWith(address & "|")).Take(count).ToList()
     End Function
 

@@ -43,12 +43,12 @@ Public Class ToolTests
             changed(1) = &HA2
             Dim path = Write("test.pce", changed)
             f.Button_アセンブラ表示.PerformClick()
-            Assert.Equal("E001|A2 FF|LDX|#$FF|", Rows(f.ListView_リスト6_アセンブラ表示, "E001", 1).Single())
+            Assert.Equal("E001|A2 FF|LDX|#$FF|", RowsFrom(f.ListView_リスト6_アセンブラ表示, "E001", 1).Single())
             ' A file of another size is not read; the image in memory is listed and the setting dropped.
             IO.File.WriteAllBytes(path, Banks(1))
             Dim seen = Modal(Sub() f.Button_アセンブラ表示.PerformClick(), Sub(d) UI.Answer(d, DialogResult.OK))
             Assert.StartsWith("サイズ変更:ファイルサイズが変更されました。", seen.Single())
-            Assert.Equal("E001|A2 FF|LDX|#$FF|", Rows(f.ListView_リスト6_アセンブラ表示, "E001", 1).Single())
+            Assert.Equal("E001|A2 FF|LDX|#$FF|", RowsFrom(f.ListView_リスト6_アセンブラ表示, "E001", 1).Single())
             Assert.False(settings.ファイル読込設定)
         Finally
             settings.ファイル読込設定 = False
@@ -63,14 +63,14 @@ Public Class ToolTests
         Dim reference = Global.WindowsApplication1.My.MyProject.Forms.参考資料
         Dim codes = reference.ListView_コード表
         Assert.Equal("73|sl|sh|dl|dh|ll|lh|TII|$shsl，$dhdl，$lhll|(D)←(S)：S+1：D+1 をL回|-|-|0|-|-|-|-|-|Block Transfer",
-                     Row(codes.FindItemWithText("73", False, 0, False)))
+                     Cells(codes.FindItemWithText("73", False, 0, False)))
         ' Every opcode the listing decodes has its row, with one operand field per operand byte.
         Dim listed = Enumerable.Range(0, 256).Where(Function(i) f.opcode(i, 0) <> "DB").ToList()
         Assert.Equal(listed.Select(Function(i) Hex(i).PadLeft(2, "0"c) & " " & f.opcode(i, 0) & " " & f.opcode(i, 1)),
                      codes.Items.Cast(Of ListViewItem).Select(Function(r) r.Text & " " & r.SubItems(7).Text & " " &
                          (1 + Enumerable.Range(1, 6).Count(Function(k) r.SubItems(k).Text <> ""))))
         Assert.Equal("$1000|JOYPAD|ジョイパッド|R/W|D0-D3|書込みで SEL/CLR：読出しでボタンの状態",
-                     Row(reference.ListView_IO.Items.Cast(Of ListViewItem).Single(Function(r) r.SubItems(1).Text = "JOYPAD")))
+                     Cells(reference.ListView_IO.Items.Cast(Of ListViewItem).Single(Function(r) r.SubItems(1).Text = "JOYPAD")))
         Assert.Contains(" MPR7  $E000-$FFFF", reference.RichTextBox_バンク.Text)
         UI.Raise(codes, "ColumnClick", New ColumnClickEventArgs(7))
         Assert.Equal("ADC", codes.Items(0).SubItems(7).Text)

@@ -2,10 +2,6 @@ Imports Xunit
 
 Public Class ListingTests
 
-    Private Shared Function Selected(list As ListView) As String
-        Return list.SelectedItems(0).Text
-    End Function
-
     <Fact>
     Public Sub DoubleClickFollowsTheTargetAndKeepsMarks()
         Dim form = Listed(Save(Image(8192, 0, Program), "follow.sms"))

@@ -29,10 +29,6 @@ Friend Module Rom
         Return form
     End Function
 
-    Friend Function Rows(list As ListView) As List(Of String)
-        Return list.Items.Cast(Of ListViewItem).Select(Function(i) String.Join("|", i.SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(s) s.Text))).ToList()
-    End Function
-
     Friend Sub Pick(list As ListView, address As String)
         Dim item = list.FindItemWithText(address, False, 0, False)
         item.Selected = True
