@@ -786,10 +786,10 @@ Partial Public Class Form1
         If TextBox_コード3行_3行.Text = "" Then
 
             ' The loop bound alone keeps only j + 3 inside the array. Reads at j + Line3, and at j
-            ' + Line3 + Line4, need those offsets to stay below Length.
+            ' + Line3 + Line4, are checked against Length first.
             For j = 0 To ArDataPCE.Length - 4
                 If ArDataPCE(j) = Line1 Then
-                    If ArDataPCE(Line3 + j) = Line2 Then
+                    If Line3 + j < ArDataPCE.Length AndAlso ArDataPCE(Line3 + j) = Line2 Then
                         f = True
 
                         検索結果表示_連続スキップ(j, i, Text1)
@@ -801,7 +801,7 @@ Partial Public Class Form1
             k = Convert.ToInt32(TextBox_コード3行_3行.Text, 16)
             For j = 0 To ArDataPCE.Length - 4
                 If ArDataPCE(j) = Line1 Then
-                    If ArDataPCE(Line3 + j) = Line2 AndAlso ArDataPCE(Line3 + Line4 + j) = k Then
+                    If Line3 + j < ArDataPCE.Length AndAlso ArDataPCE(Line3 + j) = Line2 AndAlso Line3 + Line4 + j < ArDataPCE.Length AndAlso ArDataPCE(Line3 + Line4 + j) = k Then
                         f = True
 
                         検索結果表示_連続スキップ(j, i, Text1)
