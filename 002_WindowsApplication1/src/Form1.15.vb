@@ -518,10 +518,11 @@ Partial Public Class Form1
 
                 sel_index = itemA.Index
                 ' Scrolls to the last row first. A target among the last 41 rows is then shown by
-                ' bringing row Count - 40 into view; any other target becomes the top row.
+                ' bringing row Count - 40 (row 0 in a shorter listing) into view; any other target
+                ' becomes the top row.
                 list.EnsureVisible(list.Items.Count - 1)
                 If list.Items.Count - 41 < sel_index Then 'ジャンプ先が下の方の外に出た時
-                    list.EnsureVisible(list.Items.Count - 40)
+                    list.EnsureVisible(Math.Max(0, list.Items.Count - 40))
                 Else
                     list.TopItem = itemA
                     list.TopItem = itemA
