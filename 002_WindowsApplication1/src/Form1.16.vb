@@ -18,7 +18,9 @@ Partial Public Class Form1
         ' Normalizes input to bank:offset form. "1:2345" and "012345" become "01:2345", ":2345"
         ' becomes "00:2345", "12345" becomes "01:2345", and "345" becomes "00:0345". Text of seven
         ' or more characters is added unchanged.
-        If テキストエリア.Length = 6 Then
+        If テキストエリア.Length < 7 AndAlso テキストエリア.IndexOf(":"c) = 2 Then
+            テキストエリア = テキストエリア.Substring(0, 3) & テキストエリア.Substring(3).PadLeft(4, "0"c)
+        ElseIf テキストエリア.Length = 6 Then
             If テキストエリア.Substring(1, 1) = ":" Then
                 テキストエリア = テキストエリア.PadLeft(7, "0"c)
             Else
@@ -114,6 +116,9 @@ Partial Public Class Form1
         ボタン = DirectCast(sender, System.Windows.Forms.Button)
         テキストボタンNo取得(ボタン.Name)
 
+        If BM_COMB(TEXTBUTTON_No).SelectedItem Is Nothing Then
+            Exit Sub
+        End If
         ブックマークJP(リストビュー(TEXTBUTTON_No - 1), CType(BM_COMB(TEXTBUTTON_No).SelectedItem, String))
 
     End Sub
