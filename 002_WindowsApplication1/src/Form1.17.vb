@@ -36,7 +36,7 @@ Partial Public Class Form1
                     ' index 70 gives 59 < 70, so row 60 is scrolled in; index 50 gives 59 < 50
                     ' false, so row 50 is put at the top.
                     If (list.Items.Count - 41) < i1 Then
-                        list.EnsureVisible(list.Items.Count - 40)
+                        list.EnsureVisible(Math.Max(list.Items.Count - 40, 0))
                     Else
                         list.TopItem = item
                         list.TopItem = item
@@ -118,7 +118,7 @@ Partial Public Class Form1
                     i1 = item.Index
                     list.EnsureVisible(list.Items.Count - 1)
                     If (list.Items.Count - 41) < i1 Then
-                        list.EnsureVisible(list.Items.Count - 40)
+                        list.EnsureVisible(Math.Max(list.Items.Count - 40, 0))
                     Else
                         list.TopItem = item
                         list.TopItem = item
@@ -196,7 +196,7 @@ Partial Public Class Form1
                     i1 = item.Index
                     list.EnsureVisible(list.Items.Count - 1)
                     If (list.Items.Count - 41) < i1 Then
-                        list.EnsureVisible(list.Items.Count - 40)
+                        list.EnsureVisible(Math.Max(list.Items.Count - 40, 0))
                     Else
                         list.TopItem = item
                         list.TopItem = item
@@ -274,7 +274,7 @@ Partial Public Class Form1
                     i1 = item.Index
                     list.EnsureVisible(list.Items.Count - 1)
                     If (list.Items.Count - 41) < i1 Then
-                        list.EnsureVisible(list.Items.Count - 40)
+                        list.EnsureVisible(Math.Max(list.Items.Count - 40, 0))
                     Else
                         list.TopItem = item
                         list.TopItem = item
@@ -352,7 +352,7 @@ Partial Public Class Form1
                     i1 = item.Index
                     list.EnsureVisible(list.Items.Count - 1)
                     If (list.Items.Count - 41) < i1 Then
-                        list.EnsureVisible(list.Items.Count - 40)
+                        list.EnsureVisible(Math.Max(list.Items.Count - 40, 0))
                     Else
                         list.TopItem = item
                         list.TopItem = item
@@ -430,7 +430,7 @@ Partial Public Class Form1
                     i1 = item.Index
                     list.EnsureVisible(list.Items.Count - 1)
                     If (list.Items.Count - 41) < i1 Then
-                        list.EnsureVisible(list.Items.Count - 40)
+                        list.EnsureVisible(Math.Max(list.Items.Count - 40, 0))
                     Else
                         list.TopItem = item
                         list.TopItem = item
@@ -508,7 +508,7 @@ Partial Public Class Form1
                     i1 = item.Index
                     list.EnsureVisible(list.Items.Count - 1)
                     If (list.Items.Count - 41) < i1 Then
-                        list.EnsureVisible(list.Items.Count - 40)
+                        list.EnsureVisible(Math.Max(list.Items.Count - 40, 0))
                     Else
                         list.TopItem = item
                         list.TopItem = item
@@ -586,7 +586,7 @@ Partial Public Class Form1
                     i1 = item.Index
                     list.EnsureVisible(list.Items.Count - 1)
                     If (list.Items.Count - 41) < i1 Then
-                        list.EnsureVisible(list.Items.Count - 40)
+                        list.EnsureVisible(Math.Max(list.Items.Count - 40, 0))
                     Else
                         list.TopItem = item
                         list.TopItem = item
@@ -664,7 +664,7 @@ Partial Public Class Form1
                     i1 = item.Index
                     list.EnsureVisible(list.Items.Count - 1)
                     If (list.Items.Count - 41) < i1 Then
-                        list.EnsureVisible(list.Items.Count - 40)
+                        list.EnsureVisible(Math.Max(list.Items.Count - 40, 0))
                     Else
                         list.TopItem = item
                         list.TopItem = item
@@ -761,7 +761,7 @@ Partial Public Class Form1
                 i1 = item.Index
                 list.EnsureVisible(list.Items.Count - 1)
                 If (list.Items.Count - 41) < i1 Then
-                    list.EnsureVisible(list.Items.Count - 40)
+                    list.EnsureVisible(Math.Max(list.Items.Count - 40, 0))
                 Else
                     list.TopItem = item
                     list.TopItem = item
