@@ -45,7 +45,7 @@ Partial Public Class Form1
         bank_16 = Hex(JSR_bank_16).PadLeft(2, "0"c) '16進数
 
         ' 10進数 文字列を16進数に
-        JSR_bank = Convert.ToInt32(TEXT1.Substring(3, 4), 16) + offset
+        JSR_bank = (Convert.ToInt32(TEXT1.Substring(3, 4), 16) + offset) And &HFFFF
         ' The offset is added before formatting, so results and the none message show the shifted
         ' address. For example, "80:9A3C" with offset 2 gives "9A3E".
         bank_8 = Hex(JSR_bank).PadLeft(4, "0"c) '16進数
@@ -53,8 +53,8 @@ Partial Public Class Form1
 
         ' Operands are stored low byte first, so the byte right after the opcode must equal the
         ' last two digits. For "9A3C", JSR_addr_H is &H3C and JSR_addr_L is &H9A, and a JSR there
-        ' reads 20 3C 9A. The split assumes exactly four digits, so the address plus offset must
-        ' be at most FFFF.
+        ' reads 20 3C 9A. The split assumes exactly four digits, so the address plus offset is
+        ' kept within the bank's 16 bits.
         JSR_addr_H = Convert.ToInt32(bank_8.Substring(2, 2), 16)
         JSR_addr_L = Convert.ToInt32(bank_8.Substring(0, 2), 16)
         File_PC = CRAT_INFO(ROM_MODE, 0, 0)
@@ -181,7 +181,7 @@ Partial Public Class Form1
 
         If ROM_MODE = 35 Then
             '【LOROM RAT】
-            For X = 0 To ArDataPCE.Length / 2 - 4
+            For X = 0 To ArDataPCE.Length / 2 - 3
 
                 ' The image is split in half. Hits in the first half are reported with File_PC,
                 ' and hits in the second half with File_PC + 64. Length / 2 is floating division,
@@ -407,7 +407,7 @@ Partial Public Class Form1
             '----------------------------------------------------------------------------------------
             '【UPPER EX】
             '----------------------------------------------------------------------------------------
-            For X = 0 To ArDataPCE.Length / 2 - 4
+            For X = 0 To ArDataPCE.Length / 2 - 3
 
                 If ArDataPCE(X) = &H20 And _
                 ArDataPCE(X + 1) = JSR_addr_H And _
@@ -534,7 +534,7 @@ Partial Public Class Form1
         bank_16 = Hex(JSR_bank_16).PadLeft(2, "0"c) '16進数
 
         ' 10進数 文字列を16進数に
-        JSR_bank = Convert.ToInt32(TEXT1.Substring(3, 4), 16) + offset
+        JSR_bank = (Convert.ToInt32(TEXT1.Substring(3, 4), 16) + offset) And &HFFFF
         bank_8 = Hex(JSR_bank).PadLeft(4, "0"c) '16進数
 
 
@@ -657,7 +657,7 @@ Partial Public Class Form1
 
         If ROM_MODE = 35 Then
             '【LOROM RAT】
-            For X = 0 To ArDataPCE.Length / 2 - 4
+            For X = 0 To ArDataPCE.Length / 2 - 3
 
                 ' First half reported with File_PC; the second-half loop below uses File_PC + 64.
                 If ArDataPCE(X) = &H4C Or ArDataPCE(X) = &H82 Then
@@ -876,7 +876,7 @@ Partial Public Class Form1
             '----------------------------------------------------------------------------------------
             '【UPPER EX】
             '----------------------------------------------------------------------------------------
-            For X = 0 To ArDataPCE.Length / 2 - 4
+            For X = 0 To ArDataPCE.Length / 2 - 3
 
                 If ArDataPCE(X) = &H4C Or ArDataPCE(X) = &H82 Then
                     If ArDataPCE(X + 1) = JSR_addr_H And _
