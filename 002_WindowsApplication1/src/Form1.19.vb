@@ -55,6 +55,7 @@ Partial Public Class Form1
                         GoTo L1
                 End Select
 
+                If item.SubItems(1).Text.Length < 5 Then GoTo L1
                 Dim BN_2 As Integer = Convert.ToInt32(item.SubItems(0).Text.Substring(0, 2), 16)
                 Dim AD_2 As Integer = Convert.ToInt32(item.SubItems(0).Text.Substring(3, 4), 16)
                 Dim ADRR_2 As Integer = Convert.ToInt32(item.SubItems(1).Text.Substring(3, 2), 16)
@@ -62,14 +63,14 @@ Partial Public Class Form1
                 ' next instruction. For an operand of 128 or more the target is AD_2 + ADRR_2 -
                 ' 254, so a branch at $8010 with FE targets $8010 itself. Below 128 the target is
                 ' AD_2 + ADRR_2 + 2, so $8000 with 05 targets $8007.
-                If (ADRR_2 >= 128 AndAlso (AD_2 - (255 - ADRR_2) + 1) = AD_1) OrElse _
-                    ADRR_2 < 128 AndAlso (AD_2 + ADRR_2 + 2) = AD_1 Then
+                If BN_2 = BN_1 AndAlso ((ADRR_2 >= 128 AndAlso (AD_2 - (255 - ADRR_2) + 1) = AD_1) OrElse _
+                    (ADRR_2 < 128 AndAlso (AD_2 + ADRR_2 + 2) = AD_1)) Then
                     G1 = True
                     Dim STAD As String = item.SubItems(2).Text & " " & Hex(BN_1) & ":" & Hex(AD_1)
                     検索結果リスト表示1(BN_2, AD_2, STAD)
                 End If
 L1:
-                If ADDRESS2 = 130 Then 'BRL
+                If ADDRESS2 = 130 AndAlso item.SubItems(1).Text.Length >= 8 Then 'BRL
                     Dim ADDRESS2_2 As Integer = Convert.ToInt32(item.SubItems(0).Text.Substring(0, 2), 16)
                     Dim ADDRESS2_1 As Integer = Convert.ToInt32(item.SubItems(0).Text.Substring(3, 4), 16)
                     Dim ADRR_1 As Integer = Convert.ToInt32(item.SubItems(1).Text.Substring(3, 2), 16)
@@ -224,6 +225,7 @@ L1:
         ' ST7 is the number of bytes left from the selected line to the end of the listing. It
         ' must be taken here, because ST9 is reused below for the row count.
         ST7 = ST9 - (ST6 - ST9_2)
+        If (data = 3 AndAlso st10.Length < 8) OrElse (data = 2 AndAlso st10.Length < 5) Then Exit Sub
         ST1 = list.SelectedItems(0).Index
         ST9 = list.Items.Count
         ST8 = ST9 - ST1
@@ -249,7 +251,7 @@ L1:
         ROMアドレス = ST3 + (ST6 - ST9_2) + data
         開始アドレス = ST5 + data
         ' Each skipped byte becomes its own DATA row, read from the byte column at offsets 0, 3
-        ' and 6. For data 3 that column must hold three bytes, or Substring throws.
+        ' and 6. For data 3 that column must hold three bytes, as checked above.
         If data = 3 Then
             Dim STX(2) As String
             STX(0) = st10.Substring(0, 2)
@@ -363,6 +365,7 @@ L1:
         ITEMS = list.SelectedItems(0)
         Dim st As String = ITEMS.Text
         Dim st10 As String = ITEMS.SubItems(1).Text
+        If (data = 3 AndAlso st10.Length < 8) OrElse (data = 2 AndAlso st10.Length < 5) Then Exit Sub
         Dim BK_PCE As String = st.Substring(0, 2)
         Dim BK_NO_1 As Integer = Convert.ToInt32(BK_PCE, 16)
         Dim ST5 As Integer = Convert.ToInt32(st.Substring(3, 4), 16)
@@ -596,9 +599,9 @@ L1:
             list.Items.RemoveAt(DATA3)
             ' When the deleted row was the last or the one before it, the row above its old
             ' position is selected instead.
-            If list.Items.Count - 2 < DATA3 Then
+            If list.Items.Count - 2 < DATA3 AndAlso DATA3 > 0 Then
                 list.Items(DATA3 - 1).Selected = True
-            Else
+            ElseIf DATA3 < list.Items.Count Then
                 list.Items(DATA3).Selected = True
             End If
             list.Select()
