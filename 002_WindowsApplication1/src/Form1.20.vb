@@ -68,9 +68,8 @@ Partial Public Class Form1
         Next
 
         リスト判定()
-        ' This guard only checks that the list has items. It does not check that a row is
-        ' selected.
-        If リスト表示 = False Then Exit Sub
+        ' This guard checks that the list has items and that a row is selected.
+        If リスト表示 = False OrElse list.SelectedItems.Count = 0 Then Exit Sub
 
 
         Dim LVI As New ListViewItem
@@ -304,7 +303,7 @@ Partial Public Class Form1
     Private Sub ToolStripMenuItem_チェック外す_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem_チェック外す.Click
 
         リスト判定()
-        If リスト表示 = False Then Exit Sub
+        If リスト表示 = False OrElse list.SelectedItems.Count = 0 Then Exit Sub
 
         ' Only the first selected row is coloured. SystemColors.Window restores the default
         ' background.
@@ -315,7 +314,7 @@ Partial Public Class Form1
 
     Private Sub ToolStripMenuItem_チェック青_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem_チェック青.Click
         リスト判定()
-        If リスト表示 = False Then Exit Sub
+        If リスト表示 = False OrElse list.SelectedItems.Count = 0 Then Exit Sub
 
         Dim A As Integer = list.SelectedItems(0).Index
         list.Items(A).BackColor = Color.SkyBlue
@@ -324,7 +323,7 @@ Partial Public Class Form1
     Private Sub ToolStripMenuItem_チェック赤_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem_チェック赤.Click
 
         リスト判定()
-        If リスト表示 = False Then Exit Sub
+        If リスト表示 = False OrElse list.SelectedItems.Count = 0 Then Exit Sub
 
         Dim A As Integer = list.SelectedItems(0).Index
         list.Items(A).BackColor = Color.Pink
@@ -334,7 +333,7 @@ Partial Public Class Form1
     Private Sub ToolStripMenuItem1_チェック黄_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem1_チェック黄.Click
 
         リスト判定()
-        If リスト表示 = False Then Exit Sub
+        If リスト表示 = False OrElse list.SelectedItems.Count = 0 Then Exit Sub
 
         Dim A As Integer = list.SelectedItems(0).Index
         list.Items(A).BackColor = Color.Yellow
