@@ -385,6 +385,7 @@ Partial Public Class Form1
         ' A new 保存 is created on every click and shown modally with this form as owner. Its state
         ' does not carry over between openings.
         f.ShowDialog(Me)
+        f.Dispose()
     End Sub
 
     '終了
@@ -409,6 +410,7 @@ Partial Public Class Form1
         ' A new ファイル is created on each click and shown modally with this form as owner.
         Dim ff As New ファイル
         ff.ShowDialog(Me)
+        ff.Dispose()
     End Sub
 
 #End Region
