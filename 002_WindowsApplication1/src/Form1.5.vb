@@ -45,16 +45,18 @@ Partial Public Class Form1
         Dim i As Integer
         'FileStream
         clsFilestream = New FileStream(FullFileName, FileMode.Open, FileAccess.Read)
+        Try
+            'BinaryReaderを作成
+            clsBinaryReader = New BinaryReader(clsFilestream)
 
-        'BinaryReaderを作成
-        clsBinaryReader = New BinaryReader(clsFilestream)
+            '読み込むファイルをバイト配列にする
+            ReDim ArDataPCE_H(clsFilestream.Length - 1)
 
-        '読み込むファイルをバイト配列にする
-        ReDim ArDataPCE_H(clsFilestream.Length - 1)
-
-        clsBinaryReader.Read(ArDataPCE_H, 0, ArDataPCE_H.Length)
-        clsBinaryReader.Close()
-        clsFilestream.Close()
+            clsBinaryReader.Read(ArDataPCE_H, 0, ArDataPCE_H.Length)
+            clsBinaryReader.Close()
+        Finally
+            clsFilestream.Close()
+        End Try
     End Sub
 
     Public Sub 読込2用クリア()
@@ -113,6 +115,7 @@ Partial Public Class Form1
         TxtBox_NESファイル.Text = Path.GetFileName(FullFileName)
 
         ヘッダ有無 = False
+        ROM_MODE = 0
 
         ヘッダ()
 
