@@ -441,7 +441,12 @@ Partial Public Class Form1
             MenuItem_保存.Enabled = True
             タブリスト.Enabled = True
         Catch ex As Exception
-            ' Any exception ends the run with this message only.
+            If list IsNot Nothing Then list.EndUpdate()
+            Button_アセンブラ表示_LOROM.Enabled = True
+            If RB_LOROM_FAST.Checked = True Then
+                Button_B00_逆アセ_LOROM.Enabled = True
+            End If
+            ' Any exception ends the run with this message, after the buttons are re-enabled.
             MsgBox("エラーが発生したため現在の作業を中止します。[ERR20]", MsgBoxStyle.Critical, "エラー")
         End Try
     End Sub
@@ -562,6 +567,11 @@ Partial Public Class Form1
             MenuItem_保存.Enabled = True
             タブリスト.Enabled = True
         Catch ex As Exception
+            If list IsNot Nothing Then list.EndUpdate()
+            Button_アセンブラ表示_HIROM.Enabled = True
+            If RB_HIROM_FAST.Checked = True Then
+                Button_B00_逆アセ_HIROM.Enabled = True
+            End If
             MsgBox("エラーが発生したため現在の作業を中止します。[ERR20]", MsgBoxStyle.Critical, "エラー")
         End Try
     End Sub
