@@ -266,6 +266,8 @@ Partial Public Class Form1
             End If
         Catch ex As Exception
             MsgBox("エラーが発生したため現在の作業を中止します。[ERR40]", MsgBoxStyle.Critical, "エラー")
+        Finally
+            Button_ROM検索.Enabled = True
         End Try
 
     End Sub
@@ -304,6 +306,7 @@ Partial Public Class Form1
 
         ' Suppresses redrawing while the search may add many rows.
         ListView_ROMアドレス検索.BeginUpdate()  '描写更新
+        Try
 
         ' Any ROM_MODE not listed runs no search, but the list is still unlocked and the label
         ' cleared.
@@ -323,9 +326,11 @@ Partial Public Class Form1
             Call ROM検索_IO_特殊()
         End If
 
+        Finally
         ListView_ROMアドレス検索.EndUpdate()    '描写更新終了
 
         Label_検索中.Text = ""
+        End Try
         Application.DoEvents()
     End Sub
 
