@@ -94,13 +94,14 @@ Public Class 保存
                 ProgressBar1.Maximum = aryゲージ(0)
 
                 Lbl_プログレス.Text = "0%"
+                Me.Enabled = False
                 ' L9 is written before L1 to L8, and j keeps counting across all files, so the bar
                 ' covers the whole save.
                 If チェックリスト(8).Checked Then
                     ' The checkbox label goes into the file name, e.g. "[L1 00-0F] game.txt"
                     ' beside the chosen file. Code page 932 is Shift-JIS, and False overwrites any
                     ' existing file.
-                    Dim k As New System.IO.StreamWriter(hd2 & "\[" & チェックリスト(8).Text & "] " & hd, False, System.Text.Encoding.GetEncoding(932))
+                    Dim k As New System.IO.StreamWriter(hd2 & "\[" & チェックリスト(8).Text.Replace(":", "_") & "] " & hd, False, System.Text.Encoding.GetEncoding(932))
                     Dim it As ListViewItem
                     For Each it In Form1.リストビュー(8).Items
                         ' The address is padded to 4 digits, e.g. "8" becomes "0008".
@@ -165,6 +166,8 @@ Public Class 保存
             ' Any error stops the whole save, and files already closed stay on disk.
             MsgBox("エラーが発生したため現在の作業を中止します。[ERR30]", MsgBoxStyle.Critical, "エラー")
             Exit Sub
+        Finally
+            Me.Enabled = True
         End Try
     End Sub
 
