@@ -86,6 +86,7 @@ Public Class 行編集
             TxtBox_OPR1.Enabled = True
             TxtBox_OPR2.Enabled = True
             TxtBox_OPR3.Enabled = False
+            GroupBox_Immediate.Enabled = False
             type = 3
 
             Select Case myListViewItem.SubItems(1).Text.Substring(0, 2)
@@ -370,7 +371,7 @@ Public Class 行編集
         selectindex = myListView.SelectedItems.Item(0).Index
 
         ' The address is already at least 7 characters, so the padding does not change it. Column
-        ' 1 defaults to the three-byte form, and types 1 and 2 replace it below.
+        ' 1 defaults to the three-byte form, and types 1, 2 and 4 replace it below.
         _array_Txt = New String() {TxtBox_add.Text.PadLeft(4, "0"),
          TxtBox_OPC.Text.PadLeft(2, "0") & " " & TxtBox_OPR1.Text.PadLeft(2, "0") & " " & TxtBox_OPR2.Text.PadLeft(2, "0"),
          TxtBox_mne1.Text, TxtBox_mne2.Text, TxtBox_other.Text}
@@ -379,6 +380,7 @@ Public Class 行編集
         If (type = 2) Then _array_Txt(1) = TxtBox_OPC.Text.PadLeft(2, "0") & " " & TxtBox_OPR1.Text.PadLeft(2, "0")
 
 
+        If (type = 4) Then _array_Txt(1) = TxtBox_OPC.Text.PadLeft(2, "0") & " " & TxtBox_OPR1.Text.PadLeft(2, "0") & " " & TxtBox_OPR2.Text.PadLeft(2, "0") & " " & TxtBox_OPR3.Text.PadLeft(2, "0")
         myListViewItem = New ListViewItem(_array_Txt)
         ' Inserting at the selected index puts the new row above the selected one, which moves
         ' down by one.
@@ -448,6 +450,7 @@ Public Class 行編集
         If (type = 1) Then _array_Txt(1) = TxtBox_OPC.Text.PadLeft(2, "0")
         If (type = 2) Then _array_Txt(1) = TxtBox_OPC.Text.PadLeft(2, "0") & " " & TxtBox_OPR1.Text.PadLeft(2, "0")
 
+        If (type = 4) Then _array_Txt(1) = TxtBox_OPC.Text.PadLeft(2, "0") & " " & TxtBox_OPR1.Text.PadLeft(2, "0") & " " & TxtBox_OPR2.Text.PadLeft(2, "0") & " " & TxtBox_OPR3.Text.PadLeft(2, "0")
         myListViewItem = New ListViewItem(_array_Txt)
         ' The replaced item is a new object and is not selected, so the selection is set again.
         myListView.Items.Item(selectindex) = myListViewItem
