@@ -537,10 +537,10 @@ Public Class 論理演算
 
             Txt_N.Text = 足し算結果2.Substring(0, 1)
             ' This is the ADC overflow rule, with half = (ERR2 + 1) / 2 (128 in 8-bit, 32768 in
-            ' 16-bit). V is 1 only when the first operand is in 1..half−1 and the wrapped result
-            ' is half or more. The second operand is not examined. Example, 8-bit: 7F + 01 = 80
-            ' gives V=1, and 50 + 50 gives V=0.
-            If 入力10進1 >= 1 AndAlso 入力10進1 <= (ERR2 + 1) / 2 - 1 AndAlso 足し算結果10 >= (ERR2 + 1) / 2 Then
+            ' 16-bit). V is 1 only when both operands share a sign bit and the wrapped result's
+            ' sign bit differs from it. Example, 8-bit: 7F + 01 = 80
+            ' gives V=1, and 01 + C8 gives V=0.
+            If ((入力10進1 Xor 足し算結果10) And (入力10進2 Xor 足し算結果10) And ((ERR2 + 1) \ 2)) <> 0 Then
                 Txt_V.Text = 1
             Else
                 Txt_V.Text = 0
@@ -587,7 +587,7 @@ Public Class 論理演算
             Txt_結果.Text = 足し算結果10
 
             Txt_N.Text = 足し算結果2.Substring(0, 1)
-            If 入力10進1 >= 1 AndAlso 入力10進1 <= (ERR2 + 1) / 2 - 1 AndAlso 足し算結果10 >= (ERR2 + 1) / 2 Then
+            If ((入力10進1 Xor 足し算結果10) And (入力10進2 Xor 足し算結果10) And ((ERR2 + 1) \ 2)) <> 0 Then
                 Txt_V.Text = 1
             Else
                 Txt_V.Text = 0
@@ -647,10 +647,9 @@ Public Class 論理演算
             Txt_結果.Text = 引き算結果16
             Txt_N.Text = 引き算結果2.Substring(0, 1)
             If RB_SBC.Checked Then
-                ' This is the SBC overflow rule. ERR2 / 2 is a floating division, which is 127.5
-                ' in 8-bit. V is therefore 1 only when the first operand is 128 or more and the
-                ' result lies in 1..126.
-                If 入力10進1 >= ERR2 / 2 AndAlso 引き算結果10 >= 1 AndAlso 引き算結果10 <= ERR2 / 2 - 1 Then Txt_V.Text = 1 Else Txt_V.Text = 0
+                ' This is the SBC overflow rule. V is 1 only when the operands' sign bits differ
+                ' and the result's sign bit differs from the first operand's.
+                If ((入力10進1 Xor 入力10進2) And (入力10進1 Xor 引き算結果10) And ((ERR2 + 1) \ 2)) <> 0 Then Txt_V.Text = 1 Else Txt_V.Text = 0
             Else
                 ' 減算 also serves CMP, and only SBC computes V, so CMP shows V as "-".
                 Txt_V.Text = "-"
@@ -693,7 +692,7 @@ Public Class 論理演算
             Txt_結果.Text = 引き算結果10
             Txt_N.Text = 引き算結果2.Substring(0, 1)
             If RB_SBC.Checked Then
-                If 入力10進1 >= ERR2 / 2 AndAlso 引き算結果10 >= 1 AndAlso 引き算結果10 <= ERR2 / 2 - 1 Then Txt_V.Text = 1 Else Txt_V.Text = 0
+                If ((入力10進1 Xor 入力10進2) And (入力10進1 Xor 引き算結果10) And ((ERR2 + 1) \ 2)) <> 0 Then Txt_V.Text = 1 Else Txt_V.Text = 0
             Else
                 Txt_V.Text = "-"
             End If
