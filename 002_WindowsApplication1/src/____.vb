@@ -56,6 +56,8 @@ Public Class リスト内検索
         'ListView空なので終了
         If listview.Items.Count = 0 Then Exit Sub
 
+        If listview.SelectedItems.Count = 0 Then Exit Sub
+
         Dim lvsitem As New ListViewItem()
 
         lvsitem = listview.SelectedItems.Item(0)
