@@ -56,7 +56,7 @@ Public Class DSPレジスタ
         Dim S_Item_1() As String
 
 
-        For i1 As Integer = 0 To 7
+        For i1 As Integer = 0 To 9
 
             ' Only the low nibble is shown, because the high nibble differs per voice column.
             S_Data1(0) = "x" & i1
