@@ -274,7 +274,7 @@ Partial Public Class Form1
                 list.TopItem = itemA
                 list.TopItem = itemA
                 list.TopItem = itemA
-                list.TopItem.Selected = True
+                itemA.Selected = True
                 list.Select()
             End If
 
@@ -402,7 +402,7 @@ Partial Public Class Form1
                 ListView_リスト1_アセンブラ表示.TopItem = itemA
                 ListView_リスト1_アセンブラ表示.TopItem = itemA
                 ListView_リスト1_アセンブラ表示.TopItem = itemA
-                ListView_リスト1_アセンブラ表示.TopItem.Selected = True
+                itemA.Selected = True
                 ListView_リスト1_アセンブラ表示.Select()
             End If
         End If
@@ -429,7 +429,7 @@ Partial Public Class Form1
                 ListView_リスト1_アセンブラ表示.TopItem = itemA
                 ListView_リスト1_アセンブラ表示.TopItem = itemA
                 ListView_リスト1_アセンブラ表示.TopItem = itemA
-                ListView_リスト1_アセンブラ表示.TopItem.Selected = True
+                itemA.Selected = True
                 ListView_リスト1_アセンブラ表示.Select()
             End If
         End If
@@ -454,7 +454,7 @@ Partial Public Class Form1
                 ListView_リスト2_アセンブラ表示.TopItem = itemA
                 ListView_リスト2_アセンブラ表示.TopItem = itemA
                 ListView_リスト2_アセンブラ表示.TopItem = itemA
-                ListView_リスト2_アセンブラ表示.TopItem.Selected = True
+                itemA.Selected = True
                 ListView_リスト2_アセンブラ表示.Select()
             End If
         End If
@@ -478,7 +478,7 @@ Partial Public Class Form1
                 ListView_リスト2_アセンブラ表示.TopItem = itemA
                 ListView_リスト2_アセンブラ表示.TopItem = itemA
                 ListView_リスト2_アセンブラ表示.TopItem = itemA
-                ListView_リスト2_アセンブラ表示.TopItem.Selected = True
+                itemA.Selected = True
                 ListView_リスト2_アセンブラ表示.Select()
             End If
         End If
@@ -503,7 +503,7 @@ Partial Public Class Form1
                 ListView_リスト3_アセンブラ表示.TopItem = itemA
                 ListView_リスト3_アセンブラ表示.TopItem = itemA
                 ListView_リスト3_アセンブラ表示.TopItem = itemA
-                ListView_リスト3_アセンブラ表示.TopItem.Selected = True
+                itemA.Selected = True
                 ListView_リスト3_アセンブラ表示.Select()
             End If
         End If
@@ -527,7 +527,7 @@ Partial Public Class Form1
                 ListView_リスト3_アセンブラ表示.TopItem = itemA
                 ListView_リスト3_アセンブラ表示.TopItem = itemA
                 ListView_リスト3_アセンブラ表示.TopItem = itemA
-                ListView_リスト3_アセンブラ表示.TopItem.Selected = True
+                itemA.Selected = True
                 ListView_リスト3_アセンブラ表示.Select()
             End If
         End If
@@ -552,7 +552,7 @@ Partial Public Class Form1
                 ListView_リスト4_アセンブラ表示.TopItem = itemA
                 ListView_リスト4_アセンブラ表示.TopItem = itemA
                 ListView_リスト4_アセンブラ表示.TopItem = itemA
-                ListView_リスト4_アセンブラ表示.TopItem.Selected = True
+                itemA.Selected = True
                 ListView_リスト4_アセンブラ表示.Select()
             End If
         End If
