@@ -97,7 +97,7 @@ Public Class 保存
 
                     ' Code page 932 is Shift_JIS, so Japanese text in comments and tab names is
                     ' kept.
-                    Dim 書き込み As New System.IO.StreamWriter(SaveFileDialog1.FileName, False, System.Text.Encoding.GetEncoding(932))
+                    Using 書き込み As New System.IO.StreamWriter(SaveFileDialog1.FileName, False, System.Text.Encoding.GetEncoding(932))
                     For row As Integer = 0 To 3
                         If 選択チェックボックス(row).Checked = True Then
                             For Each Item As ListViewItem In Form1.リスト(row).Items
@@ -136,6 +136,7 @@ Public Class 保存
                         End If
                     Next
                     書き込み.Close()
+                    End Using
                 ElseIf Me.RB_dsp形式.Checked = True Then
                     ' The lowercase setting is written to the header as 0 or 1.
                     Dim ToolStripMenuItem_小文字_checked As Integer = 0
@@ -147,7 +148,7 @@ Public Class 保存
                     Me.Lbl_プログレス.Text = "0%"
                     Application.DoEvents()
 
-                    Dim 書き込み As New System.IO.StreamWriter(SaveFileDialog1.FileName, False, System.Text.Encoding.GetEncoding(932))
+                    Using 書き込み As New System.IO.StreamWriter(SaveFileDialog1.FileName, False, System.Text.Encoding.GetEncoding(932))
 
                     'ヘッダーの書き込み（1行目）
                     'リスト1の行数|リスト2の行数|リスト3の行数|リスト4の行数|小文字化(ToolStripMenuItem_小文字_checked:init_Checked)
@@ -175,6 +176,7 @@ Public Class 保存
                         Next
                     Next
                     書き込み.Close()
+                    End Using
                 End If
             End If
         Catch ex As Exception
