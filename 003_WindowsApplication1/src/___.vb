@@ -593,7 +593,7 @@ Public Class 行編集
             If listView.Items.Count > 0 Then
                 ' If the removed row was the last one, the new last row is selected. Otherwise the
                 ' row that moved up into idx is selected.
-                If (listView.Items.Count - 2) < idx Then
+                If (listView.Items.Count - 1) < idx Then
                     listView.Items(idx - 1).Selected = True
                 Else
                     listView.Items(idx).Selected = True
