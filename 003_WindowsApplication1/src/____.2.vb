@@ -460,9 +460,9 @@ Public Class 論理演算
             Txt_表示3_1016進.Text = result_x16                                    '結果を１０進数で表示
             Txt_結果.Text = result_hex                                          ' 結果表示
             Txt_N.Text = result_str.Substring(0, 1)                             '結果の最上位bit
-            ' V is set only when A is 1-127 and the 8-bit result is 128 or more. Example: 0x50 +
-            ' 0x50 = 0xA0 gives V=1.
-            If (num1_x16 >= 1 AndAlso num1_x16 <= 127) AndAlso result_x16 >= 128 Then Txt_V.Text = 1 Else Txt_V.Text = 0 'フラグ処理
+            ' V is set when both operands share bit 7 and the 8-bit result's bit 7 differs from
+            ' it. Example: 0x50 + 0x50 = 0xA0 gives V=1.
+            If ((num1_x16 Xor result_x16) And (num2_16 Xor result_x16) And &H80) <> 0 Then Txt_V.Text = 1 Else Txt_V.Text = 0 'フラグ処理
             ' Txt_D sits under the "H" label, so it shows half-carry. H is set when the low hex
             ' digits plus carry go past 15. Example: 0x0F + 0x01 with C=0 gives 15 + 1 = 16, so
             ' H=1.
@@ -507,7 +507,7 @@ Public Class 論理演算
             Txt_表示3_1016進.Text = result_hex                                    '結果を１６進数で表示
             Txt_結果.Text = result_x10                                          ' 結果表示
             Txt_N.Text = result_str.Substring(0, 1)                             '結果の最上位bit
-            If (num1_x10 >= 1 AndAlso num1_x10 <= 127) AndAlso result_x10 >= 128 Then Txt_V.Text = 1 Else Txt_V.Text = 0 'フラグ処理
+            If ((num1_x10 Xor result_x10) And (num2_x10 Xor result_x10) And &H80) <> 0 Then Txt_V.Text = 1 Else Txt_V.Text = 0 'フラグ処理
             If (num1_1 + num2_1 + num3_carry) > 15 Then Txt_D.Text = 1 Else Txt_D.Text = 0 'フラグ
             If result_x10 = 0 Then Txt_Z.Text = 1 Else Txt_Z.Text = 0           'フラグ処理
             If result >= 256 Then Txt_C.Text = 1 Else Txt_C.Text = 0           'キャリー処理
@@ -555,10 +555,10 @@ Public Class 論理演算
             Txt_表示3_1016進.Text = result_x16                                    '結果を１０進数で表示
             Txt_結果.Text = result_hex                                          ' 結果表示
             Txt_N.Text = result_str.Substring(0, 1)                             '結果の最上位bit
-            ' V is computed only for SBC; CMP shows "-". V is set when A is 128 or more and the
-            ' result is 1-127. Example: 0x80 - 0x01 with C=1 gives 0x7F and V=1.
+            ' V is computed only for SBC; CMP shows "-". V is set when A and M differ in bit 7 and
+            ' the result's bit 7 differs from A's. Example: 0x80 - 0x01 with C=1 gives 0x7F and V=1.
             If RB_SBC.Checked = True Then
-                If num1_x16 >= 128 AndAlso (result_x16 >= 1 AndAlso result_x16 <= 127) Then Txt_V.Text = 1 Else Txt_V.Text = 0
+                If ((num1_x16 Xor num2_16) And (num1_x16 Xor result_x16) And &H80) <> 0 Then Txt_V.Text = 1 Else Txt_V.Text = 0
             Else
                 Txt_V.Text = "-"
             End If
@@ -600,10 +600,11 @@ Public Class 論理演算
             Txt_結果.Text = result_x10                                          ' 結果表示
             Txt_N.Text = result_str.Substring(0, 1)                             '結果の最上位bit
             If RB_SBC.Checked = True Then
-                If num1_x10 >= 128 AndAlso (result_x10 >= 1 AndAlso result_x10 <= 127) Then Txt_V.Text = 1 Else Txt_V.Text = 0
+                If ((num1_x10 Xor num2_x10) And (num1_x10 Xor result_x10) And &H80) <> 0 Then Txt_V.Text = 1 Else Txt_V.Text = 0
             Else
                 Txt_V.Text = "-"
             End If
+            If (num1_x10 And &HF) < ((num2_x10 And &HF) + num3_carry) Then Txt_D.Text = 1 Else Txt_D.Text = 0 'フラグ
             If result_x10 = 0 Then Txt_Z.Text = 1 Else Txt_Z.Text = 0           'フラグ処理
             If num1_x10 < (num2_x10 + num3_carry) Then Txt_C.Text = 0 Else Txt_C.Text = 1           'キャリー処理
         End If
@@ -698,7 +699,7 @@ Public Class 論理演算
                 ' and -1 And 255 gives 255 (0xFF).
                 result_x16 = (num1_x16 - num2_x16) And max(0)
             ElseIf RB_乗算.Checked = True Then
-                result_x16 = (num1_x16 * num2_x16) And max(0)
+                result_x16 = CInt((CLng(num1_x16) * num2_x16) And max(0))
             ElseIf RB_割算.Checked = True Then
                 ' Integer division by zero throws here and is caught in Btn_計算_Click. \ gives the
                 ' quotient, so the remainder from Mod is shown separately.
@@ -749,7 +750,7 @@ Public Class 論理演算
             ElseIf RB_減算.Checked = True Then
                 result_x10 = (num1_x10 - num2_x10) And max(0)
             ElseIf RB_乗算.Checked = True Then
-                result_x10 = (num1_x10 * num2_x10) And max(0)
+                result_x10 = CInt((CLng(num1_x10) * num2_x10) And max(0))
             ElseIf RB_割算.Checked = True Then
                 ' As in the hex branch, \ by zero throws and the caller's Catch reports it.
                 result_x10 = (num1_x10 \ num2_x10) And max(0)
