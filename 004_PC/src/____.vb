@@ -78,6 +78,7 @@ Public Class 保存設定
             TextBox_フォルダ名.Focus()
             TextBox_フォルダ名.ScrollToCaret()
         End If
+        fold.Dispose()
     End Sub
 
     ''' <summary>
