@@ -113,18 +113,23 @@ Public Class 対応タイトル
 
             Dim returnVal As Integer
             If sort = 0 Then
-                ' This is a text comparison, so unpadded numbers sort as text: "10" comes before
-                ' "9".
-                returnVal = String.Compare(
+                ' The BGM, SE and ALL counts compare by value, so "9" comes before "10"; the
+                ' other columns compare as text.
+                returnVal = CompareText(
                     CType(x, ListViewItem).SubItems(col).Text,
                     CType(y, ListViewItem).SubItems(col).Text)
             Else
-                returnVal = -String.Compare(
+                returnVal = -CompareText(
                     CType(x, ListViewItem).SubItems(col).Text,
                     CType(y, ListViewItem).SubItems(col).Text)
             End If
 
             Return returnVal
+        End Function
+
+        Private Function CompareText(ByVal a As String, ByVal b As String) As Integer
+            If col >= 2 AndAlso col <= 4 Then Return CInt(a).CompareTo(CInt(b))
+            Return String.Compare(a, b)
         End Function
     End Class
 
