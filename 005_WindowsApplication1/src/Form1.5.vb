@@ -46,7 +46,6 @@ Partial Public Class Form1
                     ' the end. The source offset moves forward by the excess, while the load
                     ' address stays the same.
                     LOAD_ADD_I_3 = LOAD_ADD_I_2 + LEN_DATA_I_2 - 57344 '58  12 / 27  42 SLR用
-                    START_ADD(aroop) = START_ADD(aroop) + LOAD_ADD_I_3
                     LEN_DATA_I_2 = LEN_DATA_I_2 - LOAD_ADD_I_3
                     データ追加 = True
                 Else
@@ -58,7 +57,7 @@ Partial Public Class Form1
 
             ' A file loading at or above $E000 gets a length of zero or less. Zero copies nothing,
             ' and less than zero makes Array.Copy throw, which is reported as ERR20.
-            Array.Copy(ArData, START_ADD(aroop), M_MAP, LOAD_ADD_I_2, LEN_DATA_I_2)
+            Array.Copy(ArData, START_ADD(aroop) + LOAD_ADD_I_3, M_MAP, LOAD_ADD_I_2, LEN_DATA_I_2)
 
             ' End address is inclusive. For example, load $6000 with length $2000 shows $7FFF.
             SZ2 = Hex(LOAD_ADD_I_2 + LEN_DATA_I_2 - 1).PadLeft(4, "0")
@@ -66,8 +65,7 @@ Partial Public Class Form1
             If データ追加 = False Then
                 ONOFF = ""
             Else
-                ' Shows how many leading bytes were skipped, matching the amount added to
-                ' START_ADD.
+                ' Shows how many leading bytes were skipped past START_ADD.
                 ONOFF = "先頭 $" & Hex(LOAD_ADD_I_3).PadLeft(4, "0") & "空読み"
             End If
 
@@ -144,7 +142,7 @@ Partial Public Class Form1
                         If LOAD_ADD_I_2 + LEN_DATA_I_2 > 57344 Then
                             ' Cold start always cuts from the end, even for the IDs that skip from
                             ' the start on single loads.
-                            LEN_DATA_I_2 = LEN_DATA_I_2 - (LOAD_ADD_I_2 + LEN_DATA_I_2 - 57344) 'SL2用 ～Donit Wanna Cry～ 
+                            LEN_DATA_I_2 = Math.Max(0, LEN_DATA_I_2 - (LOAD_ADD_I_2 + LEN_DATA_I_2 - 57344)) 'SL2用 ～Donit Wanna Cry～ 
                         End If
                         Array.Copy(ArData, Integer.Parse(CStr(START_ADD(aroop))), M_MAP, LOAD_ADD_I_2, LEN_DATA_I_2)
                         SZ2 = Hex(LOAD_ADD_I_2 + LEN_DATA_I_2 - 1).PadLeft(4, "0") : ONOFF = "COLD START"
