@@ -612,7 +612,7 @@ KY:
                         ' targets are never reported.
                         Case &HD, &HE, &H19, &H1D, &H1E, &H2C, &H2D, &H2E, &H39, &H3D, &H3E, &H4D, &H4E, &H59, &H5D, &H5E
                             Case &H6D, &H6E, &H79, &H7D, &H7E, &H8C, &H8D, &H8E, &H99, &H9D
-                        Case &HAC, &HAD, &HAE, &HBC, &HBD, &HBE
+                        Case &HAC, &HAD, &HAE, &HB9, &HBC, &HBD, &HBE
                             Case &HCC, &HCD, &HCE, &HD9, &HDD, &HDE
                             Case &HEC, &HED, &HEE, &HF9, &HFD, &HFE
 
