@@ -82,8 +82,13 @@ Partial Public Class Form1
         ' Element 0 is the program path, so a file passed on the command line is element 1. Only
         ' that first argument is used.
         If cmds.Length > 1 Then
-            FullFileName = cmds(1)
-            拡張子判定()
+            Try
+                FullFileName = cmds(1)
+                拡張子判定()
+            Catch ex As Exception
+                MsgBox("エラーが発生したため現在の作業を中止します。", MsgBoxStyle.Critical, "エラー")
+                エラー用クリア()
+            End Try
         End If
 
         ' The saved case setting picks which of the two menu items is checked; exactly one of them
