@@ -61,7 +61,7 @@ Partial Public Class デバッグ
     Private Sub Button_割込み_Click(sender As Object, e As System.EventArgs) Handles Button_割込み.Click
         Dim objListview As ListView
         objListview = Form1.リスト(Form1.TabControl1.SelectedIndex)
-        If objListview.Items.Count = 0 Then
+        If objListview.Items.Count = 0 OrElse objListview.SelectedItems.Count = 0 Then
             Exit Sub
         End If
         Dim ニーモエラー, _３00相対, アドレス, オペコード, ニーモ1 As String
@@ -98,7 +98,7 @@ Partial Public Class デバッグ
             TextBox_ステップ.Text = "1"
         End If
         Dim i, s As Integer
-        s = TextBox_ステップ.Text
+        s = Math.Min(CDbl(TextBox_ステップ.Text), 100)
         If s = 0 Then
             s = 1
             TextBox_ステップ.Text = "1"
@@ -119,7 +119,7 @@ Partial Public Class デバッグ
     Private Sub Button_スキップ_Click(sender As Object, e As System.EventArgs) Handles Button_スキップ.Click
         Dim objListview As ListView
         objListview = Form1.リスト(Form1.TabControl1.SelectedIndex)
-        If objListview.Items.Count = 0 Then
+        If objListview.Items.Count = 0 OrElse objListview.SelectedItems.Count = 0 Then
             Exit Sub
         End If
         Dim ニーモエラー, _３00相対, アドレス, オペコード, ニーモ1 As String
@@ -156,7 +156,7 @@ Partial Public Class デバッグ
     Public Sub ステップ()
         Dim objListview As ListView = Form1.リスト(Form1.TabControl1.SelectedIndex)
         CBox_連続.Checked = False
-        If objListview.Items.Count = 0 Then
+        If objListview.Items.Count = 0 OrElse objListview.SelectedItems.Count = 0 Then
             Exit Sub
         End If
         Dim 選択行 As Integer = objListview.SelectedItems(0).Index '行番号
