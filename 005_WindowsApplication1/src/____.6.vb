@@ -40,9 +40,9 @@ Partial Public Class デバッグ
             ' $2000".
             ROG_NEM2(0) = "$" & データ_HEX & " -> $" & アドレス_HEX
             If 割り込み = 0 Then
-                ROG_NEM2(1) = "b7-0:VBL On NMI Ena"                          '割り込み
+                ROG_NEM2(1) = "b7-0:VBL On NMI dis"                          '割り込み
             Else
-                ROG_NEM2(1) = "b7-1:VBL On NMI dis"
+                ROG_NEM2(1) = "b7-1:VBL On NMI Ena"
             End If
             If マスタスレーブ = 0 Then
                 ROG_NEM2(2) = "b6-0:Master"                                  'マスタースレーブ選択
@@ -356,7 +356,7 @@ Partial Public Class デバッグ
             Dim スタート As Integer = BIT_OUT_INT(データ_HEX, 1, 1)
             Dim リセット As Integer = BIT_OUT_INT(データ_HEX, 0, 1)
             IO_CNT = True
-            ログ行数 = 8
+            ログ行数 = 9
             ROG_NEM2(0) = "$" & データ_HEX & " -> $" & アドレス_HEX
             If 割り込み = 0 Then
                 ROG_NEM2(1) = "b7-0:Disk IRQ Ena"
@@ -576,7 +576,7 @@ Partial Public Class デバッグ
         ' unchanged.
         If ofd.ShowDialog() = DialogResult.OK Then                    'ダイアログを開いてOKがクリックされたとき
             '拡張子が .bin ならファイルを開く
-            If System.IO.Path.GetExtension(ofd.FileName) = ".BIN" OrElse System.IO.Path.GetExtension(ofd.FileName) = ".bin" Then
+            If String.Equals(System.IO.Path.GetExtension(ofd.FileName), ".bin", StringComparison.OrdinalIgnoreCase) Then
                 ファイル読込(ofd.FileName)
             End If
         End If
