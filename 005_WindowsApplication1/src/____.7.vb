@@ -43,7 +43,7 @@ Partial Public Class デバッグ
         ' index and does not add new ones.
         ProgressBar1.Value = 0
         ProgressBar1.Minimum = 0
-        ProgressBar1.Maximum = アドレス上限設定 - 1024
+        ProgressBar1.Maximum = アドレス上限設定
 
         ListView_memory.BeginUpdate()
         With Me
