@@ -68,7 +68,7 @@ Public Class ブロック3_逆アセログ
 
         If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             ' Code page 932 is Shift-JIS. False overwrites an existing file.
-            Dim sw As New System.IO.StreamWriter(SaveFileDialog1.FileName,
+            Using sw As New System.IO.StreamWriter(SaveFileDialog1.FileName,
                             False, System.Text.Encoding.GetEncoding(932))
 
             Out_SIDE = "===================== 逆アセ ログ情報 =====================" & ControlChars.Tab
@@ -99,6 +99,7 @@ Public Class ブロック3_逆アセログ
             Next
 
             sw.Close()
+            End Using
         End If
     End Sub
 
