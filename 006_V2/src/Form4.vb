@@ -262,7 +262,7 @@ Public Class 対応タイトル
     End Sub
 
     ''' <summary>
-    ''' Orders ListView rows by the text of one sub-item. A sort value of 0 means ascending and any
+    ''' Orders ListView rows by one sub-item. A sort value of 0 means ascending and any
     ''' other value means descending.
     ''' </summary>
     Public Class ListViewItemComparer
@@ -281,16 +281,25 @@ Public Class 対応タイトル
             sort = sortflg
         End Sub
         ''' <summary>
-        ''' The comparison is a culture-aware text compare, not a numeric one. The four-digit No
-        ''' values keep text order equal to numeric order.
+        ''' The BGM, SE and ALL count columns compare as numbers; the others use a culture-aware
+        ''' text compare. The four-digit No values keep text order equal to numeric order.
         ''' </summary>
         Public Function Compare(ByVal x As Object, ByVal y As Object) As Integer Implements IComparer.Compare
+            Dim xText As String = CType(x, ListViewItem).SubItems(col).Text
+            Dim yText As String = CType(y, ListViewItem).SubItems(col).Text
+            Dim xNum As Integer
+            Dim yNum As Integer
+            Dim result As Integer
+            If col >= 2 AndAlso col <= 4 AndAlso Integer.TryParse(xText, xNum) AndAlso Integer.TryParse(yText, yNum) Then
+                result = xNum.CompareTo(yNum)
+            Else
+                result = String.Compare(xText, yText)
+            End If
             If sort = 0 Then
-                Return String.Compare(CType(x, ListViewItem).SubItems(col).Text,
-                    CType(y, ListViewItem).SubItems(col).Text)
+                Return result
             Else
                 ' Negating the result reverses the order for descending sorts.
-                Return -String.Compare(CType(x, ListViewItem).SubItems(col).Text, CType(y, ListViewItem).SubItems(col).Text)
+                Return -result
             End If
         End Function
     End Class
