@@ -873,7 +873,7 @@ Partial Module Module1
                 MSG &= vbCrLf
                 MSG &= "■例" & vbCrLf
                 MSG &= "LD  H,#$80 ; H=80" & vbCrLf
-                MSG &= "DEC H      ; H=7F (S=0 Z=0 H=1 V=1 N=0)" & vbCrLf
+                MSG &= "DEC H      ; H=7F (S=0 Z=0 H=1 V=1 N=1)" & vbCrLf
                 MSG &= "RET" & vbCrLf
                 MSG &= vbCrLf
                 MSG &= "■フラグレジスタ" & vbCrLf
@@ -908,8 +908,8 @@ Partial Module Module1
                 MSG &= "結果を「Aレジスタ」へ返します。" & vbCrLf
                 MSG &= vbCrLf
                 MSG &= "■例" & vbCrLf
-                MSG &= "LD A,#$15 ; A=13" & vbCrLf
-                MSG &= "LD B,#$26 ; B=29" & vbCrLf
+                MSG &= "LD A,#$13 ; A=13" & vbCrLf
+                MSG &= "LD B,#$29 ; B=29" & vbCrLf
                 MSG &= "ADD A,B   ; A=3C(13+29) 16進の和" & vbCrLf
                 MSG &= "DAA       ; A=42(13+29) BCD補正 (S=0 Z=0 H=1 P=1 Cy=0)" & vbCrLf
                 MSG &= "RET" & vbCrLf
@@ -1081,7 +1081,7 @@ Partial Module Module1
                 MSG &= "A ← NOT A" & vbCrLf
                 MSG &= vbCrLf
                 MSG &= "■例" & vbCrLf
-                MSG &= "LD A,#$15 ; A=(00001111) 15" & vbCrLf
+                MSG &= "LD A,#$0F ; A=(00001111) 0F" & vbCrLf
                 MSG &= "CPL       ; A=(11110000) F0 (H=1 N=1)" & vbCrLf
                 MSG &= vbCrLf
                 MSG &= "■フラグレジスタ" & vbCrLf
@@ -1182,7 +1182,7 @@ Partial Module Module1
                 MSG &= vbCrLf
                 MSG &= "■フラグレジスタ" & vbCrLf
                 MSG &= "S：Z：-：H：-：V：N：Cy：" & vbCrLf
-                MSG &= "*：*：-：*：-：*：*： -：" & vbCrLf
+                MSG &= "*：*：-：*：-：*：0： -：" & vbCrLf
                 MSG &= "S [結果が$00-7F ：N=0、結果が$80-FF：N=1]" & vbCrLf
                 MSG &= "Z [結果が$00以外：Z=0、結果が$00   ：Z=1]" & vbCrLf
                 MSG &= "H [bit3からbit4へ繰上がりなし：H=0、繰上がりあり：H=1]" & vbCrLf
@@ -1567,7 +1567,7 @@ Partial Module Module1
                 MSG &= "「Aレジスタ」と「Aレジスタ」を加算します。" & vbCrLf
                 MSG &= "結果を「Aレジスタ」へ返します。" & vbCrLf
                 MSG &= vbCrLf
-                MSG &= "A ← A + A" & NEM2 & vbCrLf
+                MSG &= "A ← A + A" & vbCrLf
                 MSG &= vbCrLf
                 MSG &= "■例" & vbCrLf
                 MSG &= "LD  A,#$1B ; A=1B" & vbCrLf
@@ -1739,7 +1739,7 @@ Partial Module Module1
                 MSG &= "結果を「Aレジスタ」へ返します。" & vbCrLf
                 MSG &= "(必ずAレジスタは0になります)" & vbCrLf
                 MSG &= vbCrLf
-                MSG &= "A ← A - A" & NEM2 & vbCrLf
+                MSG &= "A ← A - A" & vbCrLf
                 MSG &= vbCrLf
                 MSG &= "■例" & vbCrLf
                 MSG &= "LD  A,#$46 ; A=46" & vbCrLf
@@ -2023,7 +2023,7 @@ Partial Module Module1
                 MSG &= "結果を「Aレジスタ」へ返します。" & vbCrLf
                 MSG &= "(結果は0になります。Cyも0になります。)" & vbCrLf
                 MSG &= vbCrLf
-                MSG &= "A ← A AND A" & vbCrLf
+                MSG &= "A ← A XOR A" & vbCrLf
                 MSG &= vbCrLf
                 MSG &= "■XOR 真理値表" & vbCrLf
                 MSG &= "A B OUT" & vbCrLf
@@ -2119,7 +2119,7 @@ Partial Module Module1
                 MSG = "■OR A" & vbCrLf
                 MSG &= "「Aレジスタ」と「Aレジスタ」をOR演算します。" & vbCrLf
                 MSG &= "結果を「Aレジスタ」へ返します。" & vbCrLf
-                MSG &= "(結果は0になります。Cyも0になります。)" & vbCrLf
+                MSG &= "(値は変わらず、Cyが0になります。)" & vbCrLf
                 MSG &= vbCrLf
                 MSG &= "A ← A OR A" & vbCrLf
                 MSG &= vbCrLf
@@ -2133,12 +2133,12 @@ Partial Module Module1
                 MSG &= "■例" & vbCrLf
                 MSG &= "LD  A,#$55 ; A=(01010101) 55" & vbCrLf
                 MSG &= "           ; A=(01010101) 55" & vbCrLf
-                MSG &= "OR A       ; A=(00000000) 00 (S=0 Z=1 H=0 P=1 N=0 Cy=0)" & vbCrLf
+                MSG &= "OR A       ; A=(01010101) 55 (S=0 Z=0 H=0 P=1 N=0 Cy=0)" & vbCrLf
                 MSG &= "RET" & vbCrLf
                 MSG &= vbCrLf
                 MSG &= "■フラグレジスタ" & vbCrLf
                 MSG &= "S：Z：-：H：-：P：N：Cy：" & vbCrLf
-                MSG &= "0：1：-：0：-：1：0： 0：" & vbCrLf
+                MSG &= "*：*：-：0：-：*：0： 0：" & vbCrLf
                 MSG &= "S [結果が$00-7F ：N=0、結果が$80-FF：N=1]" & vbCrLf
                 MSG &= "Z [結果が$00以外：Z=0、結果が$00   ：Z=1]" & vbCrLf
                 MSG &= "H [bit3からbit4へ繰上がりなし：H=0、繰上がりあり：H=1]" & vbCrLf
@@ -2250,7 +2250,7 @@ Partial Module Module1
                 MSG &= "LD   A,#$01 ; A=01" & vbCrLf
                 MSG &= "LD   B,#$02 ; B=02" & vbCrLf
                 MSG &= "ADD  A,B    ; A=01+02=03 (Z=0)" & vbCrLf
-                MSG &= "RET Z       ; Z=0なのでリターンします" & vbCrLf
+                MSG &= "RET  NZ     ; Z=0なのでリターンします" & vbCrLf
                 MSG &= vbCrLf
                 MSG &= "■フラグレジスタ" & vbCrLf
                 MSG &= "S：Z：-：H：-：P/V：N：Cy：" & vbCrLf
