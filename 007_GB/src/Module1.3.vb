@@ -39,7 +39,7 @@ Partial Module Module1
                 ' Legend row under the flag names. "*" means the flag follows the result, a digit
                 ' means it is forced to that value, and "-" means it is left unchanged.
                 MSG = MSG & "*：*：-：0：-：*：0： *：" & vbCrLf
-                MSG = MSG & "S [結果が$00-7F ：N=0、結果が$80-FF：N=1]" & vbCrLf
+                MSG = MSG & "S [結果が$00-7F ：S=0、結果が$80-FF：S=1]" & vbCrLf
                 MSG = MSG & "Z [結果が$00以外：Z=0、結果が$00   ：Z=1]" & vbCrLf
                 MSG = MSG & "H [bit3からbit4へ繰上がりなし：H=0、繰上がりあり：H=1]" & vbCrLf
                 MSG = MSG & "P [1のbit数が奇数だったら：P=0、偶数だったらP=1]" & vbCrLf
@@ -68,7 +68,7 @@ Partial Module Module1
                 MSG = MSG & "■フラグレジスタ" & vbCrLf
                 MSG = MSG & "S：Z：-：H：-：P：N：Cy：" & vbCrLf
                 MSG = MSG & "*：*：-：0：-：*：0： *：" & vbCrLf
-                MSG = MSG & "S [結果が$00-7F ：N=0、結果が$80-FF：N=1]" & vbCrLf
+                MSG = MSG & "S [結果が$00-7F ：S=0、結果が$80-FF：S=1]" & vbCrLf
                 MSG = MSG & "Z [結果が$00以外：Z=0、結果が$00   ：Z=1]" & vbCrLf
                 MSG = MSG & "H [bit3からbit4へ繰上がりなし：H=0、繰上がりあり：H=1]" & vbCrLf
                 MSG = MSG & "P [1のbit数が奇数だったら：P=0、偶数だったらP=1]" & vbCrLf
@@ -89,13 +89,13 @@ Partial Module Module1
                 MSG = MSG & vbCrLf
                 MSG = MSG & "■例" & vbCrLf
                 MSG = MSG & "LD   " & NEM2 & ",#$0F ; " & NEM2 & "=(00001111) 0F" & vbCrLf
-                MSG = MSG & "RLC  " & NEM2 & "      ; " & NEM2 & "=(10000111) 87 (S=1 Z=0 H=0 P=1 N=0 Cy=1)" & vbCrLf
+                MSG = MSG & "RRC  " & NEM2 & "      ; " & NEM2 & "=(10000111) 87 (S=1 Z=0 H=0 P=1 N=0 Cy=1)" & vbCrLf
                 MSG = MSG & "RET" & vbCrLf
                 MSG = MSG & vbCrLf
                 MSG = MSG & "■フラグレジスタ" & vbCrLf
                 MSG = MSG & "S：Z：-：H：-：P：N：Cy：" & vbCrLf
                 MSG = MSG & "*：*：-：0：-：*：0： *：" & vbCrLf
-                MSG = MSG & "S [結果が$00-7F ：N=0、結果が$80-FF：N=1]" & vbCrLf
+                MSG = MSG & "S [結果が$00-7F ：S=0、結果が$80-FF：S=1]" & vbCrLf
                 MSG = MSG & "Z [結果が$00以外：Z=0、結果が$00   ：Z=1]" & vbCrLf
                 MSG = MSG & "H [bit3からbit4へ繰上がりなし：H=0、繰上がりあり：H=1]" & vbCrLf
                 MSG = MSG & "P [1のbit数が奇数だったら：P=0、偶数だったらP=1]" & vbCrLf
@@ -114,13 +114,13 @@ Partial Module Module1
                 MSG = MSG & "■例" & vbCrLf
                 MSG = MSG & "LD   HL,#$C000 ; HL=C000" & vbCrLf
                 MSG = MSG & "LD   (HL),#$0F ; $C000=(00001111) 0F" & vbCrLf
-                MSG = MSG & "RLC  (HL)      ; $C000=(10000111) 87 (S=1 Z=0 H=0 P=1 N=0 Cy=1)" & vbCrLf
+                MSG = MSG & "RRC  (HL)      ; $C000=(10000111) 87 (S=1 Z=0 H=0 P=1 N=0 Cy=1)" & vbCrLf
                 MSG = MSG & "RET" & vbCrLf
                 MSG = MSG & vbCrLf
                 MSG = MSG & "■フラグレジスタ" & vbCrLf
                 MSG = MSG & "S：Z：-：H：-：P：N：Cy：" & vbCrLf
                 MSG = MSG & "*：*：-：0：-：*：0： *：" & vbCrLf
-                MSG = MSG & "S [結果が$00-7F ：N=0、結果が$80-FF：N=1]" & vbCrLf
+                MSG = MSG & "S [結果が$00-7F ：S=0、結果が$80-FF：S=1]" & vbCrLf
                 MSG = MSG & "Z [結果が$00以外：Z=0、結果が$00   ：Z=1]" & vbCrLf
                 MSG = MSG & "H [bit3からbit4へ繰上がりなし：H=0、繰上がりあり：H=1]" & vbCrLf
                 MSG = MSG & "P [1のbit数が奇数だったら：P=0、偶数だったらP=1]" & vbCrLf
@@ -157,7 +157,7 @@ Partial Module Module1
                 MSG = MSG & "■フラグレジスタ" & vbCrLf
                 MSG = MSG & "S：Z：-：H：-：P：N：Cy：" & vbCrLf
                 MSG = MSG & "*：*：-：0：-：*：0： *：" & vbCrLf
-                MSG = MSG & "S [結果が$00-7F ：N=0、結果が$80-FF：N=1]" & vbCrLf
+                MSG = MSG & "S [結果が$00-7F ：S=0、結果が$80-FF：S=1]" & vbCrLf
                 MSG = MSG & "Z [結果が$00以外：Z=0、結果が$00   ：Z=1]" & vbCrLf
                 MSG = MSG & "H [bit3からbit4へ繰上がりなし：H=0、繰上がりあり：H=1]" & vbCrLf
                 MSG = MSG & "P [1のbit数が奇数だったら：P=0、偶数だったらP=1]" & vbCrLf
@@ -183,13 +183,13 @@ Partial Module Module1
                 MSG = MSG & "LD   HL,#$C000 ; HL=C000" & vbCrLf
                 MSG = MSG & "LD   (HL),#$0F ; $C000=(00001111) 0F" & vbCrLf
                 MSG = MSG & "SCF            ; (キャリーを1)" & vbCrLf
-                MSG = MSG & "RL   (HL)      ; $C000=(00011111) 1F (S=0 Z=0 H=0 P=1 N=0 Cy=0)" & vbCrLf
+                MSG = MSG & "RL   (HL)      ; $C000=(00011111) 1F (S=0 Z=0 H=0 P=0 N=0 Cy=0)" & vbCrLf
                 MSG = MSG & "RET" & vbCrLf
                 MSG = MSG & vbCrLf
                 MSG = MSG & "■フラグレジスタ" & vbCrLf
                 MSG = MSG & "S：Z：-：H：-：P：N：Cy：" & vbCrLf
                 MSG = MSG & "*：*：-：0：-：*：0： *：" & vbCrLf
-                MSG = MSG & "S [結果が$00-7F ：N=0、結果が$80-FF：N=1]" & vbCrLf
+                MSG = MSG & "S [結果が$00-7F ：S=0、結果が$80-FF：S=1]" & vbCrLf
                 MSG = MSG & "Z [結果が$00以外：Z=0、結果が$00   ：Z=1]" & vbCrLf
                 MSG = MSG & "H [bit3からbit4へ繰上がりなし：H=0、繰上がりあり：H=1]" & vbCrLf
                 MSG = MSG & "P [1のbit数が奇数だったら：P=0、偶数だったらP=1]" & vbCrLf
@@ -222,7 +222,7 @@ Partial Module Module1
                 MSG = MSG & "■フラグレジスタ" & vbCrLf
                 MSG = MSG & "S：Z：-：H：-：P：N：Cy：" & vbCrLf
                 MSG = MSG & "*：*：-：0：-：*：0： *：" & vbCrLf
-                MSG = MSG & "S [結果が$00-7F ：N=0、結果が$80-FF：N=1]" & vbCrLf
+                MSG = MSG & "S [結果が$00-7F ：S=0、結果が$80-FF：S=1]" & vbCrLf
                 MSG = MSG & "Z [結果が$00以外：Z=0、結果が$00   ：Z=1]" & vbCrLf
                 MSG = MSG & "H [bit3からbit4へ繰上がりなし：H=0、繰上がりあり：H=1]" & vbCrLf
                 MSG = MSG & "P [1のbit数が奇数だったら：P=0、偶数だったらP=1]" & vbCrLf
@@ -254,7 +254,7 @@ Partial Module Module1
                 MSG = MSG & "■フラグレジスタ" & vbCrLf
                 MSG = MSG & "S：Z：-：H：-：P：N：Cy：" & vbCrLf
                 MSG = MSG & "*：*：-：0：-：*：0： *：" & vbCrLf
-                MSG = MSG & "S [結果が$00-7F ：N=0、結果が$80-FF：N=1]" & vbCrLf
+                MSG = MSG & "S [結果が$00-7F ：S=0、結果が$80-FF：S=1]" & vbCrLf
                 MSG = MSG & "Z [結果が$00以外：Z=0、結果が$00   ：Z=1]" & vbCrLf
                 MSG = MSG & "H [bit3からbit4へ繰上がりなし：H=0、繰上がりあり：H=1]" & vbCrLf
                 MSG = MSG & "P [1のbit数が奇数だったら：P=0、偶数だったらP=1]" & vbCrLf
@@ -281,7 +281,7 @@ Partial Module Module1
                 MSG = MSG & "■フラグレジスタ" & vbCrLf
                 MSG = MSG & "S：Z：-：H：-：P：N：Cy：" & vbCrLf
                 MSG = MSG & "*：*：-：0：-：*：0： *：" & vbCrLf
-                MSG = MSG & "S [結果が$00-7F ：N=0、結果が$80-FF：N=1]" & vbCrLf
+                MSG = MSG & "S [結果が$00-7F ：S=0、結果が$80-FF：S=1]" & vbCrLf
                 MSG = MSG & "Z [結果が$00以外：Z=0、結果が$00   ：Z=1]" & vbCrLf
                 MSG = MSG & "H [bit3からbit4へ繰上がりなし：H=0、繰上がりあり：H=1]" & vbCrLf
                 MSG = MSG & "P [1のbit数が奇数だったら：P=0、偶数だったらP=1]" & vbCrLf
@@ -306,7 +306,7 @@ Partial Module Module1
                 MSG = MSG & "■フラグレジスタ" & vbCrLf
                 MSG = MSG & "S：Z：-：H：-：P：N：Cy：" & vbCrLf
                 MSG = MSG & "*：*：-：0：-：*：0： *：" & vbCrLf
-                MSG = MSG & "S [結果が$00-7F ：N=0、結果が$80-FF：N=1]" & vbCrLf
+                MSG = MSG & "S [結果が$00-7F ：S=0、結果が$80-FF：S=1]" & vbCrLf
                 MSG = MSG & "Z [結果が$00以外：Z=0、結果が$00   ：Z=1]" & vbCrLf
                 MSG = MSG & "H [bit3からbit4へ繰上がりなし：H=0、繰上がりあり：H=1]" & vbCrLf
                 MSG = MSG & "P [1のbit数が奇数だったら：P=0、偶数だったらP=1]" & vbCrLf
@@ -332,13 +332,13 @@ Partial Module Module1
                 MSG = MSG & "RET" & vbCrLf
                 MSG = MSG & "■例2" & vbCrLf
                 MSG = MSG & "LD   " & NEM2 & ",#$8F ; " & NEM2 & "=(10001111) 8F" & vbCrLf
-                MSG = MSG & "SRA  " & NEM2 & "      ; " & NEM2 & "=(10000111) 87 (S=1 Z=0 H=0 P=1 N=0 Cy=1)" & vbCrLf
+                MSG = MSG & "SRA  " & NEM2 & "      ; " & NEM2 & "=(11000111) C7 (S=1 Z=0 H=0 P=0 N=0 Cy=1)" & vbCrLf
                 MSG = MSG & "RET" & vbCrLf
                 MSG = MSG & vbCrLf
                 MSG = MSG & "■フラグレジスタ" & vbCrLf
                 MSG = MSG & "S：Z：-：H：-：P：N：Cy：" & vbCrLf
                 MSG = MSG & "*：*：-：0：-：*：0： *：" & vbCrLf
-                MSG = MSG & "S [結果が$00-7F ：N=0、結果が$80-FF：N=1]" & vbCrLf
+                MSG = MSG & "S [結果が$00-7F ：S=0、結果が$80-FF：S=1]" & vbCrLf
                 MSG = MSG & "Z [結果が$00以外：Z=0、結果が$00   ：Z=1]" & vbCrLf
                 MSG = MSG & "H [bit3からbit4へ繰上がりなし：H=0、繰上がりあり：H=1]" & vbCrLf
                 MSG = MSG & "P [1のbit数が奇数だったら：P=0、偶数だったらP=1]" & vbCrLf
@@ -357,18 +357,18 @@ Partial Module Module1
                 MSG = MSG & "■例1" & vbCrLf
                 MSG = MSG & "LD   HL,#$C000 ; HL=C000" & vbCrLf
                 MSG = MSG & "LD   (HL),#$F0 ; $C000=(11110000) F0" & vbCrLf
-                MSG = MSG & "SRA  (HL)      ; $C000=(11111000) F8 (S=1 Z=0 H=0 P=0 N=0 Cy=1)" & vbCrLf
+                MSG = MSG & "SRA  (HL)      ; $C000=(11111000) F8 (S=1 Z=0 H=0 P=0 N=0 Cy=0)" & vbCrLf
                 MSG = MSG & "RET" & vbCrLf
                 MSG = MSG & "■例2" & vbCrLf
                 MSG = MSG & "LD   HL,#$C000 ; HL=C000" & vbCrLf
                 MSG = MSG & "LD   (HL),#$8F ; $C000=(10001111) 8F" & vbCrLf
-                MSG = MSG & "SRA  (HL)      ; $C000=(10000111) 87 (S=1 Z=0 H=0 P=1 N=0 Cy=1)" & vbCrLf
+                MSG = MSG & "SRA  (HL)      ; $C000=(11000111) C7 (S=1 Z=0 H=0 P=0 N=0 Cy=1)" & vbCrLf
                 MSG = MSG & "RET" & vbCrLf
                 MSG = MSG & vbCrLf
                 MSG = MSG & "■フラグレジスタ" & vbCrLf
                 MSG = MSG & "S：Z：-：H：-：P：N：Cy：" & vbCrLf
                 MSG = MSG & "*：*：-：0：-：*：0： *：" & vbCrLf
-                MSG = MSG & "S [結果が$00-7F ：N=0、結果が$80-FF：N=1]" & vbCrLf
+                MSG = MSG & "S [結果が$00-7F ：S=0、結果が$80-FF：S=1]" & vbCrLf
                 MSG = MSG & "Z [結果が$00以外：Z=0、結果が$00   ：Z=1]" & vbCrLf
                 MSG = MSG & "H [bit3からbit4へ繰上がりなし：H=0、繰上がりあり：H=1]" & vbCrLf
                 MSG = MSG & "P [1のbit数が奇数だったら：P=0、偶数だったらP=1]" & vbCrLf
@@ -433,7 +433,7 @@ Partial Module Module1
                 MSG = MSG & "■フラグレジスタ" & vbCrLf
                 MSG = MSG & "S：Z：-：H：-：P：N：Cy：" & vbCrLf
                 MSG = MSG & "*：*：-：0：-：*：0： *：" & vbCrLf
-                MSG = MSG & "S [結果が$00-7F ：N=0、結果が$80-FF：N=1]" & vbCrLf
+                MSG = MSG & "S [結果が$00-7F ：S=0、結果が$80-FF：S=1]" & vbCrLf
                 MSG = MSG & "Z [結果が$00以外：Z=0、結果が$00   ：Z=1]" & vbCrLf
                 MSG = MSG & "H [bit3からbit4へ繰上がりなし：H=0、繰上がりあり：H=1]" & vbCrLf
                 MSG = MSG & "P [1のbit数が奇数だったら：P=0、偶数だったらP=1]" & vbCrLf
@@ -458,7 +458,7 @@ Partial Module Module1
                 MSG = MSG & "■フラグレジスタ" & vbCrLf
                 MSG = MSG & "S：Z：-：H：-：P：N：Cy：" & vbCrLf
                 MSG = MSG & "*：*：-：0：-：*：0： *：" & vbCrLf
-                MSG = MSG & "S [結果が$00-7F ：N=0、結果が$80-FF：N=1]" & vbCrLf
+                MSG = MSG & "S [結果が$00-7F ：S=0、結果が$80-FF：S=1]" & vbCrLf
                 MSG = MSG & "Z [結果が$00以外：Z=0、結果が$00   ：Z=1]" & vbCrLf
                 MSG = MSG & "H [bit3からbit4へ繰上がりなし：H=0、繰上がりあり：H=1]" & vbCrLf
                 MSG = MSG & "P [1のbit数が奇数だったら：P=0、偶数だったらP=1]" & vbCrLf
@@ -506,7 +506,7 @@ Partial Module Module1
                 ' The H column shows 1 here, in contrast to the 0 shown for the rotate and shift
                 ' groups, and Cy is "-" because BIT does not touch the carry.
                 MSG = MSG & "*：*：-：1：-：*：0： -：" & vbCrLf
-                MSG = MSG & "S [結果が$00-7F ：N=0、結果が$80-FF：N=1]" & vbCrLf
+                MSG = MSG & "S [結果が$00-7F ：S=0、結果が$80-FF：S=1]" & vbCrLf
                 MSG = MSG & "Z [結果が$00以外：Z=0、結果が$00   ：Z=1]" & vbCrLf
                 MSG = MSG & "H [bit3からbit4へ繰上がりなし：H=0、繰上がりあり：H=1]" & vbCrLf
                 MSG = MSG & "P [1のbit数が奇数だったら：P=0、偶数だったらP=1]" & vbCrLf
@@ -546,7 +546,7 @@ Partial Module Module1
                 MSG = MSG & "■フラグレジスタ" & vbCrLf
                 MSG = MSG & "S：Z：-：H：-：P：N：Cy：" & vbCrLf
                 MSG = MSG & "*：*：-：1：-：*：0： -：" & vbCrLf
-                MSG = MSG & "S [結果が$00-7F ：N=0、結果が$80-FF：N=1]" & vbCrLf
+                MSG = MSG & "S [結果が$00-7F ：S=0、結果が$80-FF：S=1]" & vbCrLf
                 MSG = MSG & "Z [結果が$00以外：Z=0、結果が$00   ：Z=1]" & vbCrLf
                 MSG = MSG & "H [bit3からbit4へ繰上がりなし：H=0、繰上がりあり：H=1]" & vbCrLf
                 MSG = MSG & "P [1のbit数が奇数だったら：P=0、偶数だったらP=1]" & vbCrLf
@@ -626,7 +626,7 @@ Partial Module Module1
 
             ' Codes C0-FF are the register forms that the text describes as turning one bit to 1.
             Case "C0", "C1", "C2", "C3", "C4", "C5", "C7", "C8", "C9", "CA", "CB", "CC", "CD", "CF", "D0", "D1", "D2", "D3", "D4", "D5", "D7", "D8", "D9", "DA", "DB", "DC", "DD", "DF", "E0", "E1", "E2", "E3", "E4", "E5", "E7", "E8", "E9", "EA", "EB", "EC", "ED", "EF", "F0", "F1", "F2", "F3", "F4", "F5", "F7", "F8", "F9", "FA", "FB", "FC", "FD", "FF"
-                MSG = "■RES " & NEM2 & vbCrLf
+                MSG = "■SET " & NEM2 & vbCrLf
                 MSG = MSG & "「" & NEM2.Substring(2, 1) & "レジスタのbit" & NEM2.Substring(0, 1) & "」を1にします。" & vbCrLf
                 MSG = MSG & "結果を「" & NEM2.Substring(2, 1) & "レジスタ」へ返します。" & vbCrLf
                 MSG = MSG & vbCrLf
@@ -636,21 +636,21 @@ Partial Module Module1
                 MSG = MSG & "LD   " & NEM2.Substring(2, 1) & ",00 ; " & NEM2.Substring(2, 1) & "=(00000000) 00" & vbCrLf
                 ' Each result is 1 shifted left by the bit number. For bit 6: 01000000 = $40.
                 If NEM2.Substring(0, 1) = "0" Then
-                    MSG = MSG & "RES  " & NEM2 & "  ; " & NEM2.Substring(2, 1) & "=(00000001) 01" & vbCrLf
+                    MSG = MSG & "SET  " & NEM2 & "  ; " & NEM2.Substring(2, 1) & "=(00000001) 01" & vbCrLf
                 ElseIf NEM2.Substring(0, 1) = "1" Then
-                    MSG = MSG & "RES  " & NEM2 & "  ; " & NEM2.Substring(2, 1) & "=(00000010) 02" & vbCrLf
+                    MSG = MSG & "SET  " & NEM2 & "  ; " & NEM2.Substring(2, 1) & "=(00000010) 02" & vbCrLf
                 ElseIf NEM2.Substring(0, 1) = "2" Then
-                    MSG = MSG & "RES  " & NEM2 & "  ; " & NEM2.Substring(2, 1) & "=(00000100) 04" & vbCrLf
+                    MSG = MSG & "SET  " & NEM2 & "  ; " & NEM2.Substring(2, 1) & "=(00000100) 04" & vbCrLf
                 ElseIf NEM2.Substring(0, 1) = "3" Then
-                    MSG = MSG & "RES  " & NEM2 & "  ; " & NEM2.Substring(2, 1) & "=(00001000) 08" & vbCrLf
+                    MSG = MSG & "SET  " & NEM2 & "  ; " & NEM2.Substring(2, 1) & "=(00001000) 08" & vbCrLf
                 ElseIf NEM2.Substring(0, 1) = "4" Then
-                    MSG = MSG & "RES  " & NEM2 & "  ; " & NEM2.Substring(2, 1) & "=(00010000) 10" & vbCrLf
+                    MSG = MSG & "SET  " & NEM2 & "  ; " & NEM2.Substring(2, 1) & "=(00010000) 10" & vbCrLf
                 ElseIf NEM2.Substring(0, 1) = "5" Then
-                    MSG = MSG & "RES  " & NEM2 & "  ; " & NEM2.Substring(2, 1) & "=(00100000) 20" & vbCrLf
+                    MSG = MSG & "SET  " & NEM2 & "  ; " & NEM2.Substring(2, 1) & "=(00100000) 20" & vbCrLf
                 ElseIf NEM2.Substring(0, 1) = "6" Then
-                    MSG = MSG & "RES  " & NEM2 & "  ; " & NEM2.Substring(2, 1) & "=(01000000) 40" & vbCrLf
+                    MSG = MSG & "SET  " & NEM2 & "  ; " & NEM2.Substring(2, 1) & "=(01000000) 40" & vbCrLf
                 ElseIf NEM2.Substring(0, 1) = "7" Then
-                    MSG = MSG & "RES  " & NEM2 & "  ; " & NEM2.Substring(2, 1) & "=(10000000) 80" & vbCrLf
+                    MSG = MSG & "SET  " & NEM2 & "  ; " & NEM2.Substring(2, 1) & "=(10000000) 80" & vbCrLf
                 End If
                 MSG = MSG & "RET" & vbCrLf
                 MSG = MSG & vbCrLf
@@ -662,8 +662,8 @@ Partial Module Module1
             ' Memory forms for C0-FF. The example stores $00 at the address in HL and then shows a
             ' single bit at 1.
             Case "C6", "CE", "D6", "DE", "E6", "EE", "F6", "FE"
-                MSG = "■RES " & NEM2 & vbCrLf
-                MSG = MSG & "「HLレジスタのメモリのbit" & NEM2.Substring(0, 1) & "」を0にします。" & vbCrLf
+                MSG = "■SET " & NEM2 & vbCrLf
+                MSG = MSG & "「HLレジスタのメモリのbit" & NEM2.Substring(0, 1) & "」を1にします。" & vbCrLf
                 MSG = MSG & "結果を「HLレジスタのメモリ」へ返します。" & vbCrLf
                 MSG = MSG & vbCrLf
                 MSG = MSG & "■例" & vbCrLf
@@ -672,21 +672,21 @@ Partial Module Module1
                 ' that is 10000000 = $80.
                 MSG = MSG & "LD   (HL),#$00 ; $C000=(00000000) 00" & vbCrLf
                 If NEM2.Substring(0, 1) = "0" Then
-                    MSG = MSG & "RES  0,(HL)    ; $C000=(00000001) 01" & vbCrLf
+                    MSG = MSG & "SET  0,(HL)    ; $C000=(00000001) 01" & vbCrLf
                 ElseIf NEM2.Substring(0, 1) = "1" Then
-                    MSG = MSG & "RES  1,(HL)    ; $C000=(00000010) 02" & vbCrLf
+                    MSG = MSG & "SET  1,(HL)    ; $C000=(00000010) 02" & vbCrLf
                 ElseIf NEM2.Substring(0, 1) = "2" Then
-                    MSG = MSG & "RES  2,(HL)    ; $C000=(00000100) 04" & vbCrLf
+                    MSG = MSG & "SET  2,(HL)    ; $C000=(00000100) 04" & vbCrLf
                 ElseIf NEM2.Substring(0, 1) = "3" Then
-                    MSG = MSG & "RES  3,(HL)    ; $C000=(00001000) 08" & vbCrLf
+                    MSG = MSG & "SET  3,(HL)    ; $C000=(00001000) 08" & vbCrLf
                 ElseIf NEM2.Substring(0, 1) = "4" Then
-                    MSG = MSG & "RES  4,(HL)    ; $C000=(00010000) 10" & vbCrLf
+                    MSG = MSG & "SET  4,(HL)    ; $C000=(00010000) 10" & vbCrLf
                 ElseIf NEM2.Substring(0, 1) = "5" Then
-                    MSG = MSG & "RES  5,(HL)    ; $C000=(00100000) 20" & vbCrLf
+                    MSG = MSG & "SET  5,(HL)    ; $C000=(00100000) 20" & vbCrLf
                 ElseIf NEM2.Substring(0, 1) = "6" Then
-                    MSG = MSG & "RES  6,(HL)    ; $C000=(01000000) 40" & vbCrLf
+                    MSG = MSG & "SET  6,(HL)    ; $C000=(01000000) 40" & vbCrLf
                 ElseIf NEM2.Substring(0, 1) = "7" Then
-                    MSG = MSG & "RES  7,(HL)    ; $C000=(10000000) 80" & vbCrLf
+                    MSG = MSG & "SET  7,(HL)    ; $C000=(10000000) 80" & vbCrLf
                 End If
                 MSG = MSG & "RET" & vbCrLf
                 MSG = MSG & vbCrLf
