@@ -81,8 +81,8 @@ Partial Module Module1
                 MSG = MSG + "A ← NOT A + 1" + vbNewLine
                 MSG = MSG + vbNewLine
                 MSG = MSG + "■例" + vbNewLine
-                MSG = MSG + "LD  A,#$15 ; A=(00001111) 15" + vbNewLine
-                MSG = MSG + "NEG        ; A=(11110000) F0 + 1 = F1 (S=1 Z=0 H=1 V=1 N=1 Cy=0)" + vbNewLine
+                MSG = MSG + "LD  A,#$0F ; A=(00001111) 0F" + vbNewLine
+                MSG = MSG + "NEG        ; A=(11110000) F0 + 1 = F1 (S=1 Z=0 H=1 V=0 N=1 Cy=1)" + vbNewLine
                 MSG = MSG + "RET" + vbNewLine
                 MSG = MSG + vbNewLine
                 MSG = MSG + "■フラグレジスタ" + vbNewLine
@@ -340,7 +340,7 @@ Partial Module Module1
                 MSG = MSG + "LD  HL,#$8000 ; HL=8000" + vbNewLine
                 ' 8000 + 8000 + 1 = 10001. HL keeps only the low 16 bits, 0001, and the bit that
                 ' falls off sets Cy=1.
-                MSG = MSG + "ADC HL,HL     ; HL=0001 (S=0 Z=0 H=0 V=0 N=0 Cy=1)" + vbNewLine
+                MSG = MSG + "ADC HL,HL     ; HL=0001 (S=0 Z=0 H=0 V=1 N=0 Cy=1)" + vbNewLine
                 MSG = MSG + "RET" + vbNewLine
                 MSG = MSG + vbNewLine
                 MSG = MSG + "■フラグレジスタ" + vbNewLine
@@ -595,7 +595,7 @@ Partial Module Module1
                 MSG = MSG + "000F LD  BC,#$0003   ; BC=0003 転送するデータの数" + vbNewLine
                 MSG = MSG + "0012 LDD             ; $A002=00 $A001=01 $A000=02" + vbNewLine
                 MSG = MSG + "0014 JP PO,$001A     ; P=0なら $001Aへジャンプ" + vbNewLine
-                MSG = MSG + "0018 JP $0012        ;" + vbNewLine
+                MSG = MSG + "0017 JP $0012        ;" + vbNewLine
                 MSG = MSG + "001A RET" + vbNewLine
                 MSG = MSG + vbNewLine
                 MSG = MSG + "結果" + vbNewLine
@@ -637,8 +637,8 @@ Partial Module Module1
                 ' pass. Z still has to be checked before PO for a match on the last byte to be
                 ' seen.
                 MSG = MSG + "0013 JP  Z,$001C     ; Aと一致する(A-(HL)=0)データがあった場合$001Cへジャンプ" + vbNewLine
-                MSG = MSG + "0018 JP  PO,$0020    ; P=0なら $0020へジャンプ" + vbNewLine
-                MSG = MSG + "001A JP  $0011       ;" + vbNewLine
+                MSG = MSG + "0016 JP  PO,$0020    ; P=0なら $0020へジャンプ" + vbNewLine
+                MSG = MSG + "0019 JP  $0011       ;" + vbNewLine
                 MSG = MSG + "001C (処理)          ;" + vbNewLine
                 MSG = MSG + "0020 RET" + vbNewLine
                 MSG = MSG + vbNewLine
