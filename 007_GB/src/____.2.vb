@@ -747,9 +747,9 @@ Public Class 論理演算
                 Txt_4BIT_H.Text = 0
             End If
 
-            ' V is 1 only when the first operand is 1 to 127 (1 to 32767 in 2-byte mode) and the
-            ' wrapped result is 128 or more (32768 or more). Example: 7F + 01 = 80 gives V=1.
-            If 進16実験 >= 1 AndAlso 進16実験 <= (MODE_8_16 / 2) - 1 AndAlso 計算 >= MODE_8_16 / 2 Then
+            ' V is 1 when both operands have the same sign bit and the wrapped result has the
+            ' other sign bit. Example: 7F + 01 = 80 gives V=1.
+            If (進16実験 < MODE_8_16 / 2) = (進16実験2 < MODE_8_16 / 2) AndAlso (計算 < MODE_8_16 / 2) <> (進16実験 < MODE_8_16 / 2) Then
                 Txt_2BIT_P.Text = 1
             Else
                 Txt_2BIT_P.Text = 0
@@ -824,7 +824,7 @@ Public Class 論理演算
                 Txt_4BIT_H.Text = 0
             End If
 
-            If 進10実験 >= 1 AndAlso 進10実験 <= (MODE_8_16 / 2) - 1 AndAlso 計算 >= MODE_8_16 / 2 Then
+            If (進10実験 < MODE_8_16 / 2) = (進10実験2 < MODE_8_16 / 2) AndAlso (計算 < MODE_8_16 / 2) <> (進10実験 < MODE_8_16 / 2) Then
                 Txt_2BIT_P.Text = 1
             Else
                 Txt_2BIT_P.Text = 0
@@ -920,7 +920,7 @@ Public Class 論理演算
                     Txt_4BIT_H.Text = 0
                 End If
 
-                If 進16実験 >= 1 AndAlso 進16実験 <= (MODE_8_16 / 2) - 1 AndAlso 計算 >= MODE_8_16 / 2 Then
+                If (進16実験 < MODE_8_16 / 2) = (進16実験2 < MODE_8_16 / 2) AndAlso (計算 < MODE_8_16 / 2) <> (進16実験 < MODE_8_16 / 2) Then
                     Txt_2BIT_P.Text = 1
                 Else
                     Txt_2BIT_P.Text = 0
@@ -998,7 +998,7 @@ Public Class 論理演算
                     Txt_4BIT_H.Text = 0
                 End If
 
-                If 進10実験 >= 1 AndAlso 進10実験 <= (MODE_8_16 / 2) - 1 AndAlso 計算 >= MODE_8_16 / 2 Then
+                If (進10実験 < MODE_8_16 / 2) = (進10実験2 < MODE_8_16 / 2) AndAlso (計算 < MODE_8_16 / 2) <> (進10実験 < MODE_8_16 / 2) Then
                     Txt_2BIT_P.Text = 1
                 Else
                     Txt_2BIT_P.Text = 0
@@ -1097,9 +1097,9 @@ Public Class 論理演算
                 Txt_4BIT_H.Text = 1
             End If
 
-            ' V is 1 only when A is 128 or more (32768 or more) and the result is 1 to 127 (1 to
-            ' 32767). Example: 80 - 01 = 7F gives V=1.
-            If 進16実験 >= (MODE_8_16 / 2) AndAlso 計算 >= 1 AndAlso 計算 <= (MODE_8_16 / 2) - 1 Then
+            ' V is 1 when A and B have different sign bits and the result's sign bit differs from
+            ' A's. Example: 80 - 01 = 7F gives V=1.
+            If (進16実験 < MODE_8_16 / 2) <> (進16実験2 < MODE_8_16 / 2) AndAlso (計算 < MODE_8_16 / 2) <> (進16実験 < MODE_8_16 / 2) Then
                 Txt_2BIT_P.Text = 1
             Else
                 Txt_2BIT_P.Text = 0
@@ -1176,7 +1176,7 @@ Public Class 論理演算
                 Txt_4BIT_H.Text = 1
             End If
 
-            If 進10実験 >= (MODE_8_16 / 2) AndAlso 計算 >= 1 AndAlso 計算 <= (MODE_8_16 / 2) - 1 Then
+            If (進10実験 < MODE_8_16 / 2) <> (進10実験2 < MODE_8_16 / 2) AndAlso (計算 < MODE_8_16 / 2) <> (進10実験 < MODE_8_16 / 2) Then
                 Txt_2BIT_P.Text = 1
             Else
                 Txt_2BIT_P.Text = 0
@@ -1271,7 +1271,7 @@ Public Class 論理演算
                     Txt_4BIT_H.Text = 1
                 End If
 
-                If 進16実験 >= (MODE_8_16 / 2) AndAlso 計算 >= 1 AndAlso 計算 <= (MODE_8_16 / 2) - 1 Then
+                If (進16実験 < MODE_8_16 / 2) <> (進16実験2 < MODE_8_16 / 2) AndAlso (計算 < MODE_8_16 / 2) <> (進16実験 < MODE_8_16 / 2) Then
                     Txt_2BIT_P.Text = 1
                 Else
                     Txt_2BIT_P.Text = 0
@@ -1339,7 +1339,7 @@ Public Class 論理演算
                     Txt_4BIT_H.Text = 1
                 End If
 
-                If 進10実験 >= (MODE_8_16 / 2) AndAlso 計算 >= 1 AndAlso 計算 <= (MODE_8_16 / 2) - 1 Then
+                If (進10実験 < MODE_8_16 / 2) <> (進10実験2 < MODE_8_16 / 2) AndAlso (計算 < MODE_8_16 / 2) <> (進10実験 < MODE_8_16 / 2) Then
                     Txt_2BIT_P.Text = 1
                 Else
                     Txt_2BIT_P.Text = 0
