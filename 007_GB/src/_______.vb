@@ -6,6 +6,8 @@ Public Class コピー行数指定
 
     Private Sub Form8_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
+        Form1.行数 = 0
+
         List = Form1.リスト(Form1.TabControl1.SelectedIndex)
 
         If List.Items.Count = 0 Then
