@@ -20,8 +20,8 @@ Public Class ニーモニック詳細
 
         List = Form1.リスト(Form1.TabControl1.SelectedIndex)
 
-        ' A selected line is also assumed, since SelectedItems(0) is read.
-        If List.Items.Count = 0 Then Exit Sub
+        ' A selected line is also needed, since SelectedItems(0) is read.
+        If List.Items.Count = 0 OrElse List.SelectedItems.Count = 0 Then Exit Sub
 
         i = List.SelectedItems(0).Index
         ' Stops on the last line: with 5 lines, index 4 goes no further.
@@ -38,7 +38,7 @@ Public Class ニーモニック詳細
 
         List = Form1.リスト(Form1.TabControl1.SelectedIndex)
 
-        If List.Items.Count = 0 Then Exit Sub
+        If List.Items.Count = 0 OrElse List.SelectedItems.Count = 0 Then Exit Sub
 
         i = List.SelectedItems(0).Index
         If i = 0 Then Exit Sub
@@ -49,6 +49,7 @@ Public Class ニーモニック詳細
     End Sub
 
     Private Sub Button5_Click(sender As Object, e As EventArgs) Handles Button5.Click
+        If Form1.リスト(Form1.TabControl1.SelectedIndex).SelectedItems.Count = 0 Then Exit Sub
         オペコード詳細()
     End Sub
 
