@@ -90,11 +90,11 @@ Partial Public Class Form1
                 ' "$1234" gives "1234", "nz,$1234" ($ at index 3) gives "1234", and "z,$1234" ($
                 ' at index 2) gives "1234". With no "$" in those places, the target lookup is
                 ' skipped, the row keeps "----" and the counter still advances at 終点.
-                If dclm.SubItems.Item(3).Text.Substring(0, 1) = "$" Then
+                If dclm.SubItems.Item(3).Text.Length >= 5 AndAlso dclm.SubItems.Item(3).Text.Substring(0, 1) = "$" Then
                     list_JP = dclm.SubItems.Item(3).Text.Substring(1, 4)
-                ElseIf dclm.SubItems.Item(3).Text.Substring(3, 1) = "$" Then
+                ElseIf dclm.SubItems.Item(3).Text.Length >= 8 AndAlso dclm.SubItems.Item(3).Text.Substring(3, 1) = "$" Then
                     list_JP = dclm.SubItems.Item(3).Text.Substring(4, 4)
-                ElseIf dclm.SubItems.Item(3).Text.Substring(2, 1) = "$" Then
+                ElseIf dclm.SubItems.Item(3).Text.Length >= 7 AndAlso dclm.SubItems.Item(3).Text.Substring(2, 1) = "$" Then
                     list_JP = dclm.SubItems.Item(3).Text.Substring(3, 4)
                 Else
                     GoTo 終点
@@ -148,7 +148,7 @@ Partial Public Class Form1
                     ' shown instead. For example, with 500 rows and the target at 470, 459 < 470,
                     ' so row 460 is made visible.
                     If (list.Items.Count - 41) < idX Then
-                        list.EnsureVisible(list.Items.Count - 40)
+                        list.EnsureVisible(Math.Max(0, list.Items.Count - 40))
                     Else
                         list.TopItem = jd
                         list.TopItem = jd
