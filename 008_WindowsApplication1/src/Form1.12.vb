@@ -326,7 +326,7 @@ Partial Public Class Form1
     Private Sub ToolStripMenuItem_M1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem_M1.Click
         Dim item As New ListViewItem()
         If TabControl1.SelectedIndex = 0 Then
-            If ListView_リスト1_アセンブラ表示.Items.Count = 0 Then Exit Sub
+            If ListView_リスト1_アセンブラ表示.SelectedItems.Count = 0 Then Exit Sub
             item = ListView_リスト1_アセンブラ表示.SelectedItems(0)
             TextBox_リスト1_マーキング1.Text = item.Text
             M_ADD11(M_C11, 0) = item.Text
@@ -341,7 +341,7 @@ Partial Public Class Form1
                 M_C11 = 1
             End If
         ElseIf TabControl1.SelectedIndex = 1 Then
-            If ListView_リスト2_アセンブラ表示.Items.Count = 0 Then Exit Sub
+            If ListView_リスト2_アセンブラ表示.SelectedItems.Count = 0 Then Exit Sub
             item = ListView_リスト2_アセンブラ表示.SelectedItems(0)
             TextBox_リスト2_マーキング1.Text = item.Text
             M_ADD21(M_C21, 0) = item.Text
@@ -354,7 +354,7 @@ Partial Public Class Form1
                 M_C21 = 1
             End If
         ElseIf TabControl1.SelectedIndex = 2 Then
-            If ListView_リスト3_アセンブラ表示.Items.Count = 0 Then Exit Sub
+            If ListView_リスト3_アセンブラ表示.SelectedItems.Count = 0 Then Exit Sub
             item = ListView_リスト3_アセンブラ表示.SelectedItems(0)
             TextBox_リスト3_マーキング1.Text = item.Text
             M_ADD31(M_C31, 0) = item.Text
@@ -367,7 +367,7 @@ Partial Public Class Form1
                 M_C31 = 1
             End If
         Else
-            If ListView_リスト4_アセンブラ表示.Items.Count = 0 Then Exit Sub
+            If ListView_リスト4_アセンブラ表示.SelectedItems.Count = 0 Then Exit Sub
             item = ListView_リスト4_アセンブラ表示.SelectedItems(0)
             TextBox_リスト4_マーキング1.Text = item.Text
             M_ADD41(M_C41, 0) = item.Text
@@ -387,7 +387,7 @@ Partial Public Class Form1
         ' Same as M1, but for slot M2, using the M_ADDx2 arrays and counters.
         Dim item As New ListViewItem()
         If TabControl1.SelectedIndex = 0 Then
-            If ListView_リスト1_アセンブラ表示.Items.Count = 0 Then Exit Sub
+            If ListView_リスト1_アセンブラ表示.SelectedItems.Count = 0 Then Exit Sub
             item = ListView_リスト1_アセンブラ表示.SelectedItems(0)
             TextBox_リスト1_マーキング2.Text = item.Text
             M_ADD12(M_C12, 0) = item.Text
@@ -400,7 +400,7 @@ Partial Public Class Form1
                 M_C12 = 1
             End If
         ElseIf TabControl1.SelectedIndex = 1 Then
-            If ListView_リスト2_アセンブラ表示.Items.Count = 0 Then Exit Sub
+            If ListView_リスト2_アセンブラ表示.SelectedItems.Count = 0 Then Exit Sub
             item = ListView_リスト2_アセンブラ表示.SelectedItems(0)
             TextBox_リスト2_マーキング2.Text = item.Text
             M_ADD22(M_C22, 0) = item.Text
@@ -413,7 +413,7 @@ Partial Public Class Form1
                 M_C22 = 1
             End If
         ElseIf TabControl1.SelectedIndex = 2 Then
-            If ListView_リスト3_アセンブラ表示.Items.Count = 0 Then Exit Sub
+            If ListView_リスト3_アセンブラ表示.SelectedItems.Count = 0 Then Exit Sub
             item = ListView_リスト3_アセンブラ表示.SelectedItems(0)
             TextBox_リスト3_マーキング2.Text = item.Text
             M_ADD32(M_C32, 0) = item.Text
@@ -426,7 +426,7 @@ Partial Public Class Form1
                 M_C32 = 1
             End If
         Else
-            If ListView_リスト4_アセンブラ表示.Items.Count = 0 Then Exit Sub
+            If ListView_リスト4_アセンブラ表示.SelectedItems.Count = 0 Then Exit Sub
             item = ListView_リスト4_アセンブラ表示.SelectedItems(0)
             TextBox_リスト4_マーキング2.Text = item.Text
             M_ADD42(M_C42, 0) = item.Text
@@ -482,11 +482,11 @@ Partial Public Class Form1
                 Dim ind As Integer
                 ind = list.SelectedItems(0).Index
                 list.Items.RemoveAt(ind)
-                ' After removal, if ind > Count − 2 the previous row is selected; otherwise the
-                ' row that moved up into ind is selected. E.g. 5 rows, delete index 3 → 4 left,
-                ' index 2 selected.
-                If list.Items.Count - 2 < ind Then
-                    list.Items(ind - 1).Selected = True
+                ' After removal, if ind > Count − 1 the previous row (if any) is selected; otherwise
+                ' the row that moved up into ind is selected. E.g. 5 rows, delete index 3 → 4 left,
+                ' index 3 selected.
+                If list.Items.Count - 1 < ind Then
+                    If ind > 0 Then list.Items(ind - 1).Selected = True
                 Else
                     list.Items(ind).Selected = True
                 End If
