@@ -98,7 +98,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub ToolStripMenuItem_チェック外す_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem_チェック外す.Click
         リスト判定()
-        If リスト表示 = True Then
+        If リスト表示 = True AndAlso list.SelectedItems.Count > 0 Then
             Dim num As Integer = list.SelectedItems.Item(0).Index
             list.Items.Item(num).backcolor = SystemColors.Window
 
@@ -107,7 +107,7 @@ Partial Public Class Form1
 
     Private Sub ToolStripMenuItem_チェック青_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem_チェック青.Click
         リスト判定()
-        If リスト表示 = True Then
+        If リスト表示 = True AndAlso list.SelectedItems.Count > 0 Then
             Dim num As Integer = list.SelectedItems.Item(0).Index
             list.Items.Item(num).backcolor = Color.SkyBlue
         End If
@@ -115,7 +115,7 @@ Partial Public Class Form1
 
     Private Sub ToolStripMenuItem_チェック赤_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem_チェック赤.Click
         リスト判定()
-        If リスト表示 = True Then
+        If リスト表示 = True AndAlso list.SelectedItems.Count > 0 Then
             Dim num As Integer = list.SelectedItems.Item(0).Index
             list.Items.Item(num).backcolor = Color.Pink
 
@@ -124,7 +124,7 @@ Partial Public Class Form1
 
     Private Sub ToolStripMenuItem1_チェック黄_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem1_チェック黄.Click
         リスト判定()
-        If リスト表示 = True Then
+        If リスト表示 = True AndAlso list.SelectedItems.Count > 0 Then
             Dim num As Integer = list.SelectedItems.Item(0).Index
             list.Items.Item(num).backcolor = Color.Yellow
         End If
@@ -133,7 +133,7 @@ Partial Public Class Form1
 
     Private Sub ToolStripMenuItem_チェック緑_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem_チェック緑.Click
         リスト判定()
-        If リスト表示 = True Then
+        If リスト表示 = True AndAlso list.SelectedItems.Count > 0 Then
             Dim num As Integer = list.SelectedItems.Item(0).Index
             list.Items.Item(num).backcolor = Color.LimeGreen
 
@@ -142,7 +142,7 @@ Partial Public Class Form1
 
     Private Sub ToolStripMenuItem_チェックオレンジ_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem_チェックオレンジ.Click
         リスト判定()
-        If リスト表示 = True Then
+        If リスト表示 = True AndAlso list.SelectedItems.Count > 0 Then
             Dim num As Integer = list.SelectedItems.Item(0).Index
             list.Items.Item(num).backcolor = Color.Orange
 
