@@ -323,9 +323,9 @@ Partial Public Class Form1
                                     ListView_ROMアドレス検索.Items.Add(item1)
                                 Else
                                     ' With the checkbox set, a hit is added only when
-                                    ' FindItemWithText, searching subitems as a prefix match,
+                                    ' FindItemWithText, searching subitems for an exact match,
                                     ' finds no item for this operand text.
-                                    If ListView_ROMアドレス検索.FindItemWithText(Find_Op_Data, True, 0, True) Is Nothing Then
+                                    If ListView_ROMアドレス検索.FindItemWithText(ST_CALL & " " & Find_Op_Data, True, 0, False) Is Nothing Then
                                         Dim item1 As New ListViewItem(New String() {Hex(Find_PCE_ADD).PadLeft(6, "0"), _
                                                                    ST_CALL & " " & Find_Op_Data})
                                         ListView_ROMアドレス検索.Items.Add(item1)
@@ -354,7 +354,7 @@ Partial Public Class Form1
                                                                    ST_CALL & " " & Find_Op_Data})
                                     ListView_ROMアドレス検索.Items.Add(item1)
                                 Else
-                                    If ListView_ROMアドレス検索.FindItemWithText(Find_Op_Data, True, 0, True) Is Nothing Then
+                                    If ListView_ROMアドレス検索.FindItemWithText(ST_CALL & " " & Find_Op_Data, True, 0, False) Is Nothing Then
                                         Dim item1 As New ListViewItem(New String() {Hex(Find_PCE_ADD).PadLeft(6, "0"), _
                                                                    ST_CALL & " " & Find_Op_Data})
                                         ListView_ROMアドレス検索.Items.Add(item1)
