@@ -375,7 +375,7 @@ Partial Public Class Form1
             hexh = 0 : hexl = 249 : wfind_mode = 1 : str_レジスタ = "PUTQ"
         ElseIf ComboBox_レジスタ.SelectedIndex = 91 Then
             '全部
-            hexh = 0 : hexl = 246 : hexh2 = 0 : hexl2 = 249 : wfind_mode = 2 : str_レジスタ = "CST ALL"
+            hexh = 0 : hexl = 246 : hexh2 = 0 : hexl2 = 249 : wfind_mode = 2 : str_レジスタ = "QUE ALL"
             'グラフィック
         ElseIf ComboBox_レジスタ.SelectedIndex = 93 Then
             hexh = 0 : hexl = 252 : wfind_mode = 1 : str_レジスタ = "RIGHTC"
