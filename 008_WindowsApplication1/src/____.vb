@@ -776,9 +776,9 @@ Public Class 論理演算
                 Txt_0BIT_C.Text = 0
             End If
 
-            ' P/V is 1 only when the first operand is 1 to half-1 and the wrapped result is half
-            ' or above. Example: 7Fh + 01h = 80h gives P/V=1, S=1 and Cy=0.
-            If H1 >= 1 AndAlso H1 <= (比較1 / 2 - 1) AndAlso R10 >= 比較1 / 2 Then
+            ' P/V is 1 only when both operands have the same sign bit and the wrapped result has
+            ' the other one. Example: 7Fh + 01h = 80h gives P/V=1, S=1 and Cy=0.
+            If (H1 < 比較1 / 2) = (H2 < 比較1 / 2) AndAlso (R10 < 比較1 / 2) <> (H1 < 比較1 / 2) Then
                 Txt_2BIT_P.Text = 1
             Else
                 Txt_2BIT_P.Text = 0
@@ -851,7 +851,7 @@ Public Class 論理演算
                 Txt_4BIT_H.Text = 0
             End If
 
-            If S10 >= 1 AndAlso S10 <= (比較1 / 2 - 1) AndAlso R10 >= 比較1 / 2 Then
+            If (S10 < 比較1 / 2) = (S102 < 比較1 / 2) AndAlso (R10 < 比較1 / 2) <> (S10 < 比較1 / 2) Then
                 Txt_2BIT_P.Text = 1
             Else
                 Txt_2BIT_P.Text = 0
@@ -954,7 +954,7 @@ Public Class 論理演算
                     Txt_4BIT_H.Text = 0
                 End If
 
-                If H1 >= 1 AndAlso H1 <= (比較1 / 2 - 1) AndAlso R10 >= 比較1 / 2 Then
+                If (H1 < 比較1 / 2) = (H2 < 比較1 / 2) AndAlso (R10 < 比較1 / 2) <> (H1 < 比較1 / 2) Then
                     Txt_2BIT_P.Text = 1
                 Else
                     Txt_2BIT_P.Text = 0
@@ -1042,7 +1042,7 @@ Public Class 論理演算
                     Txt_4BIT_H.Text = 0
                 End If
 
-                If S10 >= 1 AndAlso S10 <= (比較1 / 2 - 1) AndAlso R10 >= 比較1 / 2 Then
+                If (S10 < 比較1 / 2) = (S102 < 比較1 / 2) AndAlso (R10 < 比較1 / 2) <> (S10 < 比較1 / 2) Then
                     Txt_2BIT_P.Text = 1
                 Else
                     Txt_2BIT_P.Text = 0
@@ -1161,9 +1161,9 @@ Public Class 論理演算
             End If
 
 
-            ' P/V is 1 only when the first operand is half or above and the result is 1 to half-1.
-            ' Example: 80h - 01h = 7Fh gives P/V=1.
-            If H1 >= 比較1 / 2 AndAlso R10 >= 1 AndAlso R10 <= (比較1 / 2 - 1) Then
+            ' P/V is 1 only when the operands differ in sign bit and the result's sign bit differs
+            ' from the first operand's. Example: 80h - 01h = 7Fh gives P/V=1.
+            If (H1 < 比較1 / 2) <> (H2 < 比較1 / 2) AndAlso (R10 < 比較1 / 2) <> (H1 < 比較1 / 2) Then
                 Txt_2BIT_P.Text = 1
             Else
                 Txt_2BIT_P.Text = 0
@@ -1248,7 +1248,7 @@ Public Class 論理演算
             End If
 
 
-            If S10 >= 比較1 / 2 AndAlso R10 >= 1 AndAlso R10 <= (比較1 / 2 - 1) Then
+            If (S10 < 比較1 / 2) <> (S102 < 比較1 / 2) AndAlso (R10 < 比較1 / 2) <> (S10 < 比較1 / 2) Then
                 Txt_2BIT_P.Text = 1
             Else
                 Txt_2BIT_P.Text = 0
@@ -1347,7 +1347,7 @@ Public Class 論理演算
                 End If
 
 
-                If H1 >= 比較1 / 2 AndAlso R10 >= 1 AndAlso R10 <= (比較1 / 2 - 1) Then
+                If (H1 < 比較1 / 2) <> (H2 < 比較1 / 2) AndAlso (R10 < 比較1 / 2) <> (H1 < 比較1 / 2) Then
                     Txt_2BIT_P.Text = 1
                 Else
                     Txt_2BIT_P.Text = 0
@@ -1426,7 +1426,7 @@ Public Class 論理演算
                 End If
 
 
-                If S10 >= 比較1 / 2 AndAlso R10 >= 1 AndAlso R10 <= (比較1 / 2 - 1) Then
+                If (S10 < 比較1 / 2) <> (S102 < 比較1 / 2) AndAlso (R10 < 比較1 / 2) <> (S10 < 比較1 / 2) Then
                     Txt_2BIT_P.Text = 1
                 Else
                     Txt_2BIT_P.Text = 0
