@@ -270,14 +270,14 @@ Partial Public Class Form1
         If ROMアドレス >= ROM_DATA.Length - 3 Then Exit Sub
         'VRC4_A0=0 VRC4a_A1=1
 
-        If ROM_DATA(ROMアドレス + 2) = &H80 AndAlso (ROM_DATA(ROMアドレス + 1) >= &H0 AndAlso ROM_DATA(ROMアドレス + 1) <= &H6) Then
+        If ROM_DATA(ROMアドレス + 2) = &H80 AndAlso ((ROM_DATA(ROMアドレス + 1) >= &H0 AndAlso ROM_DATA(ROMアドレス + 1) <= &H6) OrElse ROM_DATA(ROMアドレス + 1) = &H40 OrElse ROM_DATA(ROMアドレス + 1) = &H80 OrElse ROM_DATA(ROMアドレス + 1) = &HC0) Then
             ST4 = "BANK-PRG-$8000"
         ElseIf ROM_DATA(ROMアドレス + 2) = &H90 AndAlso ROM_DATA(ROMアドレス + 1) = &H0 Then
             ST4 = "MIRROR-SELECT"
         ElseIf (ROM_DATA(ROMアドレス + 2) = &H90 AndAlso (ROM_DATA(ROMアドレス + 1) = &H2 OrElse ROM_DATA(ROMアドレス + 1) = &H40)) OrElse
                (ROM_DATA(ROMアドレス + 2) = &H90 AndAlso (ROM_DATA(ROMアドレス + 1) = &H4 OrElse ROM_DATA(ROMアドレス + 1) = &H80)) Then
             ST4 = "PRG Swap Mode"
-        ElseIf ROM_DATA(ROMアドレス + 2) = &HA0 AndAlso (ROM_DATA(ROMアドレス + 1) >= &H0 AndAlso ROM_DATA(ROMアドレス + 1) <= &H6) Then
+        ElseIf ROM_DATA(ROMアドレス + 2) = &HA0 AndAlso ((ROM_DATA(ROMアドレス + 1) >= &H0 AndAlso ROM_DATA(ROMアドレス + 1) <= &H6) OrElse ROM_DATA(ROMアドレス + 1) = &H40 OrElse ROM_DATA(ROMアドレス + 1) = &H80 OrElse ROM_DATA(ROMアドレス + 1) = &HC0) Then
             ST4 = "BANK-PRG-$A000"
         ElseIf ROM_DATA(ROMアドレス + 2) = &HB0 AndAlso ROM_DATA(ROMアドレス + 1) = &H0 Then
             ST4 = "BANK-C-$0000-L"
