@@ -155,9 +155,9 @@ Partial Public Class Form1
                     ElseIf BANK_KAISOU = &HD Then
                         ST4 = "IRQ-CONTROL"
                     ElseIf BANK_KAISOU = &HE Then
-                        ST4 = "IRQ-COUNTER-H"
-                    ElseIf BANK_KAISOU = &HF Then
                         ST4 = "IRQ-COUNTER-L"
+                    ElseIf BANK_KAISOU = &HF Then
+                        ST4 = "IRQ-COUNTER-H"
                     End If
                 Else
                     ' No matching immediate load was found, so the command cannot be decoded and a
