@@ -148,12 +148,13 @@ Partial Public Class Form1
                     list.Select()
                     Dim N As Integer = 確認.Index
                     ' Scrolls to the bottom first, then goes back up. A target in the last 40 rows
-                    ' instead gets EnsureVisible(Count - 40); any other target is set as TopItem.
+                    ' instead gets EnsureVisible(Count - 40), or row 0 in a shorter list; any other
+                    ' target is set as TopItem.
                     ' With 1000 rows, N = 970 gives 959 < 970 and calls EnsureVisible(960), while
                     ' N = 900 is put at the top.
                     list.EnsureVisible(list.Items.Count - 1) 'リストを一番下までスクロールする 
                     If list.Items.Count - 41 < N Then
-                        list.EnsureVisible(list.Items.Count - 40)
+                        list.EnsureVisible(Math.Max(0, list.Items.Count - 40))
                     Else
                         'ハイライト表示した項目がリストの先頭に来るようにする 
                         'ItemスクロールバーがTopに設定される 
