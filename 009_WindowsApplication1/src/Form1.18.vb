@@ -170,7 +170,7 @@ Partial Public Class Form1
                     ' 40 keeps the last page in view instead. Example: 100 rows with the selection
                     ' at 60 gives 59 < 60, so row 60 is made visible.
                     If (list.Items.Count - 41) < maxno Then
-                        list.EnsureVisible(list.Items.Count - 40)
+                        list.EnsureVisible(Math.Max(0, list.Items.Count - 40))
                     Else
                         With list
                             .TopItem() = SelectItem
@@ -239,7 +239,7 @@ Partial Public Class Form1
                     list.EnsureVisible(list.Items.Count - 1)
 
                     If (list.Items.Count - 41) < maxno Then
-                        list.EnsureVisible(list.Items.Count - 40)
+                        list.EnsureVisible(Math.Max(0, list.Items.Count - 40))
                     Else
                         With list
                             .TopItem() = SelectItem
@@ -307,7 +307,7 @@ Partial Public Class Form1
                     list.EnsureVisible(list.Items.Count - 1)
 
                     If (list.Items.Count - 41) < maxno Then
-                        list.EnsureVisible(list.Items.Count - 40)
+                        list.EnsureVisible(Math.Max(0, list.Items.Count - 40))
                     Else
                         With list
                             .TopItem() = SelectItem
@@ -373,7 +373,7 @@ Partial Public Class Form1
                     list.EnsureVisible(list.Items.Count - 1)
 
                     If (list.Items.Count - 41) < maxno Then
-                        list.EnsureVisible(list.Items.Count - 40)
+                        list.EnsureVisible(Math.Max(0, list.Items.Count - 40))
                     Else
                         With list
                             .TopItem() = SelectItem
@@ -453,7 +453,7 @@ Partial Public Class Form1
                 list.EnsureVisible(list.Items.Count - 1)
 
                 If (list.Items.Count - 41) < maxno Then
-                    list.EnsureVisible(list.Items.Count - 40)
+                    list.EnsureVisible(Math.Max(0, list.Items.Count - 40))
                 Else
                     With list
                         .TopItem() = SelectItem
@@ -879,6 +879,10 @@ Partial Public Class Form1
         ' Bytes left in the window from the selected row. Example: LENGTH &H4000 and row $8010
         ' gives &H3FF0.
         calcLENGTH = LENGTH - (listAddJp_int - StartAdd)
+
+        If data = 2 AndAlso listdataStr.Length < 5 Then
+            Exit Sub
+        End If
 
         NowLine = list.SelectedItems(0).Index
         SumLine = list.Items.Count
