@@ -29,6 +29,7 @@ Partial Public Class Form1
         If ND = "Normal" Then
             Dim fop As New 再逆アセ
             fop.ShowDialog(Me)
+            fop.Dispose()
         End If
 
         ' With 行数 = 0 nothing has been removed yet, so the list stays unchanged.
@@ -371,6 +372,7 @@ Partial Public Class Form1
 
         Dim fop As New 行編集
         fop.ShowDialog(Me)
+        fop.Dispose()
     End Sub
 
     'Sub 行削除
@@ -391,11 +393,11 @@ Partial Public Class Form1
         If MSG = 6 Then
             row = list.SelectedItems.Item(0).Index
             list.Items.RemoveAt(row)
-            ' When the deleted row was one of the last two, the row before it is selected;
-            ' otherwise the row that moved up into its place is.
-            If row > list.Items.Count - 2 Then
+            ' When the deleted row was one of the last two and not the first, the row before it is
+            ' selected; otherwise the row that moved up into its place is, if there is one.
+            If row > list.Items.Count - 2 AndAlso row > 0 Then
                 list.Items.Item(row - 1).Selected = True
-            Else
+            ElseIf row < list.Items.Count Then
                 list.Items.Item(row).Selected = True
             End If
             list.Select()
@@ -421,6 +423,7 @@ Partial Public Class Form1
         End If
         Dim fop As New コピー行数指定
         fop.ShowDialog(Me)
+        fop.Dispose()
         コピー行数指定()
 
     End Sub
