@@ -366,8 +366,8 @@ Partial Public Class Form1
         ' Scans in row order and stops at the first hit. If a checksum were listed twice, only the
         ' earlier row would count.
         For a = 0 To 68
-            ' Only columns 0 and 1 are tested here.
-            If CRC = MAP3_CRC(a, 0) OrElse CRC = MAP3_CRC(a, 1) Then
+            ' Columns 0, 1 and 2 are tested here.
+            If CRC = MAP3_CRC(a, 0) OrElse CRC = MAP3_CRC(a, 1) OrElse CRC = MAP3_CRC(a, 2) Then
                 map237_ONOFF = True
                 bank_S = MAP3_CRC(a, 3)
                 bank_E = MAP3_CRC(a, 4)
@@ -475,7 +475,7 @@ Partial Public Class Form1
         MAP66_CRC(9, 4) = "FF43"
 
         For a = 0 To 9
-            ' Column 2 is tested only in this sub.
+            ' Column 2 is tested here as well as in map3_crc.
             If CRC = MAP66_CRC(a, 0) OrElse CRC = MAP66_CRC(a, 1) OrElse CRC = MAP66_CRC(a, 2) Then
                 map237_ONOFF = True
                 bank_S = MAP66_CRC(a, 3)
