@@ -192,6 +192,7 @@ Partial Public Class Form1
     Private Sub ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem_保存.Click
         Dim f As New 保存
         f.ShowDialog(Me)     'フォームを子ウィンドウとして表示する()
+        f.Dispose()
     End Sub
 
 
@@ -222,6 +223,7 @@ Partial Public Class Form1
     Private Sub TMI_ファイル設定_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TMI_ファイル設定.Click
         Dim f As New ファイル
         f.ShowDialog(Me)     'フォームを子ウィンドウとして表示する()
+        f.Dispose()
     End Sub
 
     Private Sub ToolStripMenuItem_デバッグ_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem_デバッグ.Click
