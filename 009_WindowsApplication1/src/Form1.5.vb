@@ -47,6 +47,7 @@ Partial Public Class Form1
         読込2用クリア()
 
         Dim SR As New System.IO.StreamReader(FullFileName, System.Text.Encoding.GetEncoding("Shift-JIS"))
+        Try
         Dim TmpText As String = SR.ReadLine()
 
         Dim ROM_DATA_0_CNT, ROM_DATA_1_CNT, ROM_DATA_2_CNT, ROM_DATA_3_CNT As Integer
@@ -238,7 +239,9 @@ Partial Public Class Form1
 
         End If
 
-        SR.Close()
+        Finally
+            SR.Close()
+        End Try
 
         ProgressBar1.Value = 0
 
@@ -299,7 +302,7 @@ Partial Public Class Form1
         End If
 
         'マッパー20未対応
-        If ROM_DATA_HEAD(6) = &H40 AndAlso ROM_DATA_HEAD(7) = &H10 Then
+        If (ROM_DATA_HEAD(6) And &HF0) = &H40 AndAlso (ROM_DATA_HEAD(7) And &HF0) = &H10 Then
 
             MsgBox("マッパー20には対応していません。", MsgBoxStyle.Critical, "未対応")
             エラー用クリア()
