@@ -84,7 +84,7 @@ Partial Public Class Form1
         CB_リスト_チェック(True, False, False, False)
         CB_リスト_イネーブル(True, False, False, False)
         ラベル_イネーブル(True, False, False, False)
-        Lbl_リスト1_アドレス.Text = "8000-9FFF"
+        Lbl_リスト1_アドレス.Text = "C000-FFFF"
         Lbl_リスト2_アドレス.Text = ""
         Lbl_リスト3_アドレス.Text = ""
         Lbl_リスト4_アドレス.Text = ""
@@ -123,14 +123,14 @@ Partial Public Class Form1
             CMB(i).Items.Clear()
         Next
 
-        ' Window 1 keeps its previous label text in the mapper 5 branch. Only the other branch
-        ' sets it.
+        ' Window 1's label text is set in each branch below.
         Dim P As Integer
 
         ' Mapper 5 lists every 8 KB bank number, in groups of four that share the offset of their
         ' 32 KB block (P grows by 8 = 32 KB). Count - 4 is the first bank of the last block.
         If MAPPER_INT = 5 Then
 
+            Lbl_リスト1_アドレス.Text = "8000-FFFF"
             P = &H0
             For I As Integer = 0 To ((PRG_SIZE_INT / 8) - 1) Step 4
                 With CMB(0)
