@@ -882,10 +882,6 @@ Public Class 保存
                     Dim fileName As String '保存するファイル名
                     fileName = SaveFileDialog1.FileName
 
-                    Dim fs As New System.IO.FileStream(fileName, System.IO.FileMode.Create, System.IO.FileAccess.Write)
-
-
-
                     ' The three lists always carry one empty slot at the end, so the valid entries
                     ' are 0 to Length - 2.
                     Dim 最大選択行 As Integer
@@ -909,6 +905,7 @@ Public Class 保存
                     Next
 
 
+                    Dim fs As New System.IO.FileStream(fileName, System.IO.FileMode.Create, System.IO.FileAccess.Write)
                     fs.Write(WORK, 0, WORK.Length)
                     fs.Close()
 
