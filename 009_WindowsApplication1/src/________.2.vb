@@ -70,6 +70,7 @@ Public Class メモリマップ推測
                     End If
                 Next
 
+                第2最高数 = 0 : 第2最高数Index = -1
                 For j2 = 0 To 7        '最少を調べる
                     ' This seeds second place with the first count below the maximum, giving the
                     ' next loop a value to beat.
@@ -166,6 +167,7 @@ Public Class メモリマップ推測
                     End If
                 Next
 
+                第2最高数 = 0 : 第2最高数Index = -1
                 For j2 = 0 To 3        '最少を調べる
                     ' Same seeding as in the 8K branch.
                     If データ数(j2) < 最高数 Then
