@@ -249,6 +249,7 @@ Partial Public Class Form1
         初期 = True
         Dim Form21 As New 再逆アセ
         Form21.ShowDialog(Me)
+        Form21.Dispose()
 
         ' Zero means the dialog was cancelled, and the listing is left untouched.
         If 行数 = 0 Then
@@ -410,7 +411,7 @@ Partial Public Class Form1
 
         If TabControl1.SelectedIndex = 0 Then
 
-            If ListView_リスト1_アセンブラ表示.Items.Count = 0 Then
+            If ListView_リスト1_アセンブラ表示.SelectedItems.Count = 0 Then
 
                 Return
 
@@ -435,7 +436,7 @@ Partial Public Class Form1
 
         ElseIf TabControl1.SelectedIndex = 1 Then
 
-            If ListView_リスト2_アセンブラ表示.Items.Count = 0 Then
+            If ListView_リスト2_アセンブラ表示.SelectedItems.Count = 0 Then
 
                 Return
 
@@ -457,7 +458,7 @@ Partial Public Class Form1
         ElseIf TabControl1.SelectedIndex = 2 Then
 
 
-            If ListView_リスト3_アセンブラ表示.Items.Count = 0 Then
+            If ListView_リスト3_アセンブラ表示.SelectedItems.Count = 0 Then
 
                 Return
 
@@ -479,7 +480,7 @@ Partial Public Class Form1
         ElseIf TabControl1.SelectedIndex = 3 Then
 
 
-            If ListView_リスト4_アセンブラ表示.Items.Count = 0 Then
+            If ListView_リスト4_アセンブラ表示.SelectedItems.Count = 0 Then
 
                 Return
 
@@ -501,7 +502,7 @@ Partial Public Class Form1
         ElseIf TabControl1.SelectedIndex = 4 Then
 
 
-            If ListView_リスト5_アセンブラ表示.Items.Count = 0 Then
+            If ListView_リスト5_アセンブラ表示.SelectedItems.Count = 0 Then
 
                 Return
 
@@ -523,7 +524,7 @@ Partial Public Class Form1
         ElseIf TabControl1.SelectedIndex = 5 Then
 
 
-            If ListView_リスト6_アセンブラ表示.Items.Count = 0 Then
+            If ListView_リスト6_アセンブラ表示.SelectedItems.Count = 0 Then
 
                 Return
 
@@ -554,7 +555,7 @@ Partial Public Class Form1
 
         If TabControl1.SelectedIndex = 0 Then
 
-            If ListView_リスト1_アセンブラ表示.Items.Count = 0 Then
+            If ListView_リスト1_アセンブラ表示.SelectedItems.Count = 0 Then
 
                 Return
 
@@ -575,7 +576,7 @@ Partial Public Class Form1
 
         ElseIf TabControl1.SelectedIndex = 1 Then
 
-            If ListView_リスト2_アセンブラ表示.Items.Count = 0 Then
+            If ListView_リスト2_アセンブラ表示.SelectedItems.Count = 0 Then
 
                 Return
 
@@ -596,7 +597,7 @@ Partial Public Class Form1
 
         ElseIf TabControl1.SelectedIndex = 2 Then
 
-            If ListView_リスト3_アセンブラ表示.Items.Count = 0 Then
+            If ListView_リスト3_アセンブラ表示.SelectedItems.Count = 0 Then
 
                 Return
 
@@ -617,7 +618,7 @@ Partial Public Class Form1
 
         ElseIf TabControl1.SelectedIndex = 3 Then
 
-            If ListView_リスト4_アセンブラ表示.Items.Count = 0 Then
+            If ListView_リスト4_アセンブラ表示.SelectedItems.Count = 0 Then
 
                 Return
 
@@ -638,7 +639,7 @@ Partial Public Class Form1
 
         ElseIf TabControl1.SelectedIndex = 4 Then
 
-            If ListView_リスト5_アセンブラ表示.Items.Count = 0 Then
+            If ListView_リスト5_アセンブラ表示.SelectedItems.Count = 0 Then
 
                 Return
 
@@ -659,7 +660,7 @@ Partial Public Class Form1
 
         ElseIf TabControl1.SelectedIndex = 5 Then
 
-            If ListView_リスト6_アセンブラ表示.Items.Count = 0 Then
+            If ListView_リスト6_アセンブラ表示.SelectedItems.Count = 0 Then
 
                 Return
 
@@ -775,6 +776,7 @@ Partial Public Class Form1
 
         Dim Form44 As New 行編集
         Form44.ShowDialog(Me)
+        Form44.Dispose()
 
     End Sub
 
@@ -804,8 +806,8 @@ Partial Public Class Form1
             COUNT_ = list.SelectedItems(0).Index
             list.Items.RemoveAt(COUNT_)
 
-            If list.Items.Count - 2 < COUNT_ Then
-                list.Items(COUNT_ - 1).Selected = True
+            If list.Items.Count <= COUNT_ Then
+                If COUNT_ > 0 Then list.Items(COUNT_ - 1).Selected = True
             Else
                 list.Items(COUNT_).Selected = True
             End If
@@ -851,6 +853,7 @@ Partial Public Class Form1
 
         Dim Form39 As New コピー行数指定
         Form39.ShowDialog(Me)
+        Form39.Dispose()
 
         コピー行数指定()
 
