@@ -180,8 +180,13 @@ Partial Public Class Form1
         ' Element 0 is the program's own path, so the first real argument is treated as the file
         ' to open.
         If cmdArgs.Length > 1 Then
-            FullFileName = cmdArgs(1)
-            拡張子判定()
+            Try
+                FullFileName = cmdArgs(1)
+                拡張子判定()
+            Catch ex As Exception
+                MsgBox("エラーが発生したため現在の作業を中止します。[ERR11]", MsgBoxStyle.Critical, "エラー")
+                エラー用クリア()
+            End Try
         End If
 
         If My.Settings.文字_大小 = True Then
@@ -229,6 +234,7 @@ Partial Public Class Form1
     Private Sub MenuItem_保存_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem_保存.Click
         Dim Save1 As 保存 = New 保存()
         Save1.ShowDialog(Me)
+        Save1.Dispose()
     End Sub
 
     '終了
@@ -257,6 +263,7 @@ Partial Public Class Form1
     Private Sub TMI_ファイル設定_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TMI_ファイル設定.Click
         Dim Config1 As ファイル = New ファイル()
         Config1.ShowDialog(Me)
+        Config1.Dispose()
     End Sub
 
     'ドラッグアンドドロップでファイル読込
@@ -309,9 +316,9 @@ Partial Public Class Form1
 
     Public Sub 読込後処理()
 
-        ' Each bank is 8 KB (2000h), so only files whose size is an exact multiple of 8192 bytes
+        ' Each bank is 8 KB (2000h), so only files whose size is a non-zero multiple of 8192 bytes
         ' are accepted. Any other size is rejected before the file name or any list changes.
-        If (ArDataPCE.Length Mod 8192) <> 0 Then
+        If (ArDataPCE.Length Mod 8192) <> 0 OrElse ArDataPCE.Length = 0 Then
             MsgBox("2000hで割り切れるファイルサイズでないため対応していません。", MsgBoxStyle.Critical, "未対応")
             エラー用クリア()
             Return
