@@ -508,10 +508,10 @@ Partial Public Class Form1
                                     ListView_ROMアドレス検索.Items.Add(item20)
                                 Else
                                     Dim fitem As ListViewItem
-                                    ' The lookup includes subitems and is a prefix search, so fldt
-                                    ' is compared against the start of both the offset column and
-                                    ' the target column.
-                                    fitem = ListView_ROMアドレス検索.FindItemWithText(fldt, True, 0, True)
+                                    ' The lookup includes subitems and needs a whole match, so fldt
+                                    ' can only equal the target column, since the offset column
+                                    ' always has six digits or more.
+                                    fitem = ListView_ROMアドレス検索.FindItemWithText(fldt, True, 0, False)
                                     If Not fitem Is Nothing Then
                                     Else
                                         Dim arList1(1) As String
@@ -542,7 +542,7 @@ Partial Public Class Form1
                                     ListView_ROMアドレス検索.Items.Add(item20)
                                 Else
                                     Dim fitem As ListViewItem
-                                    fitem = ListView_ROMアドレス検索.FindItemWithText(fldt, True, 0, True)
+                                    fitem = ListView_ROMアドレス検索.FindItemWithText(fldt, True, 0, False)
                                     If Not fitem Is Nothing Then
                                     Else
                                         Dim arList1(1) As String
