@@ -299,7 +299,7 @@ Partial Public Class Form1
                         ' index of 60 or more leaves the view at the end with row 60 brought into
                         ' view.
                         If (list.Items.Count - 41) < N Then
-                            list.EnsureVisible(list.Items.Count - 40) '一番下だけ位置修正
+                            list.EnsureVisible(Math.Max(0, list.Items.Count - 40)) '一番下だけ位置修正
                         Else
                             list.TopItem = FOUND_
                             list.TopItem = FOUND_
@@ -480,9 +480,9 @@ Partial Public Class Form1
                 ListView_リスト1_アセンブラ表示.TopItem = FOUND_
                 ListView_リスト1_アセンブラ表示.TopItem = FOUND_
                 ListView_リスト1_アセンブラ表示.TopItem = FOUND_
-                ' After the assignments TopItem is the found row, which is then selected. Select
+                ' The found row is then selected, even when it cannot become the top row. Select
                 ' gives the listing focus so the selection shows.
-                ListView_リスト1_アセンブラ表示.TopItem.Selected = True
+                FOUND_.Selected = True
                 ListView_リスト1_アセンブラ表示.Select()
             End If
         End If
@@ -508,7 +508,7 @@ Partial Public Class Form1
                 ListView_リスト1_アセンブラ表示.TopItem = FOUND_
                 ListView_リスト1_アセンブラ表示.TopItem = FOUND_
                 ListView_リスト1_アセンブラ表示.TopItem = FOUND_
-                ListView_リスト1_アセンブラ表示.TopItem.Selected = True
+                FOUND_.Selected = True
                 ListView_リスト1_アセンブラ表示.Select()
             End If
         End If
@@ -533,7 +533,7 @@ Partial Public Class Form1
                 ListView_リスト2_アセンブラ表示.TopItem = FOUND_
                 ListView_リスト2_アセンブラ表示.TopItem = FOUND_
                 ListView_リスト2_アセンブラ表示.TopItem = FOUND_
-                ListView_リスト2_アセンブラ表示.TopItem.Selected = True
+                FOUND_.Selected = True
                 ListView_リスト2_アセンブラ表示.Select()
             End If
         End If
@@ -557,7 +557,7 @@ Partial Public Class Form1
                 ListView_リスト2_アセンブラ表示.TopItem = FOUND_
                 ListView_リスト2_アセンブラ表示.TopItem = FOUND_
                 ListView_リスト2_アセンブラ表示.TopItem = FOUND_
-                ListView_リスト2_アセンブラ表示.TopItem.Selected = True
+                FOUND_.Selected = True
                 ListView_リスト2_アセンブラ表示.Select()
             End If
         End If
@@ -582,7 +582,7 @@ Partial Public Class Form1
                 ListView_リスト3_アセンブラ表示.TopItem = FOUND_
                 ListView_リスト3_アセンブラ表示.TopItem = FOUND_
                 ListView_リスト3_アセンブラ表示.TopItem = FOUND_
-                ListView_リスト3_アセンブラ表示.TopItem.Selected = True
+                FOUND_.Selected = True
                 ListView_リスト3_アセンブラ表示.Select()
             End If
         End If
@@ -606,7 +606,7 @@ Partial Public Class Form1
                 ListView_リスト3_アセンブラ表示.TopItem = FOUND_
                 ListView_リスト3_アセンブラ表示.TopItem = FOUND_
                 ListView_リスト3_アセンブラ表示.TopItem = FOUND_
-                ListView_リスト3_アセンブラ表示.TopItem.Selected = True
+                FOUND_.Selected = True
                 ListView_リスト3_アセンブラ表示.Select()
             End If
         End If
@@ -631,7 +631,7 @@ Partial Public Class Form1
                 ListView_リスト4_アセンブラ表示.TopItem = FOUND_
                 ListView_リスト4_アセンブラ表示.TopItem = FOUND_
                 ListView_リスト4_アセンブラ表示.TopItem = FOUND_
-                ListView_リスト4_アセンブラ表示.TopItem.Selected = True
+                FOUND_.Selected = True
                 ListView_リスト4_アセンブラ表示.Select()
             End If
         End If
@@ -655,7 +655,7 @@ Partial Public Class Form1
                 ListView_リスト4_アセンブラ表示.TopItem = FOUND_
                 ListView_リスト4_アセンブラ表示.TopItem = FOUND_
                 ListView_リスト4_アセンブラ表示.TopItem = FOUND_
-                ListView_リスト4_アセンブラ表示.TopItem.Selected = True
+                FOUND_.Selected = True
                 ListView_リスト4_アセンブラ表示.Select()
             End If
         End If
@@ -680,7 +680,7 @@ Partial Public Class Form1
                 ListView_リスト5_アセンブラ表示.TopItem = FOUND_
                 ListView_リスト5_アセンブラ表示.TopItem = FOUND_
                 ListView_リスト5_アセンブラ表示.TopItem = FOUND_
-                ListView_リスト5_アセンブラ表示.TopItem.Selected = True
+                FOUND_.Selected = True
                 ListView_リスト5_アセンブラ表示.Select()
             End If
         End If
@@ -704,7 +704,7 @@ Partial Public Class Form1
                 ListView_リスト5_アセンブラ表示.TopItem = FOUND_
                 ListView_リスト5_アセンブラ表示.TopItem = FOUND_
                 ListView_リスト5_アセンブラ表示.TopItem = FOUND_
-                ListView_リスト5_アセンブラ表示.TopItem.Selected = True
+                FOUND_.Selected = True
                 ListView_リスト5_アセンブラ表示.Select()
             End If
         End If
@@ -729,7 +729,7 @@ Partial Public Class Form1
                 ListView_リスト6_アセンブラ表示.TopItem = FOUND_
                 ListView_リスト6_アセンブラ表示.TopItem = FOUND_
                 ListView_リスト6_アセンブラ表示.TopItem = FOUND_
-                ListView_リスト6_アセンブラ表示.TopItem.Selected = True
+                FOUND_.Selected = True
                 ListView_リスト6_アセンブラ表示.Select()
             End If
         End If
