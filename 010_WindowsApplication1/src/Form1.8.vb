@@ -26,7 +26,7 @@ Partial Public Class Form1
                 ListView_リスト6_アセンブラ表示.TopItem = UserItem
                 ListView_リスト6_アセンブラ表示.TopItem = UserItem
 
-                ListView_リスト6_アセンブラ表示.TopItem.Selected = True
+                UserItem.Selected = True
                 ListView_リスト6_アセンブラ表示.Select()
 
 
@@ -196,6 +196,7 @@ Partial Public Class Form1
 
         テキストボタンNo取得(thisBtn.Name)
 
+        If BM_COMB(TEXTBUTTON_No).SelectedItem Is Nothing Then Exit Sub
         ブックマークJP(リスト(TEXTBUTTON_No - 1), BM_COMB(TEXTBUTTON_No).SelectedItem)
 
     End Sub
@@ -341,7 +342,7 @@ Partial Public Class Form1
                 ' The target is within the last 40 rows. For example, with 100 rows, indices 60 to
                 ' 99 qualify, and row 60 is made visible so the end of the list fills the view.
                 If i > list.Items.Count - 41 Then
-                    list.EnsureVisible(list.Items.Count - 40)
+                    list.EnsureVisible(Math.Max(0, list.Items.Count - 40))
                 Else
                     list.TopItem = UserItem
                     list.TopItem = UserItem
