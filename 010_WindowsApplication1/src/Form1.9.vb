@@ -41,7 +41,7 @@ Partial Public Class Form1
                     ' become the top row and the last 40 rows are shown instead. Example: with
                     ' 1000 rows and a hit at 970, 959 < 970, so the view starts at row 960.
                     If list.Items.Count - 41 < idx Then
-                        list.EnsureVisible(list.Items.Count - 40)
+                        list.EnsureVisible(Math.Max(0, list.Items.Count - 40))
                     Else
                         ' The assignment is repeated three times because a single TopItem
                         ' assignment does not always scroll fully in a ListView.
@@ -130,7 +130,7 @@ Partial Public Class Form1
 
                     list.EnsureVisible(list.Items.Count - 1)
                     If list.Items.Count - 41 < idx Then
-                        list.EnsureVisible(list.Items.Count - 40)
+                        list.EnsureVisible(Math.Max(0, list.Items.Count - 40))
                     Else
                         For i As Integer = 0 To 2
                             list.TopItem = item
@@ -210,7 +210,7 @@ Partial Public Class Form1
 
                     list.EnsureVisible(list.Items.Count - 1)
                     If list.Items.Count - 41 < idx Then
-                        list.EnsureVisible(list.Items.Count - 40)
+                        list.EnsureVisible(Math.Max(0, list.Items.Count - 40))
                     Else
                         For i As Integer = 0 To 2
                             list.TopItem = item
@@ -290,7 +290,7 @@ Partial Public Class Form1
 
                     list.EnsureVisible(list.Items.Count - 1)
                     If list.Items.Count - 41 < idx Then
-                        list.EnsureVisible(list.Items.Count - 40)
+                        list.EnsureVisible(Math.Max(0, list.Items.Count - 40))
                     Else
                         For i As Integer = 0 To 2
                             list.TopItem = item
@@ -370,7 +370,7 @@ Partial Public Class Form1
 
                     list.EnsureVisible(list.Items.Count - 1)
                     If list.Items.Count - 41 < idx Then
-                        list.EnsureVisible(list.Items.Count - 40)
+                        list.EnsureVisible(Math.Max(0, list.Items.Count - 40))
                     Else
                         For i As Integer = 0 To 2
                             list.TopItem = item
@@ -450,7 +450,7 @@ Partial Public Class Form1
 
                     list.EnsureVisible(list.Items.Count - 1)
                     If list.Items.Count - 41 < idx Then
-                        list.EnsureVisible(list.Items.Count - 40)
+                        list.EnsureVisible(Math.Max(0, list.Items.Count - 40))
                     Else
                         For i As Integer = 0 To 2
                             list.TopItem = item
@@ -883,7 +883,7 @@ Partial Public Class Form1
                     ' target in parentheses, e.g. "002010-$E005(E010)". The fixed-width offset at
                     ' the front makes the later sort order entries by target offset. The fixed
                     ' positions are what the Substring calls below read.
-                    Tmp = Hex(j).PadLeft(6, "0"c) & "-$" & cAddress & "(" & Hex$(Address3) & ")"
+                    Tmp = Hex(j).PadLeft(6, "0"c) & "-$" & cAddress & "(" & Hex$(Address3).PadLeft(4, "0"c) & ")"
                     データリスト(M) = Tmp
                     M += 1
                     ReDim Preserve データリスト(M)
