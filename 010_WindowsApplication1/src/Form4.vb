@@ -6,7 +6,7 @@ Public Class リスト内検索
     Private Sub リスト内検索_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         Dim リスト As ListView = Form1.リスト(Form1.TabControl1.SelectedIndex)
 
-        If リスト.Items.Count = 0 Then Return
+        If リスト.Items.Count = 0 OrElse リスト.SelectedItems.Count = 0 Then Return
 
 
         Dim _addr As String
