@@ -107,6 +107,9 @@ Public Class 再逆アセ
             List.Items.Item(SEL).Selected = True                             '元に戻す
             List.Select()
             NUD_行数.Value = NUD_行数.Value - 1
+            If Form1.初期 = True Then
+                終了アドレス()
+            End If
             Exit Sub
         End If
 
