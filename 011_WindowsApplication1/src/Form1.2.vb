@@ -783,7 +783,12 @@ Partial Public Class Form1
                     Dim mlen As Integer = fmem.Length
 
                     ReDim ArDataPCE(0)
-                    Call ファイル読込()
+                    Try
+                        Call ファイル読込()
+                    Catch
+                        ArDataPCE = fmem
+                        Throw
+                    End Try
 
                     ' Only the size is compared. A file whose content changed but whose size did
                     ' not is accepted as the new data.
