@@ -434,7 +434,7 @@ Partial Public Class Form1
                                     Dim itemm1 As String() = {Hex(i).PadLeft(6, "0"), Str_Title & " " & Str}
                                     ListView_ROMアドレス検索.Items.Add(New ListViewItem(itemm1))
                                 Else
-                                    If ListView_ROMアドレス検索.FindItemWithText(Str, True, 0, True) Is Nothing = True Then
+                                    If ListView_ROMアドレス検索.FindItemWithText(Str_Title & " " & Str, True, 0, True) Is Nothing = True Then
                                         Dim itemm1 As String() = {Hex(i).PadLeft(6, "0"), Str_Title & " " & Str}
                                         ListView_ROMアドレス検索.Items.Add(New ListViewItem(itemm1))
                                     End If
@@ -455,7 +455,7 @@ Partial Public Class Form1
                                 Dim itemm1 As String() = {Hex(i).PadLeft(6, "0"), Str_Title & " " & Str}
                                 ListView_ROMアドレス検索.Items.Add(New ListViewItem(itemm1))
                             Else
-                                If ListView_ROMアドレス検索.FindItemWithText(Str, True, 0, True) Is Nothing = True Then
+                                If ListView_ROMアドレス検索.FindItemWithText(Str_Title & " " & Str, True, 0, True) Is Nothing = True Then
                                     Dim itemm1 As String() = {Hex(i).PadLeft(6, "0"), Str_Title & " " & Str}
                                     ListView_ROMアドレス検索.Items.Add(New ListViewItem(itemm1))
                                 End If
