@@ -148,7 +148,7 @@ Partial Public Class Form1
                 list.EnsureVisible(list.Items.Count - 1)
 
                 If (list.Items.Count - 41) < Listカウント Then
-                    list.EnsureVisible(list.Items.Count - 40)
+                    list.EnsureVisible(Math.Max(0, list.Items.Count - 40))
                 Else
                     list.TopItem = findItem1            '選択アイテムを最上段
                     list.TopItem = findItem1            '選択アイテムを最上段
@@ -552,7 +552,7 @@ Partial Public Class Form1
         Dim myBtn As Button = CType(sender, Button)
         テキストボタンNo取得(myBtn.Name)
 
-        If (BM_COMB(TEXTBUTTON_No).Items.Count <> 0) Then
+        If (BM_COMB(TEXTBUTTON_No).Items.Count <> 0) And (BM_COMB(TEXTBUTTON_No).SelectedIndex >= 0) Then
             BM_COMB(TEXTBUTTON_No).Items.RemoveAt(BM_COMB(TEXTBUTTON_No).SelectedIndex)
         End If
     End Sub
@@ -585,7 +585,7 @@ Partial Public Class Form1
         ' リスト判定 sets list and リスト表示. There is nothing to bookmark when no listing is shown.
         Call リスト判定()
 
-        If リスト表示 = False Then
+        If リスト表示 = False OrElse list.SelectedItems.Count = 0 Then
             Exit Sub
         End If
 
@@ -714,7 +714,7 @@ Partial Public Class Form1
                 Listカウント = findItem1.Index
                 list.EnsureVisible(list.Items.Count - 1)
                 If (list.Items.Count - 41) < Listカウント Then
-                    list.EnsureVisible(list.Items.Count - 40)
+                    list.EnsureVisible(Math.Max(0, list.Items.Count - 40))
                 Else
                     list.TopItem = findItem1            '選択アイテムを最上段
                     list.TopItem = findItem1            '選択アイテムを最上段
