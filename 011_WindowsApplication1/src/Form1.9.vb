@@ -49,10 +49,11 @@ Partial Public Class Form1
     '追記
     Private Sub ToolStripMenuItem_行挿入_Click(sender As System.Object, e As System.EventArgs) Handles ToolStripMenuItem_行挿入.Click
         リスト判定()
-        ' The edit dialog opens only when the current list has rows.
-        If リスト表示 = True Then
-            Dim 行編集フォーム As New 行編集()
-            行編集フォーム.ShowDialog(Me)
+        ' The edit dialog opens only when the current list has a selected row.
+        If リスト表示 = True AndAlso list.SelectedItems.Count <> 0 Then
+            Using 行編集フォーム As New 行編集()
+                行編集フォーム.ShowDialog(Me)
+            End Using
         End If
     End Sub
 
@@ -62,6 +63,7 @@ Partial Public Class Form1
         If リスト表示 = True Then
             Dim items As New ListViewItem
             ' The first selected row is the one deleted, so a row must be selected.
+            If list.SelectedItems.Count = 0 Then Exit Sub
             items = list.SelectedItems(0)
 
             If MsgBox("「" & items.Text & "」を削除しますか？", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "行削除") = MsgBoxResult.Yes Then
@@ -99,7 +101,7 @@ Partial Public Class Form1
     '行指定
     Private Sub 行数指定ToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles 行数指定ToolStripMenuItem.Click
         リスト判定()
-        If リスト表示 = True Then
+        If リスト表示 = True AndAlso list.SelectedItems.Count <> 0 Then
             ' After the dialog closes, コピー行数指定 copies whatever 行数 then holds.
             Dim 外部フォーム As New コピー行数指定()
             外部フォーム.ShowDialog(Me)
@@ -124,6 +126,7 @@ Partial Public Class Form1
         Dim Text_ALL As String = ""
 
         ' This is the start row, kept so the selection can be restored after copying.
+        If list.SelectedItems.Count = 0 Then Exit Sub
         intIdx = list.SelectedItems(0).Index()
 
         For 行現在番号 = 0 To 行数 - 1
@@ -348,6 +351,7 @@ Partial Public Class Form1
         リスト判定()
         If リスト表示 = True Then
             ' Only the first selected row is coloured.
+            If list.SelectedItems.Count = 0 Then Exit Sub
             Dim 色Idx As Integer = list.SelectedItems(0).Index()
             ' The Window colour clears a mark.
             list.Items(色Idx).BackColor = SystemColors.Window
@@ -357,6 +361,7 @@ Partial Public Class Form1
     Private Sub ToolStripMenuItem_チェック青_Click(sender As System.Object, e As System.EventArgs) Handles ToolStripMenuItem_チェック青.Click
         リスト判定()
         If リスト表示 = True Then
+            If list.SelectedItems.Count = 0 Then Exit Sub
             Dim 色Idx As Integer = list.SelectedItems(0).Index()
             list.Items(色Idx).BackColor = Color.SkyBlue
         End If
@@ -365,6 +370,7 @@ Partial Public Class Form1
     Private Sub ToolStripMenuItem_チェック赤_Click(sender As System.Object, e As System.EventArgs) Handles ToolStripMenuItem_チェック赤.Click
         リスト判定()
         If リスト表示 = True Then
+            If list.SelectedItems.Count = 0 Then Exit Sub
             Dim 色Idx As Integer = list.SelectedItems(0).Index()
             list.Items(色Idx).BackColor = Color.Pink
         End If
@@ -373,6 +379,7 @@ Partial Public Class Form1
     Private Sub ToolStripMenuItem1_チェック黄_Click(sender As System.Object, e As System.EventArgs) Handles ToolStripMenuItem1_チェック黄.Click
         リスト判定()
         If リスト表示 = True Then
+            If list.SelectedItems.Count = 0 Then Exit Sub
             Dim 色Idx As Integer = list.SelectedItems(0).Index()
             list.Items(色Idx).BackColor = Color.Yellow
         End If
@@ -381,6 +388,7 @@ Partial Public Class Form1
     Private Sub ToolStripMenuItem_チェック緑_Click(sender As System.Object, e As System.EventArgs) Handles ToolStripMenuItem_チェック緑.Click
         リスト判定()
         If リスト表示 = True Then
+            If list.SelectedItems.Count = 0 Then Exit Sub
             Dim 色Idx As Integer = list.SelectedItems(0).Index()
             list.Items(色Idx).BackColor = Color.LimeGreen
         End If
@@ -389,6 +397,7 @@ Partial Public Class Form1
     Private Sub ToolStripMenuItem_チェックオレンジ_Click(sender As System.Object, e As System.EventArgs) Handles ToolStripMenuItem_チェックオレンジ.Click
         リスト判定()
         If リスト表示 = True Then
+            If list.SelectedItems.Count = 0 Then Exit Sub
             Dim 色Idx As Integer = list.SelectedItems(0).Index()
             list.Items(色Idx).BackColor = Color.Orange
         End If
