@@ -740,7 +740,7 @@ Public Class 論理演算
                     Txt_4BIT_H.Text = 0
                 End If
                 'pvフラグ
-                If 入力1 >= 1 AndAlso 入力1 <= (limit / 2 - 1) AndAlso 足し算3を十進3に >= (limit / 2) Then
+                If (入力1 < limit / 2) = (入力2 < limit / 2) AndAlso (足し算3を十進3に < limit / 2) <> (入力1 < limit / 2) Then
                     Txt_2BIT_P.Text = 1
                 Else
                     Txt_2BIT_P.Text = 0
@@ -821,7 +821,7 @@ Public Class 論理演算
                         Txt_4BIT_H.Text = 0
                     End If
                     'pvフラグ
-                    If 入力1 >= 1 AndAlso 入力1 <= (limit / 2 - 1) AndAlso 足し算3を十進3に >= (limit / 2) Then
+                    If (入力1 < limit / 2) = (入力2 < limit / 2) AndAlso (足し算3を十進3に < limit / 2) <> (入力1 < limit / 2) Then
                         Txt_2BIT_P.Text = 1
                     Else
                         Txt_2BIT_P.Text = 0
@@ -922,7 +922,7 @@ Public Class 論理演算
                         Txt_4BIT_H.Text = 0
                     End If
                     'pvフラグ
-                    If 入力1 >= 1 AndAlso 入力1 <= (limit / 2 - 1) AndAlso 足し算3を十進3に >= (limit / 2) Then
+                    If (入力1 < limit / 2) = (入力2 < limit / 2) AndAlso (足し算3を十進3に < limit / 2) <> (入力1 < limit / 2) Then
                         Txt_2BIT_P.Text = 1
                     Else
                         Txt_2BIT_P.Text = 0
@@ -1013,7 +1013,7 @@ Public Class 論理演算
                             Txt_4BIT_H.Text = 0
                         End If
                         'pvフラグ
-                        If 入力1 >= 1 AndAlso 入力1 <= (limit / 2 - 1) AndAlso 足し算3を十進3に >= (limit / 2) Then
+                        If (入力1 < limit / 2) = (入力2 < limit / 2) AndAlso (足し算3を十進3に < limit / 2) <> (入力1 < limit / 2) Then
                             Txt_2BIT_P.Text = 1
                         Else
                             Txt_2BIT_P.Text = 0
@@ -1125,7 +1125,7 @@ Public Class 論理演算
                     Txt_4BIT_H.Text = 1
                 End If
                 'pvフラグ
-                If 入力1 >= limit / 2 AndAlso 引き算3 >= 1 AndAlso 引き算3 <= (limit / 2 - 1) Then
+                If (入力1 < limit / 2) <> (入力2 < limit / 2) AndAlso (引き算3 < limit / 2) <> (入力1 < limit / 2) Then
                     Txt_2BIT_P.Text = 1
                 Else
                     Txt_2BIT_P.Text = 0
@@ -1211,7 +1211,7 @@ Public Class 論理演算
                         Txt_4BIT_H.Text = 1
                     End If
                     'pvフラグ
-                    If 入力1 >= limit / 2 AndAlso 引き算3 >= 1 AndAlso 引き算3 <= (limit / 2 - 1) Then
+                    If (入力1 < limit / 2) <> (入力2 < limit / 2) AndAlso (引き算3 < limit / 2) <> (入力1 < limit / 2) Then
                         Txt_2BIT_P.Text = 1
                     Else
                         Txt_2BIT_P.Text = 0
@@ -1314,7 +1314,7 @@ Public Class 論理演算
                         Txt_4BIT_H.Text = 1
                     End If
                     'pvフラグ
-                    If 入力1 >= limit / 2 AndAlso 引き算3 >= 1 AndAlso 引き算3 <= (limit / 2 - 1) Then
+                    If (入力1 < limit / 2) <> (入力2 < limit / 2) AndAlso (引き算3 < limit / 2) <> (入力1 < limit / 2) Then
                         Txt_2BIT_P.Text = 1
                     Else
                         Txt_2BIT_P.Text = 0
@@ -1396,7 +1396,7 @@ Public Class 論理演算
                             Txt_4BIT_H.Text = 1
                         End If
                         'pvフラグ
-                        If 入力1 >= limit / 2 AndAlso 引き算3 >= 1 AndAlso 引き算3 <= (limit / 2 - 1) Then
+                        If (入力1 < limit / 2) <> (入力2 < limit / 2) AndAlso (引き算3 < limit / 2) <> (入力1 < limit / 2) Then
                             Txt_2BIT_P.Text = 1
                         Else
                             Txt_2BIT_P.Text = 0
