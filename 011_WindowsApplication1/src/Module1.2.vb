@@ -55,7 +55,7 @@ Partial Module Module1
 
             ' Opcodes 30-37 get only the one-line undefined text, with no example and no flag
             ' table.
-            Case "30", "31", "32", "33", "34", "35", "37"
+            Case "30", "31", "32", "33", "34", "35", "36", "37"
                 GoTo ERROR50
             Case "38", "39", "3A", "3B", "3C", "3D", "3F"
                 GoTo SRL
@@ -166,7 +166,7 @@ RRC:
         MSG += "■例" + vbCrLf
         ' 0F = 00001111 rotated right puts bit0 (1) into bit7 and Cy: 10000111 = 87.
         MSG += "LD   " + NEM2 + ",#$0F ; " + NEM2 + "=(00001111) 0F" + vbCrLf
-        MSG += "RLC  " + NEM2 + "      ; " + NEM2 + "=(10000111) 87 (S=1 Z=0 H=0 P=1 N=0 Cy=1)" + vbCrLf
+        MSG += "RRC  " + NEM2 + "      ; " + NEM2 + "=(10000111) 87 (S=1 Z=0 H=0 P=1 N=0 Cy=1)" + vbCrLf
         MSG += "RET" + vbCrLf
         MSG += vbCrLf
         MSG += "■フラグレジスタ" + vbCrLf
@@ -192,7 +192,7 @@ RRC_HL:
         MSG += "■例" + vbCrLf
         MSG += "LD   HL,#$C000 ; HL=C000" + vbCrLf
         MSG += "LD   (HL),#$0F ; $C000=(00001111) 0F" + vbCrLf
-        MSG += "RLC  (HL)      ; $C000=(10000111) 87 (S=1 Z=0 H=0 P=1 N=0 Cy=1)" + vbCrLf
+        MSG += "RRC  (HL)      ; $C000=(10000111) 87 (S=1 Z=0 H=0 P=1 N=0 Cy=1)" + vbCrLf
         MSG += "RET" + vbCrLf
         MSG += vbCrLf
         MSG += "■フラグレジスタ" + vbCrLf
@@ -263,7 +263,7 @@ RL_HL:
         MSG += "LD   HL,#$C000 ; HL=C000" + vbCrLf
         MSG += "LD   (HL),#$0F ; $C000=(00001111) 0F" + vbCrLf
         MSG += "SCF            ; (キャリーを1)" + vbCrLf
-        MSG += "RL   (HL)      ; $C000=(00011111) 1F (S=0 Z=0 H=0 P=1 N=0 Cy=0)" + vbCrLf
+        MSG += "RL   (HL)      ; $C000=(00011111) 1F (S=0 Z=0 H=0 P=0 N=0 Cy=0)" + vbCrLf
         MSG += "RET" + vbCrLf
         MSG += vbCrLf
         MSG += "■フラグレジスタ" + vbCrLf
@@ -417,7 +417,7 @@ SRA:
         MSG += "RET" + vbCrLf
         MSG += "■例2" + vbCrLf
         MSG += "LD   " + NEM2 + ",#$8F ; " + NEM2 + "=(10001111) 8F" + vbCrLf
-        MSG += "SRA  " + NEM2 + "      ; " + NEM2 + "=(10000111) 87 (S=1 Z=0 H=0 P=1 N=0 Cy=1)" + vbCrLf
+        MSG += "SRA  " + NEM2 + "      ; " + NEM2 + "=(11000111) C7 (S=1 Z=0 H=0 P=0 N=0 Cy=1)" + vbCrLf
         MSG += "RET" + vbCrLf
         MSG += vbCrLf
         MSG += "■フラグレジスタ" + vbCrLf
@@ -443,12 +443,12 @@ SRA_HL:
         MSG += "■例1" + vbCrLf
         MSG += "LD   HL,#$C000 ; HL=C000" + vbCrLf
         MSG += "LD   (HL),#$F0 ; $C000=(11110000) F0" + vbCrLf
-        MSG += "SRA  (HL)      ; $C000=(11111000) F8 (S=1 Z=0 H=0 P=0 N=0 Cy=1)" + vbCrLf
+        MSG += "SRA  (HL)      ; $C000=(11111000) F8 (S=1 Z=0 H=0 P=0 N=0 Cy=0)" + vbCrLf
         MSG += "RET" + vbCrLf
         MSG += "■例2" + vbCrLf
         MSG += "LD   HL,#$C000 ; HL=C000" + vbCrLf
         MSG += "LD   (HL),#$8F ; $C000=(10001111) 8F" + vbCrLf
-        MSG += "SRA  (HL)      ; $C000=(10000111) 87 (S=1 Z=0 H=0 P=1 N=0 Cy=1)" + vbCrLf
+        MSG += "SRA  (HL)      ; $C000=(11000111) C7 (S=1 Z=0 H=0 P=0 N=0 Cy=1)" + vbCrLf
         MSG += "RET" + vbCrLf
         MSG += vbCrLf
         MSG += "■フラグレジスタ" + vbCrLf
@@ -677,28 +677,28 @@ RES_HL:
 ' The example starts from 00, so the result is 1 shifted left by n, e.g. bit 6 gives 01000000 =
 ' 40.
 [SET]:
-        MSG = "■RES " + NEM2 + vbCrLf
+        MSG = "■SET " + NEM2 + vbCrLf
         MSG += "「" + NEM2.Substring(2, 1) + "レジスタのbit" + NEM2.Substring(0, 1) + "」を1にします。" + vbCrLf
         MSG += "結果を「" + NEM2.Substring(2, 1) + "レジスタ」へ返します。" + vbCrLf
         MSG += vbCrLf
         MSG += "■例" + vbCrLf
         MSG += "LD   " + NEM2.Substring(2, 1) + ",00 ; " + NEM2.Substring(2, 1) + "=(00000000) 00" + vbCrLf
         If NEM2.Substring(0, 1) = "0" Then
-            MSG += "RES  " + NEM2 + "  ; " + NEM2.Substring(2, 1) + "=(00000001) 01" + vbCrLf
+            MSG += "SET  " + NEM2 + "  ; " + NEM2.Substring(2, 1) + "=(00000001) 01" + vbCrLf
         ElseIf NEM2.Substring(0, 1) = "1" Then
-            MSG += "RES  " + NEM2 + "  ; " + NEM2.Substring(2, 1) + "=(00000010) 02" + vbCrLf
+            MSG += "SET  " + NEM2 + "  ; " + NEM2.Substring(2, 1) + "=(00000010) 02" + vbCrLf
         ElseIf NEM2.Substring(0, 1) = "2" Then
-            MSG += "RES  " + NEM2 + "  ; " + NEM2.Substring(2, 1) + "=(00000100) 04" + vbCrLf
+            MSG += "SET  " + NEM2 + "  ; " + NEM2.Substring(2, 1) + "=(00000100) 04" + vbCrLf
         ElseIf NEM2.Substring(0, 1) = "3" Then
-            MSG += "RES  " + NEM2 + "  ; " + NEM2.Substring(2, 1) + "=(00001000) 08" + vbCrLf
+            MSG += "SET  " + NEM2 + "  ; " + NEM2.Substring(2, 1) + "=(00001000) 08" + vbCrLf
         ElseIf NEM2.Substring(0, 1) = "4" Then
-            MSG += "RES  " + NEM2 + "  ; " + NEM2.Substring(2, 1) + "=(00010000) 10" + vbCrLf
+            MSG += "SET  " + NEM2 + "  ; " + NEM2.Substring(2, 1) + "=(00010000) 10" + vbCrLf
         ElseIf NEM2.Substring(0, 1) = "5" Then
-            MSG += "RES  " + NEM2 + "  ; " + NEM2.Substring(2, 1) + "=(00100000) 20" + vbCrLf
+            MSG += "SET  " + NEM2 + "  ; " + NEM2.Substring(2, 1) + "=(00100000) 20" + vbCrLf
         ElseIf NEM2.Substring(0, 1) = "6" Then
-            MSG += "RES  " + NEM2 + "  ; " + NEM2.Substring(2, 1) + "=(01000000) 40" + vbCrLf
+            MSG += "SET  " + NEM2 + "  ; " + NEM2.Substring(2, 1) + "=(01000000) 40" + vbCrLf
         ElseIf NEM2.Substring(0, 1) = "7" Then
-            MSG += "RES  " + NEM2 + "  ; " + NEM2.Substring(2, 1) + "=(10000000) 80" + vbCrLf
+            MSG += "SET  " + NEM2 + "  ; " + NEM2.Substring(2, 1) + "=(10000000) 80" + vbCrLf
         End If
         MSG += "RET" + vbCrLf
         MSG += vbCrLf
@@ -711,8 +711,8 @@ RES_HL:
 ' This is the last block: End Sub follows directly, so it needs no Exit Sub. Adding a block after
 ' it would require one here.
 SET_HL:
-        MSG = "■RES " + NEM2 + vbCrLf
-        MSG += "「HLレジスタのメモリのbit" + NEM2.Substring(0, 1) + "」を0にします。" + vbCrLf
+        MSG = "■SET " + NEM2 + vbCrLf
+        MSG += "「HLレジスタのメモリのbit" + NEM2.Substring(0, 1) + "」を1にします。" + vbCrLf
         MSG += "結果を「HLレジスタのメモリ」へ返します。" + vbCrLf
         MSG += vbCrLf
         MSG += "■例" + vbCrLf
@@ -721,21 +721,21 @@ SET_HL:
         ' = 08.
         MSG += "LD   (HL),#$00 ; $C000=(00000000) 00" + vbCrLf
         If NEM2.Substring(0, 1) = "0" Then
-            MSG += "RES  0,(HL)    ; $C000=(00000001) 01" + vbCrLf
+            MSG += "SET  0,(HL)    ; $C000=(00000001) 01" + vbCrLf
         ElseIf NEM2.Substring(0, 1) = "1" Then
-            MSG += "RES  1,(HL)    ; $C000=(00000010) 02" + vbCrLf
+            MSG += "SET  1,(HL)    ; $C000=(00000010) 02" + vbCrLf
         ElseIf NEM2.Substring(0, 1) = "2" Then
-            MSG += "RES  2,(HL)    ; $C000=(00000100) 04" + vbCrLf
+            MSG += "SET  2,(HL)    ; $C000=(00000100) 04" + vbCrLf
         ElseIf NEM2.Substring(0, 1) = "3" Then
-            MSG += "RES  3,(HL)    ; $C000=(00001000) 08" + vbCrLf
+            MSG += "SET  3,(HL)    ; $C000=(00001000) 08" + vbCrLf
         ElseIf NEM2.Substring(0, 1) = "4" Then
-            MSG += "RES  4,(HL)    ; $C000=(00010000) 10" + vbCrLf
+            MSG += "SET  4,(HL)    ; $C000=(00010000) 10" + vbCrLf
         ElseIf NEM2.Substring(0, 1) = "5" Then
-            MSG += "RES  5,(HL)    ; $C000=(00100000) 20" + vbCrLf
+            MSG += "SET  5,(HL)    ; $C000=(00100000) 20" + vbCrLf
         ElseIf NEM2.Substring(0, 1) = "6" Then
-            MSG += "RES  6,(HL)    ; $C000=(01000000) 40" + vbCrLf
+            MSG += "SET  6,(HL)    ; $C000=(01000000) 40" + vbCrLf
         ElseIf NEM2.Substring(0, 1) = "7" Then
-            MSG += "RES  7,(HL)    ; $C000=(10000000) 80" + vbCrLf
+            MSG += "SET  7,(HL)    ; $C000=(10000000) 80" + vbCrLf
         End If
         MSG += "RET" + vbCrLf
         MSG += vbCrLf
