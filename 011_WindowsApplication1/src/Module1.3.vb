@@ -131,8 +131,8 @@ Partial Module Module1
                 MSG = MSG & "A ← NOT A + 1" & vbCrLf
                 MSG = MSG & vbCrLf
                 MSG = MSG & "■例" & vbCrLf
-                MSG = MSG & "LD  A,#$15 ; A=(00001111) 15" & vbCrLf
-                MSG = MSG & "NEG        ; A=(11110000) F0 + 1 = F1 (S=1 Z=0 H=1 V=1 N=1 Cy=0)" & vbCrLf
+                MSG = MSG & "LD  A,#$0F ; A=(00001111) 0F" & vbCrLf
+                MSG = MSG & "NEG        ; A=(11110000) F0 + 1 = F1 (S=1 Z=0 H=1 V=0 N=1 Cy=1)" & vbCrLf
                 MSG = MSG & "RET" & vbCrLf
                 MSG = MSG & vbCrLf
                 MSG = MSG & "■フラグレジスタ" & vbCrLf
@@ -166,8 +166,8 @@ Partial Module Module1
                 MSG = MSG & vbCrLf
                 MSG = MSG & "■例" & vbCrLf
                 MSG = MSG & "LD  C,#$7F    ; C=7F" & vbCrLf
-                MSG = MSG & "OUT (C),C     ; ポート7F=7F (S=0 Z=0 H=0 P=1 N=0)" & vbCrLf
-                MSG = MSG & "IN  C,(C)     ; C=7F (S=0 Z=0 H=0 P=1 N=0)" & vbCrLf
+                MSG = MSG & "OUT (C),C     ; ポート7F=7F (S=0 Z=0 H=0 P=0 N=0)" & vbCrLf
+                MSG = MSG & "IN  C,(C)     ; C=7F (S=0 Z=0 H=0 P=0 N=0)" & vbCrLf
                 MSG = MSG & "RET" & vbCrLf
                 MSG = MSG & vbCrLf
                 MSG = MSG & "■フラグレジスタ" & vbCrLf
@@ -629,7 +629,7 @@ Partial Module Module1
                 MSG = MSG & "LD  HL,#$8000 ; HL=8000" & vbCrLf
                 ' 8000 + 8000 + 1 = 10001. HL keeps only the low 16 bits, 0001, and the bit
                 ' carried out of bit 15 sets Cy=1.
-                MSG = MSG & "ADC HL,HL     ; HL=0001 (S=0 Z=0 H=0 V=0 N=0 Cy=1)" & vbCrLf
+                MSG = MSG & "ADC HL,HL     ; HL=0001 (S=0 Z=0 H=0 V=1 N=0 Cy=1)" & vbCrLf
                 MSG = MSG & "RET" & vbCrLf
                 MSG = MSG & vbCrLf
                 MSG = MSG & "■フラグレジスタ" & vbCrLf
@@ -915,6 +915,7 @@ Partial Module Module1
                 MSG = MSG & "0013 JP  Z,$001C     ; Aと一致する(A-(HL)=0)データがあった場合$001Cへジャンプ" & vbCrLf
                 MSG = MSG & "0016 JP  PO,$0020    ; P=0なら $0020へジャンプ" & vbCrLf
                 MSG = MSG & "0019 JP  $0011       ;" & vbCrLf
+                MSG = MSG & "001C (処理)          ;" & vbCrLf
                 MSG = MSG & "0020 RET" & vbCrLf
                 MSG = MSG & vbCrLf
                 MSG = MSG & "■フラグレジスタ" & vbCrLf
@@ -1014,18 +1015,18 @@ Partial Module Module1
                 MSG = MSG & "0000 LD ($8000),#$00 ; $8000=00" & vbCrLf
                 MSG = MSG & "0003 LD ($8001),#$01 ; $8001=01" & vbCrLf
                 MSG = MSG & "0006 LD ($8002),#$02 ; $8002=02" & vbCrLf
-                MSG = MSG & "0009 LD  HL,#$8000   ; HL=8000 転送元アドレス" & vbCrLf
+                MSG = MSG & "0009 LD  HL,#$8002   ; HL=8002 転送元アドレス" & vbCrLf
                 MSG = MSG & "000C LD  DE,#$A002   ; DE=A002 転送先アドレス" & vbCrLf
                 MSG = MSG & "000F LD  BC,#$0003   ; BC=0003 転送するデータの数" & vbCrLf
-                MSG = MSG & "0012 LDD             ; $A002=00 $A001=01 $A000=02" & vbCrLf
+                MSG = MSG & "0012 LDD             ; $A002=02 $A001=01 $A000=00" & vbCrLf
                 MSG = MSG & "0014 JP PO,$001A     ; P=0なら $001Aへジャンプ" & vbCrLf
-                MSG = MSG & "0018 JP $0012        ;" & vbCrLf
+                MSG = MSG & "0017 JP $0012        ;" & vbCrLf
                 MSG = MSG & "001A RET" & vbCrLf
                 MSG = MSG & vbCrLf
                 MSG = MSG & "結果" & vbCrLf
                 MSG = MSG & "$8000=00 $8001=01 $8002=02" & vbCrLf
                 MSG = MSG & "      ↓       ↓       ↓" & vbCrLf
-                MSG = MSG & "$A002=00 $A001=01 $A000=02" & vbCrLf
+                MSG = MSG & "$A000=00 $A001=01 $A002=02" & vbCrLf
                 MSG = MSG & vbCrLf
                 MSG = MSG & "■フラグレジスタ" & vbCrLf
                 MSG = MSG & "S：Z：-：H：-：P：N：Cy：" & vbCrLf
@@ -1060,8 +1061,8 @@ Partial Module Module1
                 ' 20 = A. Z=1 on the first pass and JP Z is taken with BC=2.
                 MSG = MSG & "0011 CPD             ; $8002-$8000とAを比較" & vbCrLf
                 MSG = MSG & "0013 JP  Z,$001C     ; Aと一致する(A-(HL)=0)データがあった場合$001Cへジャンプ" & vbCrLf
-                MSG = MSG & "0018 JP  PO,$0020    ; P=0なら $0020へジャンプ" & vbCrLf
-                MSG = MSG & "001A JP  $0011       ;" & vbCrLf
+                MSG = MSG & "0016 JP  PO,$0020    ; P=0なら $0020へジャンプ" & vbCrLf
+                MSG = MSG & "0019 JP  $0011       ;" & vbCrLf
                 MSG = MSG & "001C (処理)          ;" & vbCrLf
                 MSG = MSG & "0020 RET" & vbCrLf
                 MSG = MSG & vbCrLf
@@ -1128,7 +1129,7 @@ Partial Module Module1
                 MSG = MSG & "0000 LD  C,#$7D    ; C=7D I/Oポート指定" & vbCrLf
                 MSG = MSG & "0002 LD  B,#$03    ; B=03 ループ回数" & vbCrLf
                 MSG = MSG & "0004 LD  HL,#$1002 ; HL=1002 データ取得元アドレス" & vbCrLf
-                MSG = MSG & "0007 OUTD          ; ポート7D=11 ポート7E=22 ポート7F=33" & vbCrLf
+                MSG = MSG & "0007 OUTD          ; ポート7D=33 ポート7E=22 ポート7F=11" & vbCrLf
                 MSG = MSG & "0008 INC C         ; C=C+1" & vbCrLf
                 MSG = MSG & "0009 JR NZ,$0007   ; Z=0なら$0007" & vbCrLf
                 MSG = MSG & "000B RET" & vbCrLf
