@@ -39,7 +39,7 @@ Partial Module Module1
                 ' A 16-bit ADD changes only H, N and Cy. S, Z and P/V keep their values, hence the
                 ' dashes.
                 MSG += "-：-：-：*：-：-：0： *：" & vbCrLf
-                MSG += "H [bit7からbit8へ繰上がりなし：H=0、繰上がりあり：H=1]" & vbCrLf
+                MSG += "H [bit11からbit12へ繰上がりなし：H=0、繰上がりあり：H=1]" & vbCrLf
                 MSG += "N [減算をしない ：N=0、減算をした  ：N=1]" & vbCrLf
                 MSG += "Cy[bit16繰上がりなし：C=0、bit16繰上がりあり：C=1]" & vbCrLf
             Case "19"
@@ -73,7 +73,7 @@ Partial Module Module1
                 MSG = MSG & IXIY & " ← 即値" & vbCrLf
                 MSG += vbCrLf
                 MSG += "■フラグレジスタ" & vbCrLf
-                MSG += "S：Z：-：H：-：V：P/V：Cy：" & vbCrLf
+                MSG += "S：Z：-：H：-：P/V：N：Cy：" & vbCrLf
                 MSG += "-：-：-：-：-：-：-： -：" & vbCrLf
                 ' A load into the index register changes no flag.
                 MSG += "変化なし" & vbCrLf
@@ -153,8 +153,8 @@ Partial Module Module1
                 MSG = MSG & "  " & IXIY & "L ← ($ " & NEM2.Substring(5, 4) & " + 0 )" & vbCrLf
                 MSG += vbCrLf
                 MSG += "■例" & vbCrLf
-                MSG += "LD  C000,#$11    ; $C000=22" & vbCrLf
-                MSG += "LD  C001,#$22    ; $C001=11" & vbCrLf
+                MSG += "LD  C000,#$22    ; $C000=22" & vbCrLf
+                MSG += "LD  C001,#$11    ; $C001=11" & vbCrLf
                 ' The byte at the lower address fills the low half: 22 from $C000 into L and 11
                 ' from $C001 into H, which gives 1122.
                 MSG = MSG & "LD  " & IXIY & ",($C000)   ; " & IXIY & "=1122 (" & IXIY & "H=11 " & IXIY & "L=22)" & vbCrLf
@@ -211,7 +211,7 @@ Partial Module Module1
                 MSG += "S：Z：-：H：-：V：N：Cy：" & vbCrLf
                 ' INC and DEC on memory leave Cy untouched, hence the dash in the Cy column.
                 MSG += "*：*：-：*：-：*：0： -：" & vbCrLf
-                MSG += "S [結果が$00-7F ：N=0、結果が$80-FF：N=1]" & vbCrLf
+                MSG += "S [結果が$00-7F ：S=0、結果が$80-FF：S=1]" & vbCrLf
                 MSG += "Z [結果が$00以外：Z=0、結果が$00   ：Z=1]" & vbCrLf
                 MSG += "H [bit3からbit4へ繰上がりなし：H=0、繰上がりあり：H=1]" & vbCrLf
                 MSG += "V [結果が$7F-80をまたがない：V=0、結果が$7F-80をまたぐ：V=1]" & vbCrLf
@@ -581,8 +581,11 @@ Partial Module Module1
                 MSG += vbCrLf
                 MSG += "■フラグレジスタ" & vbCrLf
                 MSG += "S：Z：-：H：-：V：N：Cy：" & vbCrLf
-                MSG += "-：-：-：*：-：-：0： *：" & vbCrLf
+                MSG += "*：*：-：*：-：*：0： *：" & vbCrLf
+                MSG += "S [結果が$00-7F ：S=0、結果が$80-FF：S=1]" & vbCrLf
+                MSG += "Z [結果が$00以外：Z=0、結果が$00   ：Z=1]" & vbCrLf
                 MSG += "H [bit3からbit4へ繰上がりなし：H=0、繰上がりあり：H=1]" & vbCrLf
+                MSG += "V [結果が$7F-80をまたがない：V=0、結果が$7F-80をまたぐ：V=1]" & vbCrLf
                 MSG += "N [減算をしない ：N=0、減算をした  ：N=1]" & vbCrLf
                 MSG += "Cy[bit8繰上がりなし：C=0、bit8繰上がりあり：C=1]" & vbCrLf
             Case "8E"
@@ -895,7 +898,7 @@ Partial Module Module1
                         MSG += "LD  ($C002),#$0F ; $C002=(00001111) 0F" & vbCrLf
                         ' Rotating 00001111 right sends bit 0 (1) to both bit 7 and Cy, giving
                         ' 10000111 = 87.
-                        MSG = MSG & "RLC (" & IXIY & "+02)      ; $C002=(10000111) 87 (S=1 Z=0 H=0 P=1 N=0 Cy=1)" & vbCrLf
+                        MSG = MSG & "RRC (" & IXIY & "+02)      ; $C002=(10000111) 87 (S=1 Z=0 H=0 P=1 N=0 Cy=1)" & vbCrLf
                         MSG += "RET" & vbCrLf
                         MSG += vbCrLf
                         MSG += "■フラグレジスタ" & vbCrLf
@@ -926,11 +929,11 @@ Partial Module Module1
                         MSG += "LD  ($C002),#$0F ; $C002=(00001111) 0F" & vbCrLf
                         ' OR against the memory byte leaves that byte in place and forces Cy to 0,
                         ' so example 1 starts with no carry.
-                        MSG = MSG & "OR  (" & IXIY & ",02)      ; ($C002の値を変えずキャリーを0)" & vbCrLf
+                        MSG = MSG & "OR  (" & IXIY & "+02)      ; ($C002の値を変えずキャリーを0)" & vbCrLf
 
                         ' Shifting 00001111 left with Cy=0 entering bit 0 gives 00011110 = 1E. The
                         ' old bit 7 was 0, so Cy stays 0.
-                        MSG = MSG & "RL  (" & IXIY & ",02)      ; $C002=(00011110) 1E (S=0 Z=0 H=0 P=1 N=0 Cy=0)" & vbCrLf
+                        MSG = MSG & "RL  (" & IXIY & "+02)      ; $C002=(00011110) 1E (S=0 Z=0 H=0 P=1 N=0 Cy=0)" & vbCrLf
                         MSG += "RET" & vbCrLf
                         MSG += "■例2 実行前のキャリーが1の場合" & vbCrLf
                         MSG = MSG & "LD  " & IXIY & ",#$C000    ; " & IXIY & "=C000" & vbCrLf
@@ -938,7 +941,7 @@ Partial Module Module1
                         MSG += "SCF              ; (キャリーを1)" & vbCrLf
                         ' With Cy=1 entering bit 0 the result is 00011111 = 1F. The old bit 7 was
                         ' still 0, so Cy ends at 0.
-                        MSG = MSG & "RL  (" & IXIY & ",02)      ; $C002=(00011111) 1F (S=0 Z=0 H=0 P=1 N=0 Cy=0)" & vbCrLf
+                        MSG = MSG & "RL  (" & IXIY & "+02)      ; $C002=(00011111) 1F (S=0 Z=0 H=0 P=0 N=0 Cy=0)" & vbCrLf
                         MSG += "RET" & vbCrLf
                         MSG += vbCrLf
                         MSG += "■フラグレジスタ" & vbCrLf
@@ -1043,12 +1046,12 @@ Partial Module Module1
                         MSG += "LD  ($C002),#$F0 ; $C002=(11110000) F0" & vbCrLf
                         ' SRA copies bit 7 back into itself, so F0 becomes F8 and the sign is
                         ' kept. The old bit 0 (0) goes to Cy.
-                        MSG = MSG & "SRA (" & IXIY & ",02)      ; $C002=(11111000) F8 (S=1 Z=0 H=0 P=0 N=0 Cy=0)" & vbCrLf
+                        MSG = MSG & "SRA (" & IXIY & "+02)      ; $C002=(11111000) F8 (S=1 Z=0 H=0 P=0 N=0 Cy=0)" & vbCrLf
                         MSG += "RET" & vbCrLf
                         MSG += "■例2" & vbCrLf
                         MSG = MSG & "LD  " & IXIY & ",#$C000    ; " & IXIY & "=C000" & vbCrLf
                         MSG += "LD  ($C002),#$8F ; $C002=(10001111) 8F" & vbCrLf
-                        MSG = MSG & "SRA (" & IXIY & ",02)      ; $C002=(10000111) 87 (S=1 Z=0 H=0 P=1 N=0 Cy=1)" & vbCrLf
+                        MSG = MSG & "SRA (" & IXIY & "+02)      ; $C002=(11000111) C7 (S=1 Z=0 H=0 P=0 N=0 Cy=1)" & vbCrLf
                         MSG += "RET" & vbCrLf
                         MSG += vbCrLf
                         MSG += "■フラグレジスタ" & vbCrLf
@@ -1397,7 +1400,7 @@ Partial Module Module1
                 MSG += vbCrLf
 
                 MSG += "■例" & vbCrLf
-                MSG = MSG & "LD " & IXIY & ",#$C000 ; " & IXIY & "=1122" & vbCrLf
+                MSG = MSG & "LD " & IXIY & ",#$C000 ; " & IXIY & "=C000" & vbCrLf
                 ' SP takes the register's value, C000 here, so later pushes grow downward from
                 ' that address.
                 MSG = MSG & "LD SP," & IXIY & "     ; SP=C000" & vbCrLf
