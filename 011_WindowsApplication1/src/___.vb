@@ -160,7 +160,6 @@ Public Class 行編集
         ' If column 3 holds none of "1" to "4", type stays 0 from the opcode handler, and later
         ' operand edits never trigger decoding.
         If Form1.opcode(h0, 3) = "1" Then
-            TxtBox_mne1.Text = Form1.opcode(h0, 0)
             TxtBox_mne2.Text = Form1.opcode(h0, 1)
             TxtBox_OPR1.Enabled = False
             TxtBox_OPR2.Enabled = False
@@ -291,10 +290,10 @@ Public Class 行編集
                     TxtBox_mne2.Text = Form1.opcode_DD(d1, 1)
                 ElseIf Form1.opcode_DD(d1, 2) = "DD1" Then
                     TxtBox_mne1.Text = Form1.opcode_DD(d1, 0)
-                    TxtBox_mne2.Text = Form1.opcode_DD(d1, 1) + h1.PadLeft(2, "0"c) + ")"
+                    TxtBox_mne2.Text = Form1.opcode_DD(d1, 1) + h2.PadLeft(2, "0"c) + ")"
                 ElseIf Form1.opcode_DD(d1, 2) = "DD2" Then
                     TxtBox_mne1.Text = Form1.opcode_DD(d1, 0)
-                    TxtBox_mne2.Text = "(IX+" + h1.PadLeft(2, "0"c) + Form1.opcode_DD(d1, 1)
+                    TxtBox_mne2.Text = "(IX+" + h2.PadLeft(2, "0"c) + Form1.opcode_DD(d1, 1)
                 ElseIf Form1.opcode_DD(d1, 2) = "DD3" Then
                     TxtBox_mne1.Text = Form1.opcode_DD(d1, 0)
                     TxtBox_mne2.Text = "IX,#$" + h3.PadLeft(2, "0"c) + h2.PadLeft(2, "0"c)
@@ -356,10 +355,10 @@ Public Class 行編集
                     TxtBox_mne2.Text = Form1.opcode_FD(d1, 1)
                 ElseIf Form1.opcode_FD(d1, 2) = "FD1" Then
                     TxtBox_mne1.Text = Form1.opcode_FD(d1, 0)
-                    TxtBox_mne2.Text = Form1.opcode_FD(d1, 1) + h1.PadLeft(2, "0"c) + ")"
+                    TxtBox_mne2.Text = Form1.opcode_FD(d1, 1) + h2.PadLeft(2, "0"c) + ")"
                 ElseIf Form1.opcode_FD(d1, 2) = "FD2" Then
                     TxtBox_mne1.Text = Form1.opcode_FD(d1, 0)
-                    TxtBox_mne2.Text = "(IY+" + h1.PadLeft(2, "0"c) + Form1.opcode_FD(d1, 1)
+                    TxtBox_mne2.Text = "(IY+" + h2.PadLeft(2, "0"c) + Form1.opcode_FD(d1, 1)
                 ElseIf Form1.opcode_FD(d1, 2) = "FD3" Then
                     TxtBox_mne1.Text = Form1.opcode_FD(d1, 0)
                     TxtBox_mne2.Text = "IY,#$" + h3.PadLeft(2, "0"c) + h2.PadLeft(2, "0"c)
