@@ -9,7 +9,7 @@ Public Class リスト内検索
 
         lv_index = Form1.リスト(Form1.TabControl1.SelectedIndex)
 
-        If Not lv_index.Items.Count = 0 Then
+        If Not lv_index.SelectedItems.Count = 0 Then
 
             Dim lvs As New ListViewItem
             Dim item As ListViewItem
@@ -78,12 +78,14 @@ Public Class リスト内検索
 
         ' Only MNEM1 needs this, since the other boxes force upper case. The exact match needs the
         ' case the listing uses.
-        If Form1.大小文字(Form1.TabControl1.SelectedIndex) = True Then
-            '大文字に変換
-            TextBox_MNEM1.Text = TextBox_MNEM1.Text.ToUpper
-        Else
-            '小文字に変換
-            TextBox_MNEM1.Text = TextBox_MNEM1.Text.ToLower
+        If i = 1 Then
+            If Form1.大小文字(Form1.TabControl1.SelectedIndex) = True Then
+                '大文字に変換
+                TextBox_MNEM1.Text = TextBox_MNEM1.Text.ToUpper
+            Else
+                '小文字に変換
+                TextBox_MNEM1.Text = TextBox_MNEM1.Text.ToLower
+            End If
         End If
 
         point1 = Form1.開始アドレス_リスト別(Form1.TabControl1.SelectedIndex)
