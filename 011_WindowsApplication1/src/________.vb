@@ -62,9 +62,8 @@ Public Class メモリマップ解析
         ' A size that is not a multiple of 16 KB is scanned in 8 KB blocks; otherwise 16 KB blocks
         ' are used.
         If (Form1.ArDataPCE.Length Mod 16384) <> 0 Then 'メモリーバンク切り替え無し
-            ' "/" yields a Double and the Integer assignment rounds it, so the block count is
-            ' exact only when the length is a multiple of 8192.
-            c = (Form1.ArDataPCE.Length / 8192) - 1
+            ' The block count is rounded up so that a final partial block is scanned as well.
+            c = (Form1.ArDataPCE.Length + 8191) \ 8192 - 1
 
             For i = 0 To c
 
@@ -82,7 +81,7 @@ Public Class メモリマップ解析
 
                 ' Ending two bytes short keeps j + 2 inside this block, because the operand high
                 ' byte sits two bytes after the opcode.
-                For j = bank To bank + 8192 - 3
+                For j = bank To Math.Min(bank + 8192, Form1.ArDataPCE.Length) - 3
                     ' These are the Z80 JP and CALL opcodes, both conditional and unconditional,
                     ' each followed by a little-endian 16-bit target.
                     If Form1.ArDataPCE(j) = &HC2 OrElse Form1.ArDataPCE(j) = &HC3 OrElse Form1.ArDataPCE(j) = &HC4 _
@@ -110,7 +109,7 @@ Public Class メモリマップ解析
                 bank = bank + 8192
 
                 '最大カウント数求める
-                c = arRomCount(0) : d = 0
+                c = arRomCount(0) : d = 0 : n = -1
 
                 For k = 1 To 7
                     If arRomCount(k) > c Then
@@ -220,7 +219,7 @@ Public Class メモリマップ解析
                 bank = bank + 16384
 
                 '最大カウント数求める
-                c = arRomCount(0) : d = 0
+                c = arRomCount(0) : d = 0 : n = -1
 
                 For k = 1 To 3
                     If arRomCount(k) > c Then
@@ -318,7 +317,7 @@ Public Class メモリマップ解析
         End If
 
         ' Starting at 5 keeps the lookbacks down to i - 5 inside the array.
-        For i = 5 To Form1.ArDataPCE.Length - 1
+        For i = 5 To Form1.ArDataPCE.Length - 3
 
             'ROM内の命令一致するトレース
 
