@@ -177,24 +177,30 @@ Public Class 対応タイトル
 
 
         ''' <summary>
-        ''' A sort of 0 gives ascending order and any other value gives descending, using a
-        ''' culture-sensitive text comparison.
+        ''' A sort of 0 gives ascending order and any other value gives descending. The BGM, SE
+        ''' and ALL counts compare by value; the other columns use a culture-sensitive text
+        ''' comparison.
         ''' </summary>
         Public Function Compare(ByVal x As Object, ByVal y As Object) As Integer Implements System.Collections.IComparer.Compare
             Dim result As Integer
 
             If sort = 0 Then
                 '昇順にソート
-                result = String.Compare(CType(x, ListViewItem).SubItems(col).Text, _
+                result = CompareText(CType(x, ListViewItem).SubItems(col).Text, _
                     CType(y, ListViewItem).SubItems(col).Text)
             Else
                 '降順にソート
-                result = -String.Compare(CType(x, ListViewItem).SubItems(col).Text, _
+                result = -CompareText(CType(x, ListViewItem).SubItems(col).Text, _
                     CType(y, ListViewItem).SubItems(col).Text)
             End If
 
             Return result
 
+        End Function
+
+        Private Function CompareText(ByVal a As String, ByVal b As String) As Integer
+            If col >= 2 AndAlso col <= 4 Then Return CInt(a).CompareTo(CInt(b))
+            Return String.Compare(a, b)
         End Function
 
     End Class
