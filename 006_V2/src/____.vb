@@ -117,6 +117,7 @@ Public Class 保存設定
             TextBox_フォルダ名.Focus()
             TextBox_フォルダ名.ScrollToCaret()
         End If
+        fbd.Dispose()
 
     End Sub
 
