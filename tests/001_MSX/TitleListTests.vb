@@ -24,6 +24,10 @@ Public Class TitleListTests
         UI.Raise(list, "ColumnClick", New ColumnClickEventArgs(7))
         Assert.Equal({"0006", "0005", "0004", "0003", "0002", "0001"},
                      list.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
+        ' The BGM, SE and ALL counts sort by value.
+        UI.Raise(list, "ColumnClick", New ColumnClickEventArgs(2))
+        Assert.Equal({"1", "10", "18", "24", "48", "240"},
+                     list.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(2).Text))
         form.Close()
     End Sub
 
