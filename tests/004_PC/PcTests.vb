@@ -236,6 +236,9 @@ Public Class PcTests
         Assert.Equal({"0001", "0003", "0002"}, list.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
         UI.Raise(list, "ColumnClick", New ColumnClickEventArgs(7))
         Assert.Equal({"0002", "0003", "0001"}, list.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
+        ' The BGM, SE and ALL counts sort by value.
+        UI.Raise(list, "ColumnClick", New ColumnClickEventArgs(2))
+        Assert.Equal({"1", "2", "10"}, list.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(2).Text))
         Forms.対応タイトル.Close()
     End Sub
 
