@@ -59,6 +59,9 @@ Public Class V2Tests
         Assert.Equal({"-", "MMC5", "N16X", "SUN5B", "VRC6", "VRC7"}, Column(titles.ListView_NES, 5))
         UI.Raise(titles.ListView_NES, "ColumnClick", New ColumnClickEventArgs(5))
         Assert.Equal({"VRC7", "VRC6", "SUN5B", "N16X", "MMC5", "-"}, Column(titles.ListView_NES, 5))
+        ' The BGM, SE and ALL counts sort by value.
+        UI.Raise(titles.ListView_NES, "ColumnClick", New ColumnClickEventArgs(2))
+        Assert.Equal({"1", "5", "8", "10", "16", "31"}, Column(titles.ListView_NES, 2))
         titles.Close()
     End Sub
 
