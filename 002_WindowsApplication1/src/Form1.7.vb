@@ -135,6 +135,11 @@ Partial Public Class Form1
             MenuItem_保存.Enabled = True
             タブリスト.Enabled = True
         Catch ex As Exception
+            If list IsNot Nothing Then list.EndUpdate()
+            Button_アセンブラ表示_SA1.Enabled = True
+            If RB_SA1_FAST.Checked = True Then
+                Button_B00_逆アセ_SA1.Enabled = True
+            End If
             ' All the display handlers report any exception with the same [ERR20] message.
             MsgBox("エラーが発生したため現在の作業を中止します。[ERR20]", MsgBoxStyle.OkOnly Or MsgBoxStyle.Critical, "エラー")
         End Try
@@ -198,6 +203,9 @@ Partial Public Class Form1
             MenuItem_保存.Enabled = True
             タブリスト.Enabled = True
         Catch ex As Exception
+            If list IsNot Nothing Then list.EndUpdate()
+            Button_アセンブラ表示_SDD1.Enabled = True
+            Button_B00_逆アセ_SDD1.Enabled = True
             MsgBox("エラーが発生したため現在の作業を中止します。[ERR20]", MsgBoxStyle.OkOnly Or MsgBoxStyle.Critical, "エラー")
         End Try
     End Sub
@@ -305,6 +313,9 @@ Partial Public Class Form1
             MenuItem_保存.Enabled = True
             タブリスト.Enabled = True
         Catch ex As Exception
+            If list IsNot Nothing Then list.EndUpdate()
+            Button_アセンブラ表示_SPC.Enabled = True
+            Button_B00_逆アセ_SPC.Enabled = True
             MsgBox("エラーが発生したため現在の作業を中止します。[ERR20]", MsgBoxStyle.OkOnly Or MsgBoxStyle.Critical, "エラー")
         End Try
     End Sub
@@ -361,6 +372,9 @@ Partial Public Class Form1
             MenuItem_保存.Enabled = True
             タブリスト.Enabled = True
         Catch ex As Exception
+            If list IsNot Nothing Then list.EndUpdate()
+            Button_アセンブラ表示_特殊.Enabled = True
+            Button_B00_逆アセ_特殊.Enabled = True
             MsgBox("エラーが発生したため現在の作業を中止します。[ERR20]", MsgBoxStyle.OkOnly Or MsgBoxStyle.Critical, "エラー")
         End Try
     End Sub
