@@ -452,6 +452,7 @@ Partial Public Class Form1
         Application.DoEvents()
         ' Paired with EndUpdate below so the list is not redrawn for every added row.
         ListView_ROMアドレス検索.BeginUpdate()
+        Try
         ' Dispatches on ROM_MODE. A value not listed here runs no search and adds no row, not even
         ' "なし".
         If CheckBox_ALL_OPCR_1.Checked = True Then
@@ -476,8 +477,10 @@ Partial Public Class Form1
 
             ROM検索_コードランド_バンク単位()
         End If
+        Finally
         ListView_ROMアドレス検索.EndUpdate()
         Label_検索中.Text = ""
+        End Try
         Application.DoEvents()
     End Sub
 
