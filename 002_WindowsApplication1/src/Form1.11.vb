@@ -38,7 +38,7 @@ Partial Public Class Form1
                 ' 0x018123 is Bankbytes 0x10000 plus j 0x8123.
                 For j = &H8000 To &HFFFC
                     If ArDataPCE(Bankbytes + j) = OROM_16進 AndAlso _
-                    ArDataPCE(OPbytes1 + Bankbytes + j) = ROM_16進 Then
+                    OPbytes1 + Bankbytes + j < ArDataPCE.Length AndAlso ArDataPCE(OPbytes1 + Bankbytes + j) = ROM_16進 Then
 
                         FLAG_検索OK = True
                         検索結果表示(Bankbytes + j, RBNK_16進, OPC20)
@@ -50,7 +50,7 @@ Partial Public Class Form1
             ' The whole image is scanned again and reported against ABNK. Hits in an upper half
             ' therefore appear twice, once per bank base.
             For A = 0 To ArDataPCE.Length - 4
-                If ArDataPCE(A) = OROM_16進 AndAlso ArDataPCE(OPbytes1 + A) = ROM_16進 Then
+                If ArDataPCE(A) = OROM_16進 AndAlso OPbytes1 + A < ArDataPCE.Length AndAlso ArDataPCE(OPbytes1 + A) = ROM_16進 Then
                     FLAG_検索OK = True
                     検索結果表示(A, ABNK_16進, OPC20)
                 End If
@@ -63,8 +63,8 @@ Partial Public Class Form1
             For i As Integer = 0 To ArDataPCE.Length / 65536 - 1
                 For j = &H8000 To &HFFFC
                     If ArDataPCE(Bankbytes + j) = OROM_16進 AndAlso _
-                    ArDataPCE(OPbytes1 + Bankbytes + j) = ROM_16進 AndAlso _
-                    ArDataPCE(OPbytes1 + OPbytes2 + Bankbytes + j) = 検索バイト Then
+                    OPbytes1 + Bankbytes + j < ArDataPCE.Length AndAlso ArDataPCE(OPbytes1 + Bankbytes + j) = ROM_16進 AndAlso _
+                    OPbytes1 + OPbytes2 + Bankbytes + j < ArDataPCE.Length AndAlso ArDataPCE(OPbytes1 + OPbytes2 + Bankbytes + j) = 検索バイト Then
 
                         FLAG_検索OK = True
                         検索結果表示(Bankbytes + j, RBNK_16進, OPC20)
@@ -73,8 +73,8 @@ Partial Public Class Form1
                 Bankbytes += &H10000
             Next
             For A = 0 To ArDataPCE.Length - 4
-                If ArDataPCE(A) = OROM_16進 AndAlso ArDataPCE(OPbytes1 + A) = ROM_16進 AndAlso _
-                   ArDataPCE(OPbytes1 + OPbytes2 + A) = 検索バイト Then
+                If ArDataPCE(A) = OROM_16進 AndAlso OPbytes1 + A < ArDataPCE.Length AndAlso ArDataPCE(OPbytes1 + A) = ROM_16進 AndAlso _
+                   OPbytes1 + OPbytes2 + A < ArDataPCE.Length AndAlso ArDataPCE(OPbytes1 + OPbytes2 + A) = 検索バイト Then
                     FLAG_検索OK = True
                     検索結果表示(A, ABNK_16進, OPC20)
                 End If
@@ -114,7 +114,7 @@ Partial Public Class Form1
             ' Hits in the second half are reported against RBNK + &H40. For example, in a
             ' 0x200000-byte image, offset 0x100000 belongs to this pass.
             For A = ArDataPCE.Length / 2 To ArDataPCE.Length - 4
-                If ArDataPCE(A) = OROM_16進 AndAlso ArDataPCE(OPbytes1 + A) = ROM_16進 Then
+                If ArDataPCE(A) = OROM_16進 AndAlso OPbytes1 + A < ArDataPCE.Length AndAlso ArDataPCE(OPbytes1 + A) = ROM_16進 Then
                     FLAG_検索OK = True
                     検索結果表示_連続スキップ(A, RBNK_16進 + &H40, OPC20)
                 End If
@@ -130,8 +130,8 @@ Partial Public Class Form1
                 End If
             Next
             For A = ArDataPCE.Length / 2 To ArDataPCE.Length - 4
-                If ArDataPCE(A) = OROM_16進 AndAlso ArDataPCE(OPbytes1 + A) = ROM_16進 AndAlso _
-                   ArDataPCE(OPbytes1 + OPbytes2 + A) = 検索バイト Then
+                If ArDataPCE(A) = OROM_16進 AndAlso OPbytes1 + A < ArDataPCE.Length AndAlso ArDataPCE(OPbytes1 + A) = ROM_16進 AndAlso _
+                   OPbytes1 + OPbytes2 + A < ArDataPCE.Length AndAlso ArDataPCE(OPbytes1 + OPbytes2 + A) = 検索バイト Then
                     FLAG_検索OK = True
                     検索結果表示_連続スキップ(A, RBNK_16進 + &H40, OPC20)
                 End If
@@ -160,7 +160,7 @@ Partial Public Class Form1
         If TextBox_コード3行_3行.Text = "" Then
             Dim A As Integer
             For A = 0 To ArDataPCE.Length - 4
-                If ArDataPCE(A) = OROM_16進 AndAlso ArDataPCE(OPbytes1 + A) = ROM_16進 Then
+                If ArDataPCE(A) = OROM_16進 AndAlso OPbytes1 + A < ArDataPCE.Length AndAlso ArDataPCE(OPbytes1 + A) = ROM_16進 Then
                     FLAG_検索OK = True
                     検索結果表示(A, RBNK_16進, OPC20)
                 End If
@@ -169,8 +169,8 @@ Partial Public Class Form1
             検索バイト = Convert.ToInt32(TextBox_コード3行_3行.Text, 16)
             Dim A As Integer
             For A = 0 To ArDataPCE.Length - 4
-                If ArDataPCE(A) = OROM_16進 AndAlso ArDataPCE(OPbytes1 + A) = ROM_16進 AndAlso _
-                   ArDataPCE(OPbytes1 + OPbytes2 + A) = 検索バイト Then
+                If ArDataPCE(A) = OROM_16進 AndAlso OPbytes1 + A < ArDataPCE.Length AndAlso ArDataPCE(OPbytes1 + A) = ROM_16進 AndAlso _
+                   OPbytes1 + OPbytes2 + A < ArDataPCE.Length AndAlso ArDataPCE(OPbytes1 + OPbytes2 + A) = 検索バイト Then
                     FLAG_検索OK = True
                     検索結果表示(A, RBNK_16進, OPC20)
                 End If
@@ -199,7 +199,7 @@ Partial Public Class Form1
         If TextBox_コード3行_3行.Text = "" Then
             Dim A As Integer
             For A = 0 To ArDataPCE.Length - 4
-                If ArDataPCE(A) = OROM_16進 AndAlso ArDataPCE(OPbytes1 + A) = ROM_16進 Then
+                If ArDataPCE(A) = OROM_16進 AndAlso OPbytes1 + A < ArDataPCE.Length AndAlso ArDataPCE(OPbytes1 + A) = ROM_16進 Then
                     FLAG_検索OK = True
                     検索結果表示_ROM(A, 0, OPC20)
                 End If
@@ -208,8 +208,8 @@ Partial Public Class Form1
             検索バイト = Convert.ToInt32(TextBox_コード3行_3行.Text, 16)
             Dim A As Integer
             For A = 0 To ArDataPCE.Length - 4
-                If ArDataPCE(A) = OROM_16進 AndAlso ArDataPCE(OPbytes1 + A) = ROM_16進 AndAlso _
-                   ArDataPCE(OPbytes1 + OPbytes2 + A) = 検索バイト Then
+                If ArDataPCE(A) = OROM_16進 AndAlso OPbytes1 + A < ArDataPCE.Length AndAlso ArDataPCE(OPbytes1 + A) = ROM_16進 AndAlso _
+                   OPbytes1 + OPbytes2 + A < ArDataPCE.Length AndAlso ArDataPCE(OPbytes1 + OPbytes2 + A) = 検索バイト Then
                     FLAG_検索OK = True
                     検索結果表示_ROM(A, 0, OPC20)
                 End If
@@ -246,7 +246,7 @@ Partial Public Class Form1
                 For j = 0 To 15
                     For A = &H8000 To &HFFFC
                         If ArDataPCE(Bankbytes + A) = OROM_16進 AndAlso _
-                        ArDataPCE(OPbytes1 + Bankbytes + A) = ROM_16進 Then
+                        OPbytes1 + Bankbytes + A < ArDataPCE.Length AndAlso ArDataPCE(OPbytes1 + Bankbytes + A) = ROM_16進 Then
 
                             FLAG_検索OK = True
                             検索結果表示(Bankbytes + A, RBNK_16進 + i, OPC20)
@@ -259,7 +259,7 @@ Partial Public Class Form1
             Next
             ' A final full pass lists every hit as a plain ROM offset as well.
             For A = 0 To ArDataPCE.Length - 4
-                If ArDataPCE(A) = OROM_16進 AndAlso ArDataPCE(OPbytes1 + A) = ROM_16進 Then
+                If ArDataPCE(A) = OROM_16進 AndAlso OPbytes1 + A < ArDataPCE.Length AndAlso ArDataPCE(OPbytes1 + A) = ROM_16進 Then
                     FLAG_検索OK = True
                     検索結果表示_ROM(A, 0, OPC20)
                 End If
@@ -273,8 +273,8 @@ Partial Public Class Form1
                 For j = 0 To 15
                     For A = &H8000 To &HFFFC
                         If ArDataPCE(Bankbytes + A) = OROM_16進 AndAlso _
-                        ArDataPCE(OPbytes1 + Bankbytes + A) = ROM_16進 AndAlso _
-                        ArDataPCE(OPbytes1 + OPbytes2 + Bankbytes + A) = 検索バイト Then
+                        OPbytes1 + Bankbytes + A < ArDataPCE.Length AndAlso ArDataPCE(OPbytes1 + Bankbytes + A) = ROM_16進 AndAlso _
+                        OPbytes1 + OPbytes2 + Bankbytes + A < ArDataPCE.Length AndAlso ArDataPCE(OPbytes1 + OPbytes2 + Bankbytes + A) = 検索バイト Then
 
                             FLAG_検索OK = True
                             検索結果表示(Bankbytes + A, RBNK_16進 + i, OPC20)
@@ -285,8 +285,8 @@ Partial Public Class Form1
                 Bankbytes = 0
             Next
             For A = 0 To ArDataPCE.Length - 4
-                If ArDataPCE(A) = OROM_16進 AndAlso ArDataPCE(OPbytes1 + A) = ROM_16進 AndAlso _
-                   ArDataPCE(OPbytes1 + OPbytes2 + A) = 検索バイト Then
+                If ArDataPCE(A) = OROM_16進 AndAlso OPbytes1 + A < ArDataPCE.Length AndAlso ArDataPCE(OPbytes1 + A) = ROM_16進 AndAlso _
+                   OPbytes1 + OPbytes2 + A < ArDataPCE.Length AndAlso ArDataPCE(OPbytes1 + OPbytes2 + A) = 検索バイト Then
 
                     FLAG_検索OK = True
                     検索結果表示_ROM(A, 0, OPC20)
@@ -322,7 +322,7 @@ Partial Public Class Form1
                 End If
             Next
             For A = ArDataPCE.Length / 2 To ArDataPCE.Length - 4
-                If ArDataPCE(A) = OROM_16進 AndAlso ArDataPCE(OPbytes1 + A) = ROM_16進 Then
+                If ArDataPCE(A) = OROM_16進 AndAlso OPbytes1 + A < ArDataPCE.Length AndAlso ArDataPCE(OPbytes1 + A) = ROM_16進 Then
                     FLAG_検索OK = True
                     検索結果表示(A, &H80, OPC20)
                 End If
@@ -338,8 +338,8 @@ Partial Public Class Form1
                 End If
             Next
             For A = ArDataPCE.Length / 2 To ArDataPCE.Length - 4
-                If ArDataPCE(A) = OROM_16進 AndAlso ArDataPCE(OPbytes1 + A) = ROM_16進 AndAlso _
-                   ArDataPCE(OPbytes1 + OPbytes2 + A) = 検索バイト Then
+                If ArDataPCE(A) = OROM_16進 AndAlso OPbytes1 + A < ArDataPCE.Length AndAlso ArDataPCE(OPbytes1 + A) = ROM_16進 AndAlso _
+                   OPbytes1 + OPbytes2 + A < ArDataPCE.Length AndAlso ArDataPCE(OPbytes1 + OPbytes2 + A) = 検索バイト Then
                     FLAG_検索OK = True
                     検索結果表示(A, &H80, OPC20)
                 End If
