@@ -143,8 +143,8 @@ Partial Public Class Form1
     Private Sub ToolStripMenuItem_BM_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
     ToolStripMenuItem_BM.Click
         リスト判定()
-        ' Nothing is added unless リスト判定 leaves リスト表示 set.
-        If リスト表示 = False Then
+        ' Nothing is added unless リスト判定 leaves リスト表示 set and a row is selected.
+        If リスト表示 = False OrElse list.SelectedItems.Count = 0 Then
             Exit Sub
         End If
 

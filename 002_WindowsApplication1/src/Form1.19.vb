@@ -479,7 +479,7 @@ L1:
     End Sub
 
     Private Sub ToolStripMenuItem_M1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem_M1.Click
-        If リストビュー(タブリスト.SelectedIndex).Items.Count = 0 Then Exit Sub
+        If リストビュー(タブリスト.SelectedIndex).Items.Count = 0 OrElse リストビュー(タブリスト.SelectedIndex).SelectedItems.Count = 0 Then Exit Sub
         Dim DATA1 As Integer = タブリスト.SelectedIndex
         ' The history key is the tab index times 10, plus 11 for M1 or 12 for M2; for example, tab
         ' 2 uses 31 and 32. The text box and radio button take the 1-based tab number.
@@ -488,7 +488,7 @@ L1:
     End Sub
 
     Private Sub ToolStripMenuItem_M2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem_M2.Click
-        If リストビュー(タブリスト.SelectedIndex).Items.Count = 0 Then Exit Sub
+        If リストビュー(タブリスト.SelectedIndex).Items.Count = 0 OrElse リストビュー(タブリスト.SelectedIndex).SelectedItems.Count = 0 Then Exit Sub
         Dim DATA1 As Integer = タブリスト.SelectedIndex
         Dim DATA10 As Integer = タブリスト.SelectedIndex * 10
         右クリックメモリ(DATA1 + 1, DATA1 + 1, 2, DATA10 + 12)
@@ -580,14 +580,14 @@ L1:
 
     Private Sub ToolStripMenuItem_行挿入_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem_行挿入.Click
         リスト判定()
-        If リスト表示 = False Then Exit Sub
+        If リスト表示 = False OrElse list.SelectedItems.Count = 0 Then Exit Sub
         Dim 行編集 As 行編集 = New 行編集()
         行編集.ShowDialog(Me)
     End Sub
 
     Private Sub 行削除ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 行削除ToolStripMenuItem.Click
         リスト判定()
-        If リスト表示 = False Then Exit Sub
+        If リスト表示 = False OrElse list.SelectedItems.Count = 0 Then Exit Sub
         Dim ITEMS As New ListViewItem
         Dim DATA As Integer
         ITEMS = list.SelectedItems(0)
@@ -610,14 +610,14 @@ L1:
 
     Private Sub 行ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 行ToolStripMenuItem.Click
         リスト判定()
-        If リスト表示 = False Then Exit Sub
+        If リスト表示 = False OrElse list.SelectedItems.Count = 0 Then Exit Sub
         行数 = 1
         コピー行数指定()
     End Sub
 
     Private Sub 行数指定ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 行数指定ToolStripMenuItem.Click
         リスト判定()
-        If リスト表示 = False Then Exit Sub
+        If リスト表示 = False OrElse list.SelectedItems.Count = 0 Then Exit Sub
         Dim コピー As コピー行数指定 = New コピー行数指定()
         コピー.ShowDialog(Me)
         コピー行数指定()
