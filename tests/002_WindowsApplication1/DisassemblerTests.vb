@@ -101,6 +101,10 @@ Public Class DisassemblerTests
         Open("exhirom.sfc", Images.Image(&H500000, &H40FFC0, &H35))
         Assert.Equal({"MODE:35[S/F HiROM]", "R 00:8000", "40-4F", "C0-CF"},
                      {Main.Lbl_MODE.Text, Main.LinkLabel_RST_V.Text, Main.TabPage_リスト1.Text, Main.TabPage_リスト5.Text})
+        ' An image with no header is refused after a good one, not mapped in its mode.
+        Open("lorom.sfc", Images.Image(&H40000, &H7FC0, &H20))
+        Assert.Equal({"未対応:対応していません。"}, Messages(Sub() Open("blank.sfc", New Byte(&H40000 - 1) {})))
+        Assert.False(Main.GroupBox_アセンブラ.Enabled)
     End Sub
 
     ' ---- Map mode and disassembly ----
@@ -311,6 +315,10 @@ Public Class DisassemblerTests
         Main.Button_TCL_BM1.PerformClick()
         Assert.Equal({"00:8022"}, Main.ComboBox_BM1.Items.Cast(Of String))
         Assert.Equal("", Main.TextBox_BM1.Text)
+        ' A short offset typed after the automatic colon keeps its bank.
+        Main.TextBox_BM1.Text = "00:90"
+        Main.Button_BM1.PerformClick()
+        Assert.Equal("00:0090", Main.ComboBox_BM1.SelectedItem)
     End Sub
 
     ' ---- Searches ----
@@ -342,6 +350,25 @@ Public Class DisassemblerTests
         Main.CheckBox_検索毎にクリア.Checked = True
         Main.Button_ROM検索.PerformClick()
         Assert.Equal({"なし|OPcode3行"}, Results())
+        ' Non-hex text ends the search with the error, and the button works again.
+        Main.TextBox_コード3行_1行.Text = "ZZ"
+        Assert.Equal({"エラー:エラーが発生したため現在の作業を中止します。[ERR40]"}, Messages(Sub() Main.Button_ROM検索.PerformClick()))
+        Assert.True(Main.Button_ROM検索.Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub RomSearchByOpcodesNearTheImageEnd()
+        ' STP in the image's last four bytes, SEI four bytes on: at the start of the next mirror,
+        ' and past the end of the last one.
+        Dim image = Images.Image(&H40000, &H7FC0, &H20)
+        image(&H3FFFC) = &HDB
+        Open("end.sfc", image)
+        Main.RadioButton_コード3行.Checked = True
+        Main.TextBox_コード3行_1行.Text = "DB"
+        Main.TextBox_コード3行_2行.Text = "78"
+        Main.NumericUpDown_コード3行_1行.Value = 4
+        Assert.Empty(Messages(Sub() Main.Button_ROM検索.PerformClick()))
+        Assert.Equal(15, Results().Count)
     End Sub
 
     <Fact>
@@ -401,9 +428,14 @@ Public Class DisassemblerTests
     <Fact>
     Public Sub SearchInListFindsRowsByColumnText()
         Dim list = Listed()
-        Pick(list, "00:8018")
+        ' With no row selected the window opens with empty boxes.
         Main.TSMenuItem_リスト内検索.PerformClick()
         Dim search = Global.WindowsApplication1.My.MyProject.Forms.リスト内検索
+        Assert.Equal("", search.TextBox_OPOR.Text)
+        search.Close()
+        Pick(list, "00:8018")
+        Main.TSMenuItem_リスト内検索.PerformClick()
+        search = Global.WindowsApplication1.My.MyProject.Forms.リスト内検索
         Assert.Equal({"8C 00 21", "STY", "$2100"}, {search.TextBox_OPOR.Text, search.TextBox_MNEM1.Text, search.TextBox_MNEM2.Text})
         search.RB_MNEM2.Checked = True
         search.Button_検索.PerformClick()
@@ -470,6 +502,29 @@ Public Class DisassemblerTests
         Pick(list, "00:8000")
         Modal(Sub() Main.行削除ToolStripMenuItem.PerformClick(), Sub(m) UI.Answer(m, DialogResult.Yes))
         Assert.Equal("00:8001", list.Items(0).Text)
+        ' Deleting the first of the last two rows selects the one left.
+        list.BeginUpdate()
+        For i = list.Items.Count - 1 To 2 Step -1
+            list.Items.RemoveAt(i)
+        Next
+        list.EndUpdate()
+        Pick(list, "00:8001")
+        Modal(Sub() Main.行削除ToolStripMenuItem.PerformClick(), Sub(m) UI.Answer(m, DialogResult.Yes))
+        Assert.Equal("00:8003", Selected(list))
+    End Sub
+
+    <Fact>
+    Public Sub LineEditorKeepsTheThirdOperandByte()
+        Dim list = Listed()
+        Pick(list, "00:8024")
+        Modal(Sub() Main.ToolStripMenuItem_行挿入.PerformClick(),
+              Sub(f)
+                  Dim edit = DirectCast(f, 行編集)
+                  edit.TxtBox_other.Text = "メモ"
+                  edit.Btn_編集.PerformClick()
+                  edit.Close()
+              End Sub)
+        Assert.Equal("00:8024|5C 5C 5C 5C|JML|$5C:5C5C|メモ", Row(list, "00:8024"))
     End Sub
 
     <Fact>
@@ -521,6 +576,11 @@ Public Class DisassemblerTests
         Assert.Equal(Color.Yellow, item.BackColor)
         Main.ToolStripMenuItem_チェック外す.PerformClick()
         Assert.Equal(SystemColors.Window, item.BackColor)
+        ' With no row selected, a click and the entries change nothing.
+        list.SelectedIndices.Clear()
+        UI.Raise(list, "Click", EventArgs.Empty)
+        Main.ToolStripMenuItem_チェック青.PerformClick()
+        Assert.Equal(SystemColors.Window, item.BackColor)
     End Sub
 
     ' ---- Options ----
@@ -550,6 +610,17 @@ Public Class DisassemblerTests
         calc.Txt_入力2.Text = "01"
         calc.Btn_計算.PerformClick()
         Assert.Equal({"80", "1", "1", "0", "0"}, {calc.Txt_結果.Text, calc.Txt_N.Text, calc.Txt_V.Text, calc.Txt_Z.Text, calc.Txt_C.Text})
+        ' Two negatives that wrap to 00 overflow too.
+        calc.Txt_入力1.Text = "80"
+        calc.Txt_入力2.Text = "80"
+        calc.Btn_計算.PerformClick()
+        Assert.Equal({"00", "1", "1"}, {calc.Txt_結果.Text, calc.Txt_V.Text, calc.Txt_C.Text})
+        ' SBC: a positive minus a negative that gives a negative overflows (7F - FE - 1 = 80).
+        calc.RB_SBC.Checked = True
+        calc.Txt_入力1.Text = "7F"
+        calc.Txt_入力2.Text = "FE"
+        calc.Btn_計算.PerformClick()
+        Assert.Equal({"80", "1"}, {calc.Txt_結果.Text, calc.Txt_V.Text})
     End Sub
 
     <Fact>
