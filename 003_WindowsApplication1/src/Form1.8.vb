@@ -12,7 +12,7 @@ Partial Public Class Form1
                     .TopItem = lvItem 'ここで一旦選択項目をリストの一番上に
                     .TopItem = lvItem 'その後、再度移動することで目的の行を一番上に持ってくる
                     .TopItem = lvItem
-                    .TopItem.Selected = True
+                    lvItem.Selected = True
                     .Select()
                 End With
             End If
@@ -240,7 +240,7 @@ Partial Public Class Form1
                         .TopItem = lvItem
                         .TopItem = lvItem
                         .TopItem = lvItem
-                        .TopItem.Selected = True
+                        lvItem.Selected = True
                         .Select()
                     End With
                 End If
@@ -288,7 +288,7 @@ Partial Public Class Form1
                         .TopItem = lvItem
                         .TopItem = lvItem
                         .TopItem = lvItem
-                        .TopItem.Selected = True
+                        lvItem.Selected = True
                         .Select()
                     End With
                 End If
@@ -334,7 +334,7 @@ Partial Public Class Form1
                         .TopItem = lvItem
                         .TopItem = lvItem
                         .TopItem = lvItem
-                        .TopItem.Selected = True
+                        lvItem.Selected = True
                         .Select()
                     End With
                 End If
@@ -380,7 +380,7 @@ Partial Public Class Form1
                         .TopItem = lvItem
                         .TopItem = lvItem
                         .TopItem = lvItem
-                        .TopItem.Selected = True
+                        lvItem.Selected = True
                         .Select()
                     End With
                 End If
@@ -430,7 +430,7 @@ Partial Public Class Form1
                     .TopItem = lvItem
                     .TopItem = lvItem
                     .TopItem = lvItem
-                    .TopItem.Selected = True
+                    lvItem.Selected = True
                     .Select()
                 End With
                 ' Only a positive MSG2 rewrites list_lbl; every caller in this file passes 0.
