@@ -140,6 +140,36 @@ Public Class ListTests
     End Sub
 
     <Fact>
+    Public Sub JumpAndDeleteNearTheEndSelectTheirRows()
+        Dim f = Main()
+        Dirty = True
+        UI.Drop(f, Save("end.dsp", Text.Encoding.GetEncoding(932).GetBytes(
+                        "100|0|0|0|0" & vbCrLf & "L1|L2|L3|L4|" & vbCrLf & "0000|3F 63 00|CALL|$0063|" & vbCrLf &
+                        String.Concat(Enumerable.Range(1, 99).Select(Function(i) Hex(i).PadLeft(4, "0"c) & "|00|NOP||" & vbCrLf)))))
+        f.TabControl1.SelectedIndex = 0
+        Pick(f, "0000")
+        UI.Raise(f.ListView_リスト1_アセンブラ表示, "DoubleClick", EventArgs.Empty)
+        Assert.Equal("0063", Selected(f))
+
+        ' The row editor's delete selects the row that moves up into the deleted one's place.
+        Pick(f, "0062")
+        Dim editor As Form = Nothing
+        UI.WithModal(Sub() f.ToolStripMenuItem_行挿入.PerformClick(),
+                     Sub(d)
+                         If TypeOf d Is Global.WindowsApplication1.行編集 Then
+                             editor = d
+                             CType(d, Global.WindowsApplication1.行編集).Btn_行削除.PerformClick()
+                             d.Close()
+                         Else
+                             Yes(d)
+                         End If
+                     End Sub)
+        editor.Dispose()
+        Assert.Equal(99, f.ListView_リスト1_アセンブラ表示.Items.Count)
+        Assert.Equal("0063", Selected(f))
+    End Sub
+
+    <Fact>
     Public Sub CopiesOneSeveralAndAllLines()
         Dim f = Listed()
         Pick(f, "0200")

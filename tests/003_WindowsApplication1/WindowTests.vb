@@ -11,7 +11,7 @@ Public Class WindowTests
         f.DSPレジスタToolStripMenuItem.PerformClick()
         Dim d = Global.WindowsApplication1.My.MyProject.Forms.DSPレジスタ
         Dim voices = Rows(d.ListView_DSP_x0_x9)
-        Assert.Equal(8, voices.Count)
+        Assert.Equal(10, voices.Count)
         Assert.Equal("x7|GAIN|00[00000000]|00[00000000]|00[00000000]|05[00000101]|00[00000000]|00[00000000]|00[00000000]|00[00000000]", voices(7))
         Assert.Equal({"0C|MVOL-L|7F[01111111]", "1C|MVOL-R|00[00000000]"}, Rows(d.ListView_DSP_xC).Take(2))
         Assert.Equal("4C|KOL|01[00000001]", Rows(d.ListView_DSP_xC)(4))
@@ -51,6 +51,32 @@ Public Class WindowTests
         c.Btn_計算.PerformClick()
         Assert.Equal("30", c.Txt_結果.Text)
         Assert.Equal("00110000", c.Txt_表示3_2進.Text)
+        c.Close()
+    End Sub
+
+    <Fact>
+    Public Sub CalculatorFlagsSignedOverflowAndWrapsProducts()
+        Dim f = Main()
+        f.MenuItem_論理演算計算.PerformClick()
+        Dim c = Global.WindowsApplication1.My.MyProject.Forms.論理演算
+        c.RB_入力_16進数.Checked = True
+        c.RB_ADC.Checked = True
+        c.Txt_入力1.Text = "80"
+        c.Txt_入力2.Text = "80"
+        c.Btn_計算.PerformClick()
+        Assert.Equal({"00", "1"}, {c.Txt_結果.Text, c.Txt_V.Text})
+        c.RB_SBC.Checked = True
+        c.RB_キャリーあり.Checked = True
+        c.Txt_入力1.Text = "7F"
+        c.Txt_入力2.Text = "FF"
+        c.Btn_計算.PerformClick()
+        Assert.Equal({"80", "1"}, {c.Txt_結果.Text, c.Txt_V.Text})
+        c.RB_乗算.Checked = True
+        c.RB_16bit.Checked = True
+        c.Txt_入力1.Text = "FFFF"
+        c.Txt_入力2.Text = "FFFF"
+        Assert.Empty(UI.WithModal(Sub() c.Btn_計算.PerformClick(), Sub(d) UI.Answer(d, DialogResult.OK)))
+        Assert.Equal("0001", c.Txt_結果.Text)
         c.Close()
     End Sub
 
