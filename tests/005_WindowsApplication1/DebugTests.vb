@@ -50,7 +50,7 @@ Public Class DebugTests
         Dim log = Rows(d.ListView_デバッグログ)
         Assert.Equal("6000|SEI |I = 1|00|00|00|FF|00100100[24]", log(0))
         Assert.Equal("6004|STA $2000|$10 -> $2000|10|00|00|FF|00100100[24]", log(3))
-        Assert.Equal("-|-|b7-0:VBL On NMI Ena|-|-|-|-|-", log(4))
+        Assert.Equal("-|-|b7-0:VBL On NMI dis|-|-|-|-|-", log(4))
         Assert.Equal("600A|JSR $6020|$6020|10|FF|00|FD|10100100[A4]", log(13))
         Assert.Equal("600D|JSR $E1F8|$E1F8|90|FF|00|FD|10100100[A4]", log(18))
         Assert.Equal("E1FA|RTS ||00|FF|00|FF|00100110[26]", log(20))
