@@ -59,6 +59,14 @@ Public Class DebugTests
         Steps(d, "150")
         Assert.Equal("100", d.TextBox_ステップ.Text)
         Assert.Equal(log.Count + 100, d.ListView_デバッグログ.Items.Count)
+
+        ' With no row selected, step, skip and NMI do nothing.
+        f.ListView_リスト2_アセンブラ表示.SelectedItems.Clear()
+        d.ComboBox_割込み.SelectedIndex = 1
+        For Each b In {d.Button_ステップ, d.Button_スキップ, d.Button_割込み}
+            b.PerformClick()
+        Next
+        Assert.Equal(log.Count + 100, d.ListView_デバッグログ.Items.Count)
         d.Button_終了.PerformClick()
         Assert.False(d.Button_ステップ.Enabled)
     End Sub

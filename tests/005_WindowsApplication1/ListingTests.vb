@@ -1,3 +1,5 @@
+Imports System.IO
+Imports System.Text
 Imports Xunit
 
 Public Class ListingTests
@@ -36,6 +38,31 @@ Public Class ListingTests
         f.Button_coldstart.PerformClick()
         Assert.Equal("7000|00|BRK||", Row(f.ListView_リスト2_アセンブラ表示, "7000"))
         Assert.Equal(3, log.Items.Count)
+    End Sub
+
+    <Fact>
+    Public Sub FilesPastDFFFAreCutAndSkipTheSameBytesEachTime()
+        ' Game SLR; the boot file VECTORS loads at $E001 and SUB-PRG at $DFFE.
+        Dim d = Images.FdsSide()
+        Encoding.ASCII.GetBytes("SLR").CopyTo(d, &H10)
+        For Each load In {New Object() {"VECTORS", &H1, &HE0}, New Object() {"SUB-PRG", &HFE, &HDF}}
+            Dim at = Encoding.ASCII.GetString(d).IndexOf(CStr(load(0))) + 8
+            d(at) = CByte(load(1)) : d(at + 1) = CByte(load(2))
+        Next
+        Dim target = Path.Combine(Images.Folder, "slr.fds")
+        File.WriteAllBytes(target, d)
+        Dim f = Main()
+        Dirty = True
+        UI.WithModal(Sub() UI.Drop(f, target), AddressOf Yes)
+        f.Button_coldstart.PerformClick()
+        Dim log = Global.WindowsApplication1.My.MyProject.Forms.ブロック3_逆アセログ.ListView_ブロック3逆アセログ
+        Assert.Equal("1-A|01|01|VECTORS |E001 - E000|000A|PRG|COLD START", Cells(log.Items(1)))
+
+        f.CmbBox_ROM.SelectedIndex = 4
+        f.Button_アセンブラ表示.PerformClick()
+        f.Button_アセンブラ表示.PerformClick()
+        Assert.Equal("DFFF|60|RTS||", Row(f.ListView_リスト2_アセンブラ表示, "DFFF"))
+        Assert.Equal("1-A|03|05|SUB-PRG |DFFE - DFFF|0004|PRG|先頭 $0002空読み", Cells(log.Items(log.Items.Count - 1)))
     End Sub
 
     <Fact>
