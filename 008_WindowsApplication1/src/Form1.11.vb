@@ -466,7 +466,7 @@ Partial Public Class Form1
                 Dim Linetop As Integer = item.Index
                 list.EnsureVisible(list.Items.Count - 1)
                 If (list.Items.Count - 41) < Linetop Then
-                    list.EnsureVisible(list.Items.Count - 40)
+                    list.EnsureVisible(Math.Max(0, list.Items.Count - 40))
                 Else
                     list.TopItem = item
                     list.TopItem = item
