@@ -156,6 +156,12 @@ Public Class GBTests
         list.Items(4).Selected = True
         detail.Button5.PerformClick()
         Assert.StartsWith("■JR $0009" & vbCrLf & "「$0009」にジャンプします。", detail.Txt_ニーモニック詳細.Text)
+        ' With no line selected, ↓ ↑ and 表示 leave the text as it is.
+        list.SelectedItems.Clear()
+        For Each b In {detail.Button3, detail.Button4, detail.Button5}
+            b.PerformClick()
+        Next
+        Assert.StartsWith("■JR $0009", detail.Txt_ニーモニック詳細.Text)
         detail.Button1.PerformClick()
         detail.Button2.PerformClick()
         Assert.True(Forms.論理演算.Visible AndAlso Forms.参考資料.Visible)
@@ -229,6 +235,9 @@ Public Class GBTests
         Assert.Equal("03", run(calc.RB_RLC, "81", "").Split(" "c)(0))
         Assert.Equal("00 0 1 1 0 0 1", run(calc.RB_ADD, "FF", "01"))
         Assert.Equal("F0 1 0 0 0 1 1", run(calc.RB_SUB, "10", "20"))
+        ' V is the signed overflow: 80 + 80 and 7F - FF overflow.
+        Assert.Equal("00 0 1 0 1 0 1", run(calc.RB_ADD, "80", "80"))
+        Assert.Equal("80 1 0 0 1 1 1", run(calc.RB_SUB, "7F", "FF"))
         ' SWAP: Z from the result, N H C cleared; S and P do not exist for it.
         Assert.Equal("0F - 0 0 - 0 0", run(calc.RB_SWAP, "F0", ""))
         Assert.Equal("00 - 1 0 - 0 0", run(calc.RB_SWAP, "00", ""))
