@@ -237,6 +237,10 @@ Public Class JobTests
         Assert.Equal({"000012|CALL 0093", "000025|CALL 6000"}, Search(f, f.RadioButton_CALL別1000単位))
         f.NumericUpDown_CALL別1000単位.Value = 1
         Assert.Equal({"なし|CALL"}, Search(f, f.RadioButton_CALL別1000単位))
+        ' 重削 (checked from the start) lists a second CALL $0093 no more.
+        Put(f.ArDataPCE, &H30, &HCD, &H93, 0)
+        f.NumericUpDown_CALL別1000単位.Value = 0
+        Assert.Equal({"000012|CALL 0093", "000025|CALL 6000"}, Search(f, f.RadioButton_CALL別1000単位))
     End Sub
 
     <Fact>
@@ -332,6 +336,11 @@ Public Class JobTests
         UI.WithModal(Sub() f.行削除ToolStripMenuItem.PerformClick(), Sub(d) UI.Answer(d, DialogResult.Yes))
         Assert.Equal("4022", Selected(list))
         Assert.Null(list.FindItemWithText("4020"))
+        ' Deleting the row before the last selects the last row, which moved up into its place.
+        Dim last = list.Items(list.Items.Count - 1).Text
+        list.Items(list.Items.Count - 2).Selected = True
+        UI.WithModal(Sub() f.行削除ToolStripMenuItem.PerformClick(), Sub(d) UI.Answer(d, DialogResult.Yes))
+        Assert.Equal(last, Selected(list))
     End Sub
 
     <Fact>
@@ -372,6 +381,12 @@ Public Class JobTests
         Assert.Equal(Color.LimeGreen, f.ListView_リスト1_アセンブラ表示.SelectedItems(0).BackColor)
         f.ToolStripMenuItem_チェック外す.PerformClick()
         Assert.Equal(SystemColors.Window, f.ListView_リスト1_アセンブラ表示.SelectedItems(0).BackColor)
+        ' With no row selected, a colour or the M1 marker does nothing.
+        Dim marked = f.TextBox_リスト1_マーキング1.Text
+        f.ListView_リスト1_アセンブラ表示.SelectedItems.Clear()
+        f.ToolStripMenuItem_チェック赤.PerformClick()
+        f.ToolStripMenuItem_M1.PerformClick()
+        Assert.Equal(marked, f.TextBox_リスト1_マーキング1.Text)
     End Sub
 
     <Fact>
@@ -461,6 +476,14 @@ Public Class JobTests
         calc.Btn_計算.PerformClick()
         Assert.Equal({"00", "0", "1", "1", "1", "0", "0"},
                      {calc.Txt_結果.Text, calc.Txt_7BIT_S.Text, calc.Txt_6BIT_Z.Text, calc.Txt_4BIT_H.Text, calc.Txt_2BIT_P.Text, calc.Txt_1BIT_N.Text, calc.Txt_0BIT_C.Text})
+        ' P/V is the signed overflow: 80 + 80 and 7F - FF overflow.
+        For Each c In {({"80", "80", "00"}, calc.RB_ADD), ({"7F", "FF", "80"}, calc.RB_SUB)}
+            c.Item2.Checked = True
+            calc.Txt_入力1.Text = c.Item1(0)
+            calc.Txt_入力2.Text = c.Item1(1)
+            calc.Btn_計算.PerformClick()
+            Assert.Equal({c.Item1(2), "1"}, {calc.Txt_結果.Text, calc.Txt_2BIT_P.Text})
+        Next
         calc.Close()
     End Sub
 
