@@ -68,10 +68,13 @@ Public Class FormTests
         Dirty = True
         Dim p = Prg()
         Put(p, &H6040, "20 00 C0 20 00 C0 20 10 E0")
+        Put(p, &H40, "20 00 C0 20 00 C0 20 10 E0")
         UI.Drop(f, Nes("guess.nes", 4, p))
         f.MenuItem_メモリマップ推測.PerformClick()
         Dim g = Global.WindowsApplication1.My.MyProject.Forms.メモリマップ推測
         g.Btn_推測開始.PerformClick()
+        ' A bank that calls nothing names no second window, whatever the bank before it named.
+        Assert.Equal("$02000-03FFF|?|", Cells(g.ListView_メモリマップ.Items(1)))
         Assert.Equal({"$06000-07FFF|$C000-DFFF|$E000-FFFF"}, g.ListView_メモリマップ.Items.Cast(Of ListViewItem).Skip(3).Select(Function(i) Cells(i)))
         g.RB_16K.Checked = True
         g.Btn_推測開始.PerformClick()
