@@ -176,6 +176,33 @@ Public Class ListingTests
         Assert.StartsWith("行削除:「E001」を削除しますか？", seen.Single())
         Assert.Equal({"E000", "E003"}, list.Items.Cast(Of ListViewItem).Take(2).Select(Function(i) i.Text))
         Assert.Equal("E003", list.SelectedItems(0).Text)
+        ' The line after the deleted one is selected, also when it is the last line.
+        list.Items(list.Items.Count - 2).Selected = True
+        Dim last = list.Items(list.Items.Count - 1)
+        Modal(Sub() f.行削除ToolStripMenuItem.PerformClick(), Sub(d) UI.Answer(d, DialogResult.Yes))
+        Assert.Same(last, list.SelectedItems(0))
+    End Sub
+
+    <Fact>
+    Public Sub MarksNeedASelectedLine()
+        Dim f = Listed()
+        Dim list = Pick("E003")
+        list.SelectedItems.Clear()
+        f.ToolStripMenuItem_M1.PerformClick()
+        f.ToolStripMenuItem_M2.PerformClick()
+        Assert.Equal({"", ""}, {f.TextBox_リスト6_マーキング1.Text, f.TextBox_リスト6_マーキング2.Text})
+    End Sub
+
+    <Fact>
+    Public Sub BackSelectsAMarkNearTheEnd()
+        Dim f = Listed()
+        Dim list = Pick("E000")
+        Dim last = list.Items(list.Items.Count - 1)
+        last.Selected = True
+        f.ToolStripMenuItem_M2.PerformClick()
+        Pick("E000")
+        f.Button_リスト6_マーキング戻る2.PerformClick()
+        Assert.Same(last, list.SelectedItems(0))
     End Sub
 
     <Fact>

@@ -71,6 +71,13 @@ Public Class SearchTests
         Assert.Equal({"000017|E000"}, Search(f.RadioButton_CALL別1000単位))
         f.NumericUpDown_CALL別1000単位.Value = 2
         Assert.Equal({"なし|JMP"}, Search(f.RadioButton_CALL別1000単位))
+        ' Each target once: $0000 is no repeat of the one found at offset 000000.
+        Dim b = Banks(1)
+        b(0) = &H20 : b(1) = &H34 : b(2) = &H12 : b(3) = &H20 : b(4) = 0 : b(5) = 0
+        UI.Drop(f, Write("targets.pce", b))
+        f.ComboBox_CALL別1000単位.SelectedIndex = 0
+        f.NumericUpDown_CALL別1000単位.Value = 0
+        Assert.Equal({"000000|1234", "000003|0000"}, Search(f.RadioButton_CALL別1000単位))
     End Sub
 
     <Fact>
