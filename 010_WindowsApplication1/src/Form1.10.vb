@@ -934,9 +934,9 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub 選択リストコピーToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 選択リストコピーToolStripMenuItem.Click
 
-        リスト判定()
+        list = リスト(TabControl1.SelectedIndex)
 
-        If リスト表示 = False Then
+        If list.Items.Count = 0 Then
 
             Return
 

@@ -106,11 +106,11 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' The tab index is used directly as the index into リスト, so tab order must match the order of
-    ''' the list array. When the list is empty, list keeps its earlier value.
+    ''' the list array. When the list is empty or has no selected row, list keeps its earlier value.
     ''' </summary>
-    Public Sub リスト判定()   'リストの中身が無いなら中止
+    Public Sub リスト判定()   'リストの中身が無いか未選択なら中止
         リスト表示 = True
-        If リスト(TabControl1.SelectedIndex).Items.Count = 0 Then
+        If リスト(TabControl1.SelectedIndex).SelectedItems.Count = 0 Then
             リスト表示 = False
         Else
             list = リスト(TabControl1.SelectedIndex)

@@ -567,8 +567,7 @@ Partial Public Class Form1
         Dim cAddr As String
         Dim item As New ListViewItem
 
-        ' Precondition: a row is selected, because SelectedItems(0) throws when nothing is
-        ' selected. Only the first selected row is used.
+        ' リスト判定 has made sure a row is selected. Only the first selected row is used.
         item = list.SelectedItems(0)  '選択されている項目(複数選択可の場合はcollectionで返される)
         ' The target searched for is the row's address plus offset, which is 0 to 6 depending on
         ' the clicked menu item.
@@ -741,7 +740,7 @@ Partial Public Class Form1
 
     '選択中リストのアドレスを分岐元を検索
     Sub 分岐検索()
-        ' Any exception in the branch search, such as no selected row or address text that is not
+        ' Any exception in the branch search, such as address text that is not
         ' hex, ends it with the ERR50 message.
         Try
 
