@@ -190,7 +190,12 @@ Public Class ListingTests
         list.SelectedItems.Clear()
         f.ToolStripMenuItem_M1.PerformClick()
         f.ToolStripMenuItem_M2.PerformClick()
+        f.ToolStripMenuItem_チェック赤.PerformClick()
+        f.行削除ToolStripMenuItem.PerformClick()
         Assert.Equal({"", ""}, {f.TextBox_リスト6_マーキング1.Text, f.TextBox_リスト6_マーキング2.Text})
+        ' Copying the whole list needs no selected line.
+        f.選択リストコピーToolStripMenuItem.PerformClick()
+        Assert.Equal(list.Items.Count, Clipboard.GetText().Split({vbCrLf}, StringSplitOptions.RemoveEmptyEntries).Length)
     End Sub
 
     <Fact>
