@@ -25,7 +25,7 @@ Partial Public Class Form1
                     ' top row. Example: with 500 rows, a hit at row 470 keeps the view from row
                     ' 460 onward.
                     If AK > list.Items.Count - 41 Then
-                        list.EnsureVisible(list.Items.Count - 40)
+                        list.EnsureVisible(Math.Max(0, list.Items.Count - 40))
                     Else
                         list.TopItem = ARI
                         list.TopItem = ARI
@@ -64,7 +64,7 @@ Partial Public Class Form1
                     Dim AK As Integer = ARI.Index
                     list.EnsureVisible(list.Items.Count - 1)
                     If AK > list.Items.Count - 41 Then
-                        list.EnsureVisible(list.Items.Count - 40)
+                        list.EnsureVisible(Math.Max(0, list.Items.Count - 40))
                     Else
                         list.TopItem = ARI
                         list.TopItem = ARI
@@ -101,7 +101,7 @@ Partial Public Class Form1
                     Dim AK As Integer = ARI.Index
                     list.EnsureVisible(list.Items.Count - 1)
                     If AK > list.Items.Count - 41 Then
-                        list.EnsureVisible(list.Items.Count - 40)
+                        list.EnsureVisible(Math.Max(0, list.Items.Count - 40))
                     Else
                         list.TopItem = ARI
                         list.TopItem = ARI
