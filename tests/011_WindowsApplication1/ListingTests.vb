@@ -53,6 +53,10 @@ Public Class ListingTests
         Assert.Equal("0800", list.TopItem.Text)
         form.Button_CL_BM1.PerformClick()
         Assert.Equal({"0030"}, form.ComboBox_BM1.Items.Cast(Of String))
+        ' With no entry chosen, CL removes nothing.
+        form.ComboBox_BM1.SelectedIndex = -1
+        form.Button_CL_BM1.PerformClick()
+        Assert.Equal({"0030"}, form.ComboBox_BM1.Items.Cast(Of String))
         form.Button_TCL_BM1.PerformClick()
         Assert.Equal("", form.TextBox_BM1.Text)
         form.Close()
@@ -113,6 +117,11 @@ Public Class ListingTests
         Dim form = Listed(Save(Image(8192, 0, Program), "find.sms"))
         Dim list = form.ListView_リスト1_アセンブラ表示
         form.CheckBox_検索毎にクリア.Checked = True
+        ' Opened with no row selected, the window comes up with empty boxes.
+        form.TSM_リスト内検索.PerformClick()
+        Assert.Equal("", WindowsApplication1.My.MyProject.Forms.リスト内検索.TextBox_MNEM2.Text)
+        WindowsApplication1.My.MyProject.Forms.リスト内検索.Close()
+
         Pick(list, "000C")
         form.TSM_リスト内検索.PerformClick()
         Dim find = WindowsApplication1.My.MyProject.Forms.リスト内検索
@@ -174,12 +183,23 @@ Public Class ListingTests
         UI.WithModal(Sub() edit.Btn_行削除.PerformClick(), Sub(f) UI.Answer(f, DialogResult.Yes))
         Assert.Equal("0031|00|NOP||", Rows(list)(20))
         Assert.Equal("0031", edit.TxtBox_add.Text)
+
+        ' DD 34 d: the displacement is the third byte.
+        edit.TxtBox_OPC.Text = "DD"
+        edit.TxtBox_OPR1.Text = "34"
+        edit.TxtBox_OPR2.Text = "05"
+        Assert.Equal("(IX+05)", edit.TxtBox_mne2.Text)
         edit.Close()
 
         ' Context 削除 asks, then removes the row.
         Pick(list, "0000")
         Dim shown = UI.WithModal(Sub() form.行削除ToolStripMenuItem.PerformClick(), Sub(f) UI.Answer(f, DialogResult.Yes))
         Assert.Equal("行削除:「0000」を削除しますか？|Yes|No", shown.Single())
+        Assert.Equal("0002", list.Items(0).Text)
+
+        ' With no row selected, 削除 does nothing.
+        list.SelectedItems.Clear()
+        form.行削除ToolStripMenuItem.PerformClick()
         Assert.Equal("0002", list.Items(0).Text)
         form.Close()
     End Sub

@@ -64,6 +64,19 @@ Public Class SearchTests
     End Sub
 
     <Fact>
+    Public Sub CallSearchWithoutDuplicatesListsATargetOnce()
+        Dim form = Listed(Save(Image(8192, 0, Program, &H40, New Byte() {&HCD, &H30, 0}), "twice.sms"))
+        form.CheckBox_検索毎にクリア.Checked = True
+        form.RadioButton_CALL別1000単位.Checked = True
+        form.ComboBox_CALL別1000単位.SelectedIndex = 0
+        form.NumericUpDown_CALL別1000単位.Value = 0
+        form.CheckBox_CALL別1000単位_重複.Checked = True
+        form.Button_ROM検索.PerformClick()
+        Assert.Equal({"00000C|CALL 0030"}, Hits(form))
+        form.Close()
+    End Sub
+
+    <Fact>
     Public Sub CodeSearchWithoutAnOperandOnlyWarns()
         Dim form = Listed(Save(Image(8192, 0, Program), "search.sms"))
         form.RadioButton_コードデータ.Checked = True

@@ -76,6 +76,12 @@ Public Class WindowTests
         calc.Txt_入力2.Text = "3C"
         calc.Btn_計算.PerformClick()
         Assert.Equal({"30", "0", "0", "1", "1", "0", "0"}, {calc.Txt_結果.Text, calc.Txt_7BIT_S.Text, calc.Txt_6BIT_Z.Text, calc.Txt_4BIT_H.Text, calc.Txt_2BIT_P.Text, calc.Txt_1BIT_N.Text, calc.Txt_0BIT_C.Text})
+        ' Two negatives give a positive: V is set.
+        calc.RB_ADD.Checked = True
+        calc.Txt_入力1.Text = "80"
+        calc.Txt_入力2.Text = "80"
+        calc.Btn_計算.PerformClick()
+        Assert.Equal({"00", "1", "1"}, {calc.Txt_結果.Text, calc.Txt_2BIT_P.Text, calc.Txt_0BIT_C.Text})
         calc.Close()
         form.Close()
     End Sub
@@ -87,6 +93,10 @@ Public Class WindowTests
         UI.Drop(form, Save(Image(81920, &H100, New Byte() {&H3E, 3, &H32, &HFF, &HFF, &H3E, 1, &H32, &HFE, &HFF}), "map.sms"))
         form.MenuItem_メモリパップ推測.PerformClick()
         Dim map = WindowsApplication1.My.MyProject.Forms.メモリマップ解析
+        map.Button1.PerformClick()
+        Assert.Equal({"ROM  4000-7FFF|[01] 04000-07FFF|1", "ROM  8000-BFFF|[03] 0C000-0FFFF|1"}, Rows(map.ListView_メモリマップ))
+        ' An image whose last byte is &H32 is scanned to its end.
+        UI.Drop(form, Save(Image(81920, &H100, New Byte() {&H3E, 3, &H32, &HFF, &HFF, &H3E, 1, &H32, &HFE, &HFF}, 81919, New Byte() {&H32}), "map32.sms"))
         map.Button1.PerformClick()
         Assert.Equal({"ROM  4000-7FFF|[01] 04000-07FFF|1", "ROM  8000-BFFF|[03] 0C000-0FFFF|1"}, Rows(map.ListView_メモリマップ))
         map.Close()
