@@ -710,6 +710,7 @@ Partial Public Class Form1
     '*****************************************
     Private Sub ToolStripMenuItem_M1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem_M1.Click
         Dim iTM As New ListViewItem
+        If リスト(TabControl1.SelectedIndex).SelectedItems.Count = 0 Then Exit Sub
         If TabControl1.SelectedIndex = 0 Then
             If ListView_リスト1_アセンブラ表示.Items.Count <> 0 Then
                 iTM = ListView_リスト1_アセンブラ表示.SelectedItems(0)
@@ -765,6 +766,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub ToolStripMenuItem_M2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem_M2.Click
         Dim iTM As New ListViewItem
+        If リスト(TabControl1.SelectedIndex).SelectedItems.Count = 0 Then Exit Sub
         If TabControl1.SelectedIndex = 0 Then
             If ListView_リスト1_アセンブラ表示.Items.Count <> 0 Then
                 iTM = ListView_リスト1_アセンブラ表示.SelectedItems(0)
