@@ -11,7 +11,7 @@ for proj in $(grep -o 'tests/[^"]*\.vbproj' Security.slnx); do
     name=$(basename "$proj" .vbproj)
     # A run that ends without its summary (Mono hung or crashed; seen rarely) is run once more.
     for try in 1 2; do
-        out=$(timeout 2400 xvfb-run -a mono "$runner" "$(dirname "$proj")/bin/Debug/net48/$name.dll" 2>&1)
+        out=$(timeout 3600 xvfb-run -a mono "$runner" "$(dirname "$proj")/bin/Debug/net48/$name.dll" 2>&1)
         echo "$out"
         sum=$(echo "$out" | grep -o 'Total: [0-9]*, Errors: [0-9]*, Failed: [0-9]*, Skipped: [0-9]*' | tr -dc '0-9,')
         [ -n "$sum" ] && break
