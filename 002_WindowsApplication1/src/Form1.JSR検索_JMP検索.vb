@@ -506,8 +506,21 @@ Partial Public Class Form1
     End Function
 
     ''' <summary>
+    ''' The in-bank address that the JMP (&amp;H4C) or BRL (&amp;H82) at data goes to. JMP holds it as
+    ''' its operand. BRL holds a signed displacement from the next line, so it is added to address +
+    ''' 3, where address is data's place as the results list shows it (only its low 16 bits count).
+    ''' Example: 82 15 FF listed at 8100 goes to 8018.
+    ''' </summary>
+    Function jump_target(ByVal data As Int32, ByVal address As Integer) As Integer
+        jump_target = ArDataPCE(data + 1) + ArDataPCE(data + 2) * 256
+        If ArDataPCE(data) = &H82 Then
+            jump_target = (address + 3 + jump_target) And &HFFFF
+        End If
+    End Function
+
+    ''' <summary>
     ''' Same flow, layouts and reporting as JSR検索, but it matches JMP (&amp;H4C) and BRL (&amp;H82)
-    ''' with a two-byte operand, and JML (&amp;H5C) with a bank byte.
+    ''' by the address they go to (jump_target), and JML (&amp;H5C) with a bank byte.
     ''' </summary>
     Sub JMP検索()
 
@@ -555,11 +568,10 @@ Partial Public Class Form1
             '【LOROM】
             For X = 0 To ArDataPCE.Length - 4
 
-                ' The opcode is tested in its own If, so the operand bytes are compared only when
-                ' it is &H4C or &H82.
+                ' The opcode is tested in its own If, so the target is worked out only when it is
+                ' &H4C or &H82.
                 If ArDataPCE(X) = &H4C Or ArDataPCE(X) = &H82 Then
-                    If ArDataPCE(X + 1) = JSR_addr_H And _
-                    ArDataPCE(X + 2) = JSR_addr_L Then
+                    If jump_target(X, X Or &H8000) = JSR_bank Then
                         見つかった = True
                         TMP_TEXT = jump_name(X) & bank_8
                         検索結果表示_連続スキップ(X, File_PC, TMP_TEXT)
@@ -595,8 +607,7 @@ Partial Public Class Form1
                 For X = &H8000 To 65532
 
                     If ArDataPCE(Q + X) = &H4C Or ArDataPCE(Q + X) = &H82 Then
-                        If ArDataPCE(Q + X + 1) = JSR_addr_H And _
-                        ArDataPCE(Q + X + 2) = JSR_addr_L Then
+                        If jump_target(Q + X, Q + X) = JSR_bank Then
                             見つかった = True
                             TMP_TEXT = jump_name(Q + X) & bank_8
                             検索結果表示(Q + X, File_PC, TMP_TEXT)
@@ -611,8 +622,7 @@ Partial Public Class Form1
                 ' Whole-image pass with File_SNES; it repeats any upper-half hits the PC pass
                 ' already found.
                 If ArDataPCE(X) = &H4C Or ArDataPCE(X) = &H82 Then
-                    If ArDataPCE(X + 1) = JSR_addr_H And _
-                    ArDataPCE(X + 2) = JSR_addr_L Then
+                    If jump_target(X, X) = JSR_bank Then
                         見つかった = True
                         TMP_TEXT = jump_name(X) & bank_8
                         検索結果表示(X, File_SNES, TMP_TEXT)
@@ -661,8 +671,7 @@ Partial Public Class Form1
 
                 ' First half reported with File_PC; the second-half loop below uses File_PC + 64.
                 If ArDataPCE(X) = &H4C Or ArDataPCE(X) = &H82 Then
-                    If ArDataPCE(X + 1) = JSR_addr_H And _
-                    ArDataPCE(X + 2) = JSR_addr_L Then
+                    If jump_target(X, X Or &H8000) = JSR_bank Then
                         見つかった = True
                         TMP_TEXT = jump_name(X) & bank_8
                         検索結果表示_連続スキップ(X, File_PC, TMP_TEXT)
@@ -674,8 +683,7 @@ Partial Public Class Form1
             '後半部分はスキップ数を変えてコメント
             For X = ArDataPCE.Length / 2 To ArDataPCE.Length - 4
                 If ArDataPCE(X) = &H4C Or ArDataPCE(X) = &H82 Then
-                    If ArDataPCE(X + 1) = JSR_addr_H And _
-                    ArDataPCE(X + 2) = JSR_addr_L Then
+                    If jump_target(X, X Or &H8000) = JSR_bank Then
                         見つかった = True
                         TMP_TEXT = jump_name(X) & bank_8
                         検索結果表示_連続スキップ(X, File_PC + 64, TMP_TEXT)
@@ -721,8 +729,7 @@ Partial Public Class Form1
             For X = 0 To ArDataPCE.Length - 4
 
                 If ArDataPCE(X) = &H4C Or ArDataPCE(X) = &H82 Then
-                    If ArDataPCE(X + 1) = JSR_addr_H And _
-                    ArDataPCE(X + 2) = JSR_addr_L Then
+                    If jump_target(X, X) = JSR_bank Then
                         見つかった = True
                         TMP_TEXT = jump_name(X) & bank_8
                         検索結果表示(X, File_PC, TMP_TEXT)
@@ -755,8 +762,7 @@ Partial Public Class Form1
             For X = 0 To ArDataPCE.Length - 4
 
                 If ArDataPCE(X) = &H4C Or ArDataPCE(X) = &H82 Then
-                    If ArDataPCE(X + 1) = JSR_addr_H And _
-                    ArDataPCE(X + 2) = JSR_addr_L Then
+                    If jump_target(X, X) = JSR_bank Then
                         見つかった = True
 
                         TMP_TEXT = jump_name(X) & bank_8
@@ -800,8 +806,7 @@ Partial Public Class Form1
                     For X = &H8000 To 65532
 
                         If ArDataPCE(bank_Q + X) = &H4C Or ArDataPCE(bank_Q + X) = &H82 Then
-                            If ArDataPCE(bank_Q + X + 1) = JSR_addr_H And _
-                            ArDataPCE(bank_Q + X + 2) = JSR_addr_L Then
+                            If jump_target(bank_Q + X, bank_Q + X) = JSR_bank Then
                                 見つかった = True
                                 TMP_TEXT = jump_name(bank_Q + X) & bank_8
                                 検索結果表示(bank_Q + X, File_PC + bank_ex, TMP_TEXT)
@@ -821,8 +826,7 @@ Partial Public Class Form1
             For X = 0 To ArDataPCE.Length - 4
 
                 If ArDataPCE(X) = &H4C Or ArDataPCE(X) = &H82 Then
-                    If ArDataPCE(X + 1) = JSR_addr_H And _
-                    ArDataPCE(X + 2) = JSR_addr_L Then
+                    If jump_target(X, X) = JSR_bank Then
                         見つかった = True
                         TMP_TEXT = jump_name(X) & bank_8
                         検索結果表示_ROM(X, 0, TMP_TEXT)
@@ -879,8 +883,7 @@ Partial Public Class Form1
             For X = 0 To ArDataPCE.Length / 2 - 3
 
                 If ArDataPCE(X) = &H4C Or ArDataPCE(X) = &H82 Then
-                    If ArDataPCE(X + 1) = JSR_addr_H And _
-                    ArDataPCE(X + 2) = JSR_addr_L Then
+                    If jump_target(X, X) = JSR_bank Then
                         見つかった = True
                         TMP_TEXT = jump_name(X) & bank_8
                         検索結果表示(X, 64, TMP_TEXT)
@@ -890,8 +893,7 @@ Partial Public Class Form1
 
             For X = ArDataPCE.Length / 2 To ArDataPCE.Length - 4
                 If ArDataPCE(X) = &H4C Or ArDataPCE(X) = &H82 Then
-                    If ArDataPCE(X + 1) = JSR_addr_H And _
-                    ArDataPCE(X + 2) = JSR_addr_L Then
+                    If jump_target(X, X) = JSR_bank Then
                         見つかった = True
                         TMP_TEXT = jump_name(X) & bank_8
                         検索結果表示(X, 128, TMP_TEXT)

@@ -423,6 +423,18 @@ Public Class DisassemblerTests
         Main.ToolStripMenuItem_分岐_1.PerformClick()
         Assert.Equal({"00:8022|BRA 0:8018"}, Results())
         Assert.Equal({"JSR/JSL元検索:「$00:8019」のJSR/JSL元はありません。"}, Messages(Sub() Main.ToolStripMenuItem_JSR_2.PerformClick()))
+
+        ' BRL holds a displacement from its next line: 82 15 FF at 00:8100 goes to 8018, and
+        ' 82 18 80 at 00:8200 goes to 021B.
+        Dim image = Images.Image(&H40000, &H7FC0, &H20)
+        Array.Copy(New Byte() {&H82, &H15, &HFF}, 0, image, &H100, 3)
+        Array.Copy(New Byte() {&H82, &H18, &H80}, 0, image, &H200, 3)
+        Open("brl.sfc", image)
+        Main.Button_アセンブラ表示_LOROM.PerformClick()
+        Pick(Main.リストビュー(0), "00:8018")
+        Main.Button_ROM検索_クリア.PerformClick()
+        Main.ToolStripMenuItem_JMP_1.PerformClick()
+        Assert.Equal({"00:8013|JMP 8018", "00:8100|BRL 8018", "08:8013|JMP 8018"}, Results().Take(3))
     End Sub
 
     <Fact>
