@@ -1085,9 +1085,9 @@ Public Class Form1
     End Sub
 
     Private Sub TextBox_KeyPress(sender As Object, e As KeyPressEventArgs) Handles RichTextBox_HES_E.KeyPress
-        ' Only digits and backspace get through typing. Pasted text skips this check, which is why
-        ' the edit button checks every line again.
-        If (e.KeyChar < "0"c Or e.KeyChar > "9"c) And e.KeyChar <> vbBack Then
+        ' Only digits, backspace and Enter (one song number a line) get through typing. Pasted text
+        ' skips this check, which is why the edit button checks every line again.
+        If (e.KeyChar < "0"c Or e.KeyChar > "9"c) And e.KeyChar <> vbBack And e.KeyChar <> vbCr Then
             e.Handled = True
         End If
     End Sub

@@ -179,6 +179,12 @@ Public Class PcTests
         Assert.StartsWith("S-Noエラー:トラック2が使用可能[S-No]ではありません。(1-3まで)", refused("1" & vbLf & "4"))
         Assert.StartsWith("入力エラー:トラック2が入力されていません。", refused("1" & vbLf & vbLf & "2"))
         Assert.StartsWith("数値エラー:トラック1が数値ではありません。", refused("x"))
+        ' Typing lets digits and Enter (a new line for the next track) through, and no letter.
+        Dim keys = {"3"c, ChrW(13), "x"c}.Select(Function(c) New KeyPressEventArgs(c)).ToArray()
+        For Each key In keys
+            UI.Raise(f.RichTextBox_HES_E, "KeyPress", key)
+        Next
+        Assert.Equal({False, False, True}, keys.Select(Function(k) k.Handled))
 
         Dim saved = IO.Path.Combine(Dir, "order (S-No編集).hes")
         IO.File.Delete(saved)
