@@ -77,7 +77,7 @@ Public Class メモリマップ解析
 
             ' cnt1 starts at 0 and advances by the chunk size after each pass, so it is always the
             ' current chunk's start offset.
-            For cnt3 = 0 To (Form1.ArDataPCE.Length / &H2000) - 1
+            For cnt3 = 0 To (Form1.ArDataPCE.Length \ &H2000) - 1
 
                 str1 = ""
                 str2 = ""
