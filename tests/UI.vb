@@ -68,6 +68,15 @@ Public Module UI
         ok.PerformClick()
     End Sub
 
+    ''' <summary>Hides a window's progress bars and returns the window. Mono repaints a bar at each
+    ''' step of a listing, which took most of the tests' time; no test reads a bar.</summary>
+    Public Function NoProgress(Of T As Control)(window As T) As T
+        For Each bar In Controls(window).OfType(Of ProgressBar)()
+            bar.Visible = False
+        Next
+        Return window
+    End Function
+
     ''' <summary>A list row as its columns joined by "|".</summary>
     Public Function Cells(item As ListViewItem) As String
         Return String.Join("|", item.SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(s) s.Text))

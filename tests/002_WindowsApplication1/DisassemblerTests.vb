@@ -5,7 +5,7 @@ Imports WindowsApplication1
 Public Class DisassemblerTests
     Implements IDisposable
 
-    Private ReadOnly Main As Form1 = Global.WindowsApplication1.My.MyProject.Forms.Form1
+    Private ReadOnly Main As Form1 = UI.NoProgress(Global.WindowsApplication1.My.MyProject.Forms.Form1)
 
     ''' <summary>The code of Images.Code as the listing shows it: bytes, mnemonic, operand, remark.</summary>
     Private Shared ReadOnly Decoded As String() = {

@@ -14,7 +14,7 @@ Public Class SaveTests
                          If TypeOf top Is Global.WindowsApplication1.保存 Then
                              If clicked Then Return
                              clicked = True
-                             Dim s = CType(top, Global.WindowsApplication1.保存)
+                             Dim s = UI.NoProgress(CType(top, Global.WindowsApplication1.保存))
                              If dsp Then s.RB_dsp形式.Checked = True Else s.RB_txt形式.Checked = True
                              s.Btn_保存.PerformClick()
                              s.Close()

@@ -37,7 +37,7 @@ Public Module Spc
     End Function
 
     Public Function Main() As Global.WindowsApplication1.Form1
-        Dim f = Global.WindowsApplication1.My.MyProject.Forms.Form1
+        Dim f = UI.NoProgress(Global.WindowsApplication1.My.MyProject.Forms.Form1)
         f.Show()
         Return f
     End Function

@@ -15,9 +15,17 @@ Public Class DebugTests
         End If
         f.ToolStripMenuItem_デバッグ.PerformClick()
         Dim d = Global.WindowsApplication1.My.MyProject.Forms.デバッグ
-        d.ToolStripMenuItem_全クリア.PerformClick()
+        ClearAll(d)
         Return d
     End Function
+
+    ''' <summary>Clicks 全クリア in one list update: Mono lays the memory list out again at each of
+    ''' its 1536 rows, which took some 20 seconds a click.</summary>
+    Private Shared Sub ClearAll(d As デバッグ)
+        d.ListView_memory.BeginUpdate()
+        d.ToolStripMenuItem_全クリア.PerformClick()
+        d.ListView_memory.EndUpdate()
+    End Sub
 
     ''' <summary>Next row, A, X, Y, S and P.</summary>
     Private Shared Function State(d As デバッグ) As String
@@ -230,7 +238,7 @@ Public Class DebugTests
         Assert.Equal(New Byte() {&H4D, &H52, &H44, &H46, &H44, &H53, 1, &H12, &H34, &H56, &HF0, &HA5, &H12, &H60}, saved.Take(14))
         Assert.Equal(&H99, saved(16 + &H5FFF))
 
-        d.ToolStripMenuItem_全クリア.PerformClick()
+        ClearAll(d)
         UI.WithModal(Sub() d.読み込みToolStripMenuItem.PerformClick(), Sub(w) UI.ChooseFile(w, target))
         Assert.Equal({"12", "34", "56", "F0", "A5", "6012", "99"},
                      {d.TextBox_A_reg.Text, d.TextBox_X_reg.Text, d.TextBox_Y_reg.Text, d.TextBox_STACK.Text, d.TextBox_P_reg.Text, d.TextBox_PC.Text, Memory(d, &H5FFF)})

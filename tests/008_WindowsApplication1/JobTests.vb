@@ -40,7 +40,7 @@ Public Class JobTests
 
     ''' <summary>Drops the image on the main window, as a user does.</summary>
     Friend Shared Function Load(image As Byte(), Optional name As String = "t008.rom") As Form1
-        Dim f = Global.WindowsApplication1.My.MyProject.Forms.Form1
+        Dim f = UI.NoProgress(Global.WindowsApplication1.My.MyProject.Forms.Form1)
         f.Show()
         UI.Drop(f, Write(image, name))
         Return f

@@ -7,7 +7,7 @@ Public Module Part009
     Public Dirty As Boolean = True
 
     Public Function Main() As Global.WindowsApplication1.Form1
-        Dim f = Global.WindowsApplication1.My.MyProject.Forms.Form1
+        Dim f = UI.NoProgress(Global.WindowsApplication1.My.MyProject.Forms.Form1)
         f.Show()
         Return f
     End Function

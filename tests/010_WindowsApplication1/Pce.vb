@@ -5,7 +5,7 @@ Friend Module Pce
 
     Friend ReadOnly Property Main As Form1
         Get
-            Return Global.WindowsApplication1.My.MyProject.Forms.Form1
+            Return UI.NoProgress(Global.WindowsApplication1.My.MyProject.Forms.Form1)
         End Get
     End Property
 

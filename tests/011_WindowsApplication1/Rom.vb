@@ -22,7 +22,7 @@ Friend Module Rom
 
     ''' <summary>The main window, shown, with the image dropped on it and listed.</summary>
     Friend Function Listed(file As String) As WindowsApplication1.Form1
-        Dim form = WindowsApplication1.My.MyProject.Forms.Form1
+        Dim form = UI.NoProgress(WindowsApplication1.My.MyProject.Forms.Form1)
         form.Show()
         UI.Drop(form, file)
         form.Button_アセンブラ表示.PerformClick()

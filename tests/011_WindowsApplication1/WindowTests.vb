@@ -11,7 +11,7 @@ Public Class WindowTests
         File.Delete(listing)
         File.Delete(kss)
 
-        Dim dialog As New WindowsApplication1.保存
+        Dim dialog = UI.NoProgress(New WindowsApplication1.保存)
         dialog.Show()
         Assert.False(dialog.CkBox_出力_リスト2.Enabled)
         UI.WithModal(Sub() dialog.Btn_保存.PerformClick(), Sub(f) UI.ChooseFile(f, listing))
